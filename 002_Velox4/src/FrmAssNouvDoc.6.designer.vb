@@ -1,0 +1,56 @@
+Partial Class FrmAssNouvDoc
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PnlBas As System.Windows.Forms.Panel
+    Friend WithEvents BtnAnnEnd As System.Windows.Forms.Button
+    Friend WithEvents BtnSuiv As System.Windows.Forms.Button
+    Friend WithEvents BtnPrec As System.Windows.Forms.Button
+    Friend WithEvents SplitCtner As System.Windows.Forms.SplitContainer
+    Friend WithEvents PnlChoix As System.Windows.Forms.Panel
+    Friend WithEvents Utab As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UtabFin As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents LblProp As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents PnlProp As System.Windows.Forms.Panel
+    Friend WithEvents NumMargeGauche As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents NumMargeBas As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents NumMargeDroit As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents NumMargeHaut As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents NumNbrExempl As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents CboTypeMiseEnPage As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents CboLangue As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents CboPolice As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents LblTypeMiseEnPage As System.Windows.Forms.Label
+    Friend WithEvents LblLangue As System.Windows.Forms.Label
+    Friend WithEvents LblPolice As System.Windows.Forms.Label
+    Friend WithEvents LblNbrExemp As System.Windows.Forms.Label
+    Friend WithEvents LblMarges As System.Windows.Forms.Label
+    Friend WithEvents LblEchelle As System.Windows.Forms.Label
+    Friend WithEvents LblLargeurMax As System.Windows.Forms.Label
+    Friend WithEvents Pnl As System.Windows.Forms.Panel
+    Friend WithEvents StiViewerCtrl As Stimulsoft.Report.Viewer.StiViewerControl
+    Friend WithEvents PnlSoc As System.Windows.Forms.Panel
+    Friend WithEvents LblTitre As System.Windows.Forms.Label
+    Friend WithEvents LblLogo As System.Windows.Forms.Label
+    Friend WithEvents LblNom As System.Windows.Forms.Label
+    Friend WithEvents LblAdresse As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LblSociete As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblNomSign As System.Windows.Forms.Label
+    Friend WithEvents TxtNomSoc As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TxtNomSignataire As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TxtTitre As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TxtLogo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TxtSiteWeb As Infragistics.Win.UltraWinEditors.UltraTextEditor
+End Class

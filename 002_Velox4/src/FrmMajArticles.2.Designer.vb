@@ -1,0 +1,53 @@
+Partial Class FrmMajArticles
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Utb As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _FrmMajArticles_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FrmMajArticles_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FrmMajArticles_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FrmMajArticles_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents Iml As System.Windows.Forms.ImageList
+    Friend WithEvents PnlGbl As System.Windows.Forms.Panel
+    Friend WithEvents LblReference As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtReference As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LblDescription As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TxtDescription As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Onglets As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents TabPageUtilisation As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents TabPagePrix As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents TabPageLiaison As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents GBoxUtilisation As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents CboDimension As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents GrpClassification As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents OptArticle1 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptArticle5 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptArticle3 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptArticle2 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptArticle0 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptArticle4 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptArticle7 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptArticle6 As System.Windows.Forms.RadioButton
+    Friend WithEvents LblDimension As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents CboDecor As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents CboFamille As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents CboMatiere As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents CboGamme As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents LblGamme As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblMatiere As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblFamille As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblDecor As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents GrpRegroupement As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents CboRegroupement As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents GrpImprDev As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents optImprDev2 As System.Windows.Forms.RadioButton
+    Friend WithEvents optImprDev1 As System.Windows.Forms.RadioButton
+    Friend WithEvents optImprDev0 As System.Windows.Forms.RadioButton
+    Friend WithEvents GrpComplement As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents LblHauteur As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblLargeur As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents GrpDessin As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents DessinArticle As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents BtnEffacerDessin As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents BtnListeDessin As Infragistics.Win.Misc.UltraButton
+End Class

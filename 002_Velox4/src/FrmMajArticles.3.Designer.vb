@@ -1,0 +1,50 @@
+Partial Class FrmMajArticles
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CboFamilleCompatible As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents CboMatiereCompatible As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents CboGammeCompatible As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents LblCompatible As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblFamilleCompatible As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblMatiereCompatible As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblGammeCompatible As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents GrpPrix As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents GrpGrille As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents GrpValidite As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ChkPasExact As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents ChkGrille As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents ChkNonRemise As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents BtnGrille As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LblFichierImport As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblFormatImport As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblValidite1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblValidite0 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblMax As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblMin As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblPrixForfait As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblPrixLargeur As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblPrixHauteur As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblPrixLongueur As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblPrixSurface As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LblPrixPerimetre As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents FgInitGrille As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents GrpLier As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents BtnSupprimer As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents BtnAjouter As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LstDestination As Infragistics.Win.UltraWinListView.UltraListView
+    Friend WithEvents LstOrigine As Infragistics.Win.UltraWinListView.UltraListView
+    Friend WithEvents TmrDemarrage As System.Windows.Forms.Timer
+    Friend WithEvents TxtGrille As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TxtImprDev As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtOption As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtDessin As System.Windows.Forms.TextBox
+    Friend WithEvents TxtRegroupement As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtDimension As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtGamme As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtDecor As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtFamille As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtMatiere As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtFamilleCompatible As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtMatiereCompatible As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TxtGammeCompatible As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+End Class

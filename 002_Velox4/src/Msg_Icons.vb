@@ -1,0 +1,9 @@
+''' <summary>
+''' These match the MsgBoxStyle icon values, so they combine with button flags.
+''' </summary>
+Public Enum Msg_Icons As Integer
+    Critical = 16
+    Exclamation = 48
+    Information = 64
+    Question = 32
+End Enum
