@@ -1,0 +1,29 @@
+' The drawing modules rest on these geometric routines (cote lines, cross bars, arcs).
+Public Class GeometrieTests
+
+    <Fact>
+    Public Sub Distance_FromPointToSlopedLine()
+        ' Line through (0,0) at 45 degrees, point (2,0): foot (1,-1), distance sqrt(2).
+        Assert.Equal(CSng(Math.Sqrt(2)), D_mod_Geometrie.Distance(2, 0, 0, 0, CSng(Math.PI / 4)), 3)
+        ' A horizontal line takes its own branch; a vertical one, given as a Single, the general formula.
+        Assert.Equal(5.0F, D_mod_Geometrie.Distance(3, 7, 0, 2, 0))
+        Assert.Equal(3.0F, D_mod_Geometrie.Distance(3, 7, 0, 2, CSng(Math.PI / 2)), 3)
+    End Sub
+
+    <Fact>
+    Public Sub Intersection_HitsSegmentOrSaysWhy()
+        Dim xi, yi, inter As Short
+        ' A horizontal line through y=5 crosses the vertical segment (10,0)-(10,20) at (10,5).
+        D_mod_Geometrie.Intersection(0, 5, 0, 10, 0, 10, 20, xi, yi, inter)
+        Assert.Equal(0S, inter)
+        Assert.Equal(10S, xi)
+        Assert.Equal(5S, yi)
+        ' The same line misses a segment that ends above it.
+        D_mod_Geometrie.Intersection(0, 5, 0, 10, 10, 10, 20, xi, yi, inter)
+        Assert.Equal(-1S, inter)
+        ' A line lying on a horizontal segment is reported as collinear.
+        D_mod_Geometrie.Intersection(0, 5, 0, 0, 5, 10, 5, xi, yi, inter)
+        Assert.Equal(1S, inter)
+    End Sub
+
+End Class
