@@ -133,11 +133,11 @@ Public Class FrmCompress
             If FgListe.GetCellCheck(i, 0) = CheckEnum.Checked Then
                 Select Case FgListe.Rows(i).UserData
                     Case MoVelox400
-                        ListFiles.Add(GtCheminData & "Velox400.MDB")
+                        ListFiles.Add(GtCheminData & "Velox400.mdb")
                         wVLX400 = True
 
                     Case MoTrad400
-                        ListFiles.Add(GtCheminData & "Trad400.MDB")
+                        ListFiles.Add(GtCheminData & "Trad400.mdb")
                         wVLX400 = True
 
                     Case MoImages
@@ -223,9 +223,9 @@ Public Class FrmCompress
                     d_MessageOk(d_TraduitTexte("Etablir connection internet!"), "", Msg_Icons.Information)
 
                     d_frm_TransferFTP.GtFileName = GtCheminTrf & "VeloxFTP.ZIP"
-                    d_frm_TransferFTP.GtFTPHost = "ftp.vendor.example"
-                    d_frm_TransferFTP.GtFTPUserName = "ftp-user"
-                    d_frm_TransferFTP.GtFTPPassword = "<FTP_PASSWORD>"
+                    d_frm_TransferFTP.GtFTPHost = My.Settings.FTPHost
+                    d_frm_TransferFTP.GtFTPUserName = My.Settings.FTPUserName
+                    d_frm_TransferFTP.GtFTPPassword = My.Settings.FTPPassword
                     d_frm_TransferFTP.GtFTPFolder = "/clients/VELOX"
 
                     d_frm_TransferFTP.ShowDialog()

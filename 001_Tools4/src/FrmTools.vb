@@ -46,11 +46,11 @@ Public Class FrmTools
 
         Select Case Index
             Case 0 ' Velox400
-                FromDB = GtCheminData + "Velox400.MDB"
+                FromDB = GtCheminData + "Velox400.mdb"
 
                 ReparerDB(FromDB, ToDB, BackDB)
             Case 1 ' Trad400
-                FromDB = GtCheminData + "Trad400.MDB"
+                FromDB = GtCheminData + "Trad400.mdb"
 
                 ReparerDB(FromDB, ToDB, BackDB)
         End Select

@@ -8,10 +8,10 @@ Module d_mod_API
   Declare Function GetSysColor Lib "user32" (ByVal nIndex As Int32) As Int32
   Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Int32) As Int32
   Declare Function BringWindowToTop Lib "user32" (ByVal hwnd As Int32) As Int32
-  Declare Function SetWindowPos Lib "user32" (ByVal hWnd As Int32, ByVal hWndInsertAfter As Int32, ByVal X As Int32, ByVal Y As Int32, ByVal cx As Int32, ByVal cY As Int32, ByVal wFlags As Int32) As Int32
   Declare Function SendMessage Lib "User32" Alias "SendMessageA" (ByVal hWnd As Int32, ByVal wMsg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
   Declare Sub ReleaseCapture Lib "User32" ()
-  Declare Function SetParent Lib "user32" (ByVal hWndChild As Int32, ByVal hWndNewParent As Int32) As Int32
+  ' SetWindowPos, SetParent, Get/SetWindowLong, Get/SetClassLong and GetVersionEx are the managed
+  ' ones of stubs/Win32 (User32, Kernel32).
   Private Declare Function IsWow64Process Lib "kernel32" (ByVal hProcess As Int32, ByRef Wow64Process As Int32) As Int32
   Private Declare Function GetSystemMenu Lib "user32" (ByVal hwnd As Int32, ByVal bRevert As Int32) As Int32
   Private Declare Function EnableMenuItem Lib "user32" (ByVal hMenu As Int32, ByVal wIDEnableItem As Int32, ByVal wEnable As Int32) As Int32
@@ -70,23 +70,6 @@ Module d_mod_API
 
   Public Const GCL_STYLE As Int32 = (-26)
   Public Const CS_DROPSHADOW As Int32 = &H20000
-
-  Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hwnd As Int32, _
-                                                                      ByVal nIndex As Int32) As Int32
-
-  Declare Function SetWindowLong Lib "user32" Alias "SetWindowLongA" (ByVal hwnd As Int32, _
-                                                                      ByVal nIndex As Int32, _
-                                                                      ByVal dwNewLong As Int32) As Int32
-
-  Declare Function GetClassLong Lib "user32" Alias "GetClassLongA" (ByVal lngHandler As Int32, _
-                                                                    ByVal lngIndex As Int32) As Int32
-
-  Declare Function SetClassLong Lib "user32" Alias "SetClassLongA" (ByVal lngHandler As Int32, _
-                                                                    ByVal lngIndex As Int32, _
-                                                                    ByVal lngNewClassinteger As Int32) As Int32
-
-  Public Declare Function GetVersionEx Lib "kernel32.dll" Alias "GetVersionExA" _
-    (ByRef osvi As OSVersionInfo) As Boolean
 
   ''' <summary>
   ''' Field order and sizes must match the extended OS version record the API fills. With the

@@ -149,7 +149,7 @@ Public Class FrmImpDoc
             ' With no item selected, Value is Nothing and CInt gives 0, so the lookup runs with Id
             ' 0. RecordExist then decides whether the template defaults apply.
             Mdoc = GDataTableDocuments.FindById(CInt(CboDocument.Value))
-            If evralixDATA.RecordExist(Mdoc) Then
+            If dsiDATA.RecordExist(Mdoc) Then
                 ' The template's default number of copies replaces the designer value of 1.
                 NumCopie.Value = Mdoc.oNbrExemplaire         ' Mise à jour du nombre de copies par défaut
             End If
@@ -170,7 +170,7 @@ Public Class FrmImpDoc
         Dim MtCheminRpt As String = CboDocument.Text
 
         Mdoc = GDataTableDocuments.FindById(CInt(CboDocument.Value))
-        If evralixDATA.RecordExist(Mdoc) Then
+        If dsiDATA.RecordExist(Mdoc) Then
             Try
                 Enabled = False
 
@@ -296,7 +296,7 @@ Public Class FrmImpDoc
         Call PrintDoc(StiRapport, NumCopie.Value, CboImp.Text, CStr(Gaffaire.lNumero) & "-" & GtDocument, CboDocument.Text)
 
         ' Mise à jour de la date de devis
-        If evralixDATA.RecordExist(Gaffaire) Then
+        If dsiDATA.RecordExist(Gaffaire) Then
             ' The date is saved only for an existing case, then shown on the case form with the
             ' "G" format (short date and long time in the current culture).
             Gaffaire.dDevis = Date_DateDevis

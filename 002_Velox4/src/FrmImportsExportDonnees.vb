@@ -250,9 +250,9 @@ Public Class FrmImportsExportDonnees
         Me.ChkParametres.Checked = False
         System.Windows.Forms.Application.DoEvents()
         If MbImportationAuto = False Then
-            bUnzipOk = dsiCompression.UnzipFile(GtFichierTrfDATAZip, GtCheminTrf)
+            bUnzipOk = evralixCompression.UnzipFile(GtFichierTrfDATAZip, GtCheminTrf)
         Else
-            bUnzipOk = dsiCompression.UnzipFile(GtFichierTrfDATAZipAuto, GtCheminTrf)
+            bUnzipOk = evralixCompression.UnzipFile(GtFichierTrfDATAZipAuto, GtCheminTrf)
         End If
         If bUnzipOk Then
             Dim strSQL As String
@@ -497,10 +497,10 @@ Public Class FrmImportsExportDonnees
             End If
             ' The company file is only added when the database was zipped successfully and the
             ' .dat file exists.
-            GBFichierTrfDATAMdbOk = dsiCompression.ZipFile(GtFichierTrfDATAZip, NomFichierTrfData, True)
+            GBFichierTrfDATAMdbOk = evralixCompression.ZipFile(GtFichierTrfDATAZip, NomFichierTrfData, True)
             If GBFichierTrfDATAMdbOk = True Then
                 If d_FileExists(NomFichierDatSoc) Then
-                    GBFichierTrfDATAMdbOk = dsiCompression.ZipFile(GtFichierTrfDATAZip, NomFichierDatSoc, False)
+                    GBFichierTrfDATAMdbOk = evralixCompression.ZipFile(GtFichierTrfDATAZip, NomFichierDatSoc, False)
                 End If
             End If
             If GBFichierTrfDATAMdbOk Then

@@ -42,6 +42,6 @@ Public Class FrmInputBox
     End Sub
 
     Private Sub txtReponse_GotFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtReponse.GotFocus
-        evralix_TrtTextBoxes.d_txtGotFocus(txtReponse)
+        dsi_TrtTextBoxes.d_txtGotFocus(txtReponse)
     End Sub
 End Class

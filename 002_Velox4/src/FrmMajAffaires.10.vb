@@ -403,5 +403,24 @@ Partial Public Class FrmMajAffaires
 
     End Function
 
+    ''' <summary>
+    ''' Offers the colours of the line's range, as set by ChargeGamme.
+    ''' </summary>
+    Private Sub ChargeCouleurs()
+        upropLignes.prop_Combo_ChangeList(Mt_Grid_Decor, 0, v_ListeCouleurs_Combolist(GammeLigne))
+    End Sub
+
+    ''' <summary>
+    ''' Returns one "#code;name|" entry per grouping, sorted by tRegroupement.
+    ''' </summary>
+    Private Function zListeRegroupements() As String
+        zListeRegroupements = String.Empty
+        If dsiDATA.DataTableExists(v_mod_DbVelox.DataTableRegroupements) Then
+            For Each row As DataRow In v_mod_DbVelox.DataTableRegroupements.Select(String.Empty, "tRegroupement ASC")
+                zListeRegroupements &= "#" & row!oCode & ";" & row!tRegroupement & "|"
+            Next
+        End If
+    End Function
+
 
 End Class

@@ -36,7 +36,7 @@ Partial Public Class FrmMajAffaires
 
 	Private Sub InitUpropLignes()
 		With upropLignes
-			.prop_Init(d_ctrl_Properties.dsiProp_TypeAffichage.Autre, False, False, False, d_ctrl_Properties.dsiProp_ViewMode.Automatic)
+			.prop_Init(d_ctrl_Properties.evralixProp_TypeAffichage.Autre, False, False, False, d_ctrl_Properties.evralixProp_ViewMode.Automatic)
 
 			.prop_AddTitle("General", Mt_Grid_TitreGeneral)
 			.prop_AddAlphanumeric("Num Ligne", Mt_Grid_Numerotation)

@@ -112,7 +112,7 @@ Partial Public Class FrmMajAffaires
         'sauvegarde image dessin
         If dsiDATA.RecordExist(Ligne) Then
             If File.Exists(GtFichierVLX) Then
-                Ligne.binVLX = dsiCompression.v_FiletoBIN(GtFichierVLX)
+                Ligne.binVLX = evralixCompression.v_FiletoBIN(GtFichierVLX)
             Else
                 ' Without a drawing file, the line's stored image is cleared so an earlier image
                 ' isn't kept.
@@ -175,7 +175,7 @@ Partial Public Class FrmMajAffaires
         If dsiDATA.DataTableExists(v_mod_DbWork.DataTableWorkLignes) Then
             'On cherche l'élément de la liste qui a l'Id et on active la ligne du dessin
             Dim NumeroL = (From Wl As tbl_WorkLignesRow In v_mod_DbWork.DataTableWorkLignes
-                           Where Wl.Id = Apk
+                           Where Wl.lCompteur = Apk
                            Select Wl.iNumero1, Wl.iNumero2, Wl.iNumeroVar).FirstOrDefault
             ' FirstOrDefault yields Nothing when no work line has this Id.
             If dsiDATA.RecordExist(NumeroL) Then

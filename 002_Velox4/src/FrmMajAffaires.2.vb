@@ -177,24 +177,24 @@ Partial Public Class FrmMajAffaires
         ' the Cnv modes and repeats the primary value in the plain modes. ImperialFromDecimal uses
         ' the global precision and foot setting.
         Select Case Ge_Saisie_Imperiale
-            Case evralixMesures.Metrique
+            Case dsiMesures.Metrique
                 LigneToPrint.Dimension1 = Wl.iDimension1
                 LigneToPrint.Dimension2 = Wl.iDimension2
                 LigneToPrint.SecDimension1 = LigneToPrint.Dimension1
                 LigneToPrint.SecDimension2 = LigneToPrint.Dimension2
                 LigneToPrint.SecDimensions = LigneToPrint.Dimensions
-            Case evralixMesures.Imperiale
+            Case dsiMesures.Imperiale
                 LigneToPrint.Dimension1 = ImperialFromDecimal(Wl.iDimension1, Gs_Saisie_PrecisionDeMesure, Gb_Saisie_UniteDeMesureAvecPied)
                 LigneToPrint.Dimension2 = ImperialFromDecimal(Wl.iDimension2, Gs_Saisie_PrecisionDeMesure, Gb_Saisie_UniteDeMesureAvecPied)
                 LigneToPrint.SecDimension1 = LigneToPrint.Dimension1
                 LigneToPrint.SecDimension2 = LigneToPrint.Dimension2
                 LigneToPrint.SecDimensions = LigneToPrint.Dimensions
-            Case evralixMesures.MetriqueEtCnv
+            Case dsiMesures.MetriqueEtCnv
                 LigneToPrint.Dimension1 = Wl.iDimension1
                 LigneToPrint.Dimension2 = Wl.iDimension2
                 LigneToPrint.SecDimension1 = ImperialFromDecimal(Wl.iDimension1, Gs_Saisie_PrecisionDeMesure, Gb_Saisie_UniteDeMesureAvecPied)
                 LigneToPrint.SecDimension2 = ImperialFromDecimal(Wl.iDimension2, Gs_Saisie_PrecisionDeMesure, Gb_Saisie_UniteDeMesureAvecPied)
-            Case evralixMesures.ImperialeEtCnv
+            Case dsiMesures.ImperialeEtCnv
                 LigneToPrint.Dimension1 = ImperialFromDecimal(Wl.iDimension1, Gs_Saisie_PrecisionDeMesure, Gb_Saisie_UniteDeMesureAvecPied)
                 LigneToPrint.Dimension2 = ImperialFromDecimal(Wl.iDimension2, Gs_Saisie_PrecisionDeMesure, Gb_Saisie_UniteDeMesureAvecPied)
                 LigneToPrint.SecDimension1 = Wl.iDimension1
@@ -204,8 +204,8 @@ Partial Public Class FrmMajAffaires
         Dim Gamme = Wl.iGamme : Dim Couleur = Wl.iCouleur
         ' FirstOrDefault leaves Colour or Range as Nothing when the code is not in the lookup
         ' table.
-        LigneToPrint.Colour = (From c In DataTableCouleurs Where c.nCode = Couleur Select c.tCouleur).FirstOrDefault
-        LigneToPrint.Range = (From G In DataTableGammes Where G.nCode = Gamme Select G.tGamme).FirstOrDefault
+        LigneToPrint.Colour = (From c In DataTableCouleurs Where c.iCouleur = Couleur Select c.tCouleur).FirstOrDefault
+        LigneToPrint.Range = (From G In DataTableGammes Where G.iGamme = Gamme Select G.tGamme).FirstOrDefault
 
         LigneToPrint.TranslatedColour = String.Empty
         LigneToPrint.TranslatedRange = String.Empty
@@ -250,7 +250,7 @@ Partial Public Class FrmMajAffaires
     ''' Node keys are "LIG" followed by zFormatCleLigne. The search covers every tree level, and the
     ''' selection is left unchanged when no node matches.
     ''' </summary>
-    Public Sub ActiverLigne(ByVal Numero1 As Short, ByVal NumeroVar As Short, ByVal Numero2 As Short)
+    Public Sub ActiverLigne(ByVal Numero1 As Short, Optional ByVal NumeroVar As Short = 0, Optional ByVal Numero2 As Short = 0)
         Dim cleLigne As String
         cleLigne = zFormatCleLigne(Numero1, NumeroVar, Numero2)
 

@@ -107,7 +107,7 @@ Partial Public Class FrmMajAffaires
         ' FrmDemo. This check is skipped when GbVisualBasic is set.
         If Not GbVisualBasic Then
             If Not Cle_Presente Then
-                If evralixDATA.RecordExist(Gaffaire) Then
+                If dsiDATA.RecordExist(Gaffaire) Then
                     FrmDemo.ShowDialog(Me)
                     FrmDemo.Dispose()
                     Exit Sub
@@ -116,7 +116,7 @@ Partial Public Class FrmMajAffaires
 
         End If
 
-        FrmListe.MoTypeListe = FrmListe.evralixTypeListe.evralixTypeListe_Affaires
+        FrmListe.MoTypeListe = FrmListe.dsiTypeListe.dsiTypeListe_Affaires
         FrmListe.MbSaisirValeur = True
         FrmListe.MtNouvelleValeur = zNouveauNumero.ToString
         FrmListe.ShowDialog(Me)
@@ -149,7 +149,7 @@ Partial Public Class FrmMajAffaires
                     ' every row of the in-memory job table is cleared, not only the matching one,
                     ' before the replacement row is added.
                     Dim txtREquete As String = "DELETE FROM tbl_Affaires WHERE lNumero=" & MlNumero
-                    evralixDATA.DeleteAll(GcnVelox, txtREquete, False)
+                    dsiDATA.DeleteAll(GcnVelox, txtREquete, False)
                     DataTableAffaires.Rows.Clear()
                 End If
 
@@ -194,7 +194,7 @@ Partial Public Class FrmMajAffaires
         Dim Text_Client As String
         Text_Client = Me.upropAffaire.prop_ReadText(Me.Gt_Grid_Client, 0)
 
-        FrmListe.MoTypeListe = FrmListe.evralixTypeListe.evralixTypeListe_Clients
+        FrmListe.MoTypeListe = FrmListe.dsiTypeListe.dsiTypeListe_Clients
         FrmListe.MbSaisirValeur = True
         FrmListe.ShowDialog(Me)
         If Not FrmListe.MbAnnule Then
@@ -222,9 +222,9 @@ Partial Public Class FrmMajAffaires
         Dim txtRequete As String = "SELECT COUNT(*) FROM tbl_Affaires"
         ' Deletion is refused while a new job is being added, and whenever the table holds one job
         ' or none, so the last job is never deleted.
-        If Not bAjout And evralixDATA.RecordCount(GcnVelox, txtRequete) > 1 Then
+        If Not bAjout And dsiDATA.RecordCount(GcnVelox, txtRequete) > 1 Then
             Dim bOK As Boolean
-            If evralixDATA.RecordExist(Gaffaire) Then
+            If dsiDATA.RecordExist(Gaffaire) Then
                 If d_Message(d_TraduitTexte("ConfirmerSuppressionDossier?"), "", Msg_Icons.Question, Msg_Buttons.YesNo, Msg_DefaultButtons.Default_Button2, Msg_Style.Application) = MsgBoxResult.Yes Then
                     Gaffaire.Delete()
                     UpdateAffaire(DataTableAffaires, TableAdapterAffaires, DataRowState.Deleted)
@@ -256,14 +256,14 @@ Partial Public Class FrmMajAffaires
         ' The whole work-line table is emptied. It is then reloaded so the in-memory copy matches
         ' the empty table.
         Dim Rq$ = "DELETE * FROM tbl_WorkLignes"
-        evralixDATA.DeleteAll(GcnWork, Rq$, True)
+        dsiDATA.DeleteAll(GcnWork, Rq$, True)
         If TableAdapterWorkLignes IsNot Nothing Then DataTableWorkLignes = TableAdapterWorkLignes.GetData
 
     End Sub
 #End Region
 #Region "VerifierSiExisteLignes :"
     Private Sub VerifierSiExisteLignes()
-        If evralixDATA.DataTableExists(DataTableWorkLignes) AndAlso DataTableWorkLignes.Rows.Count > 0 Then
+        If dsiDATA.DataTableExists(DataTableWorkLignes) AndAlso DataTableWorkLignes.Rows.Count > 0 Then
             Dim txtMessage As String = d_TraduitTexte("FichierLignesExiste1")
             txtMessage = txtMessage & d_TraduitTexte("FichierLignesExiste2")
             txtMessage = txtMessage & d_TraduitTexte("FichierLignesExiste3")
@@ -314,7 +314,7 @@ Partial Public Class FrmMajAffaires
 
         Dim requete As String
         requete = "SELECT Min(lNumero) AS Id FROM tbl_Affaires"
-        Dim Result As Integer? = evralixDATA.ExecuteScalar(GcnVelox, requete, False)
+        Dim Result As Integer? = dsiDATA.ExecuteScalar(GcnVelox, requete, False)
         ' No value means the job table is empty, and the screen is left unchanged.
         If Result.HasValue Then
             DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(Result.Value)
@@ -445,7 +445,7 @@ Partial Public Class FrmMajAffaires
         Dim numLigne As String = String.Empty
         If ReadFlag("E_NumLigne_Sur_Tvw") Then
 
-            If evralixDATA.RecordExist(WorkLine) Then
+            If dsiDATA.RecordExist(WorkLine) Then
                 If WorkLine.iNumero1 > 0 Then numFonction = CStr(CInt(WorkLine.iNumero1))
                 If WorkLine.iNumero2 > 0 Then numLigne = " . " & CStr(CInt(WorkLine.iNumero2))
                 If WorkLine.iNumeroVar > 0 Then numVariante = " ( " & CStr(CInt(WorkLine.iNumeroVar)) & " )"

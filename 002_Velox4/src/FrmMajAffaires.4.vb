@@ -147,7 +147,7 @@ Partial Public Class FrmMajAffaires
             If String.IsNullOrEmpty(upropAffaire.prop_ReadText(Gt_Grid_Client, 0).ToString.Trim) Then SelectOrCreateClient()
 
             TrouveNum = False
-            FrmListe.MoTypeListe = FrmListe.evralixTypeListe.evralixTypeListe_Affaires
+            FrmListe.MoTypeListe = FrmListe.dsiTypeListe.dsiTypeListe_Affaires
             FrmListe.MbSaisirValeur = True
             FrmListe.MtNouvelleValeur = zNouveauNumero()
 
@@ -488,7 +488,7 @@ Partial Public Class FrmMajAffaires
 
             Case FrmMajAffaires.Onglet.Lignes
 
-                ToolBaseCommand = UtbLignes.Tools("id_savelignes")
+                ToolBaseCommand = UtbLignes.Tools("id_sauver")
                 ToolBaseCommand.SharedProps.Enabled = bValeur
 
                 ' The cancel button sits on the job toolbar and is toggled from both tabs.

@@ -86,7 +86,7 @@ Partial Public Class FrmMajAffaires
         Dim Etat As Short
         Dim TypePrix As Short
 
-        If evralixDATA.RecordExist(Gaffaire) Then                           ' 09/02/12
+        If dsiDATA.RecordExist(Gaffaire) Then                           ' 09/02/12
             lNumeroEnCours = Gaffaire.lNumero                                      ' 13/10/17
             GlNumeroAffaire = lNumeroEnCours                                       ' 27/02/18
 
@@ -314,7 +314,7 @@ Partial Public Class FrmMajAffaires
                                                 Key .sRemise = UnClient.sRemise,
                                                 Key .sCoefficientVente = UnClient.sCoefficientVente
                                                 }).FirstOrDefault
-            If evralixDATA.RecordExist(InfosClient) Then
+            If dsiDATA.RecordExist(InfosClient) Then
                 ' The client's discount rate always overwrites the job's rate. The coefficient
                 ' below is copied only when it is positive, so a zero keeps the current one.
                 upropAffaire.prop_DisplayValue(Mt_Grid_TauxRemise, 0, InfosClient.sRemise)         ' 18/12/07
@@ -334,7 +334,7 @@ Partial Public Class FrmMajAffaires
         If Not Appele Then
             Appele = True
             If Not bRecuperationLignes Then
-                If evralixDATA.DataTableExists(DataTableAffaires) Then                                  ' 13/02/13
+                If dsiDATA.DataTableExists(DataTableAffaires) Then                                  ' 13/02/13
                     If DataTableAffaires.Rows.Count() = 0 Then
                         NouvelleAffaire()                                                           ' 13/02/13 DataTableExists peut retouver True alors que DataTable vide
                     End If
@@ -420,7 +420,7 @@ Partial Public Class FrmMajAffaires
         ImgSplitDist = SplitImg.SplitterDistance + SplitImg.Panel2MinSize
         d_cls_IniFiles.WriteIniStation(255, "frmAffaires", "TopPanelHeight", CStr(ImgSplitDist))
         FermeDbVelox()
-        evralixDATA.DeleteAll(GcnWork, "DELETE * FROM tbl_WORKLignes", True)                         ' 18/07/07
+        dsiDATA.DeleteAll(GcnWork, "DELETE * FROM tbl_WORKLignes", True)                         ' 18/07/07
         FermeDbWork()                                                                           ' 18/07/07
         CleanUpTmpDir()                                                                         ' 01/11/10
         ' ExitThread stops only the current thread's message loop. Application.Exit closes every
@@ -524,7 +524,7 @@ Partial Public Class FrmMajAffaires
 
         End Select
         ' Runs after every edit, whatever the key, so each edit marks the job as modified.
-        Modification()                                                      ' 02/08/06 Pour ne pas oublier à l'avenir !!
+        Modification(True)                                                  ' 02/08/06 Pour ne pas oublier à l'avenir !!
     End Sub
 
     Private Sub uPropAffaire_prop_ButtonClick(Key As String, Row As Short, Text As String) Handles upropAffaire.prop_ButtonClick

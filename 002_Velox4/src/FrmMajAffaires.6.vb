@@ -40,7 +40,7 @@ Partial Public Class FrmMajAffaires
 
     Private Sub InitUpropAffaires()
 
-        upropAffaire.prop_Init(d_ctrl_Properties.dsiProp_TypeAffichage.Autre, False, False, False, d_ctrl_Properties.dsiProp_ViewMode.Automatic)
+        upropAffaire.prop_Init(d_ctrl_Properties.evralixProp_TypeAffichage.Autre, False, False, False, d_ctrl_Properties.evralixProp_ViewMode.Automatic)
 
         upropAffaire.prop_AddTitle("General", Mt_Grid_TitreGeneral, Nothing)
         ' The job number is limited to 9 characters.
@@ -421,6 +421,8 @@ Partial Public Class FrmMajAffaires
             Case "id_saveaffaire" : InitSauverAffaire()
             Case "id_sauversous" : SauverSous()
             Case "id_deleteaffaire" : SupprimerAffaire()
+            Case "id_debut" : zDebut()
+            Case "id_fin" : zFin()
 
             Case "id_imprimer" : Impression(False)
             Case "id_imprapide" : Impression(True)

@@ -406,7 +406,7 @@ Partial Public Class FrmMajAffaires
 
             With FrmListe
                 .MbSaisirValeur = False
-                .MoTypeListe = FrmListe.evralixTypeListe.evralixTypeListe_Affaires
+                .MoTypeListe = FrmListe.dsiTypeListe.dsiTypeListe_Affaires
                 .ShowDialog(Me)
 
                 ' MiIndexRow is -1 when no row was chosen.

@@ -155,7 +155,7 @@ Partial Public Class FrmMajAffaires
             ' iNumero1 and iNumeroVar. If there is no such line, FirstOrDefault gives 0, so the
             ' price is 0.
             Dim sPrix = From Row In v_mod_DbWork.DataTableWorkLignes _
-                        Where Row.iNumero1 = Ligne.iNumero1 And Row.iNumero2 = 0 And Row.iNumeroVar = Ligne.iNumeroVar Select Row.sPrix
+                        Where Row.iNumero1 = Ligne.iNumero1 And Row.iNumero2 = 0 And Row.iNumeroVar = Ligne.iNumeroVar Select PrixPrincipal = Row.sPrix
             AffichePrixPourcent(sPrix.FirstOrDefault, v_mod_DbVelox.Garticle.sForfait)
           Case Else
             bFound = AffichePrix(v_mod_DbVelox.Garticle, False)
@@ -176,8 +176,8 @@ Partial Public Class FrmMajAffaires
           If v_mod_DbVelox.v_LireDessin(Val(v_mod_DbVelox.Garticle.tDessin)) = False Then
             ' Clone gives the line its own copy of the array.
             Ligne.binVLX = v_mod_DbVelox.Gdessin.binVLX.Clone()
-            dsiCompression.v_BinToFile(v_mod_DbVelox.Gdessin.binBMP, GtFichierBMP)
-            dsiCompression.v_BinToFile(v_mod_DbVelox.Gdessin.binVLX, GtFichierVLX)
+            evralixCompression.v_BinToFile(v_mod_DbVelox.Gdessin.binBMP, GtFichierBMP)
+            evralixCompression.v_BinToFile(v_mod_DbVelox.Gdessin.binVLX, GtFichierVLX)
 
             Me.TxtDessin.Text = GtFichierVLX
             MontreDessin()

@@ -16,7 +16,7 @@ Partial Public Class FrmMajAffaires
         Dim sExposantSecondaire As String = String.Empty
         Dim s As String
         Dim codeArt As String
-        If evralixDATA.RecordExist(Ligne) = True Then
+        If dsiDATA.RecordExist(Ligne) = True Then
             upropLignes.prop_Update_Begin()
             AffichageEnCours = True
             If Ligne.iNumero1 > -1 Then
@@ -77,7 +77,7 @@ Partial Public Class FrmMajAffaires
                     ' In imperial entry the stored dimensions go in the secondary rows, otherwise
                     ' in the primary rows.
                     Select Case Ge_Saisie_Imperiale
-                        Case evralixMesures.Imperiale, evralixMesures.ImperialeEtCnv
+                        Case dsiMesures.Imperiale, dsiMesures.ImperialeEtCnv
                             upropLignes.prop_DisplayValue(Mt_Grid_Dimension1Sec, , Ligne.iDimension1)
                             upropLignes.prop_DisplayValue(Mt_Grid_Dimension2Sec, , Ligne.iDimension2)
                         Case Else
@@ -122,7 +122,7 @@ Partial Public Class FrmMajAffaires
                     upropLignes.prop_DisplayValue(Mt_Grid_Decor, , "")
 
                     Select Case Ge_Saisie_Imperiale
-                        Case evralixMesures.Imperiale, evralixMesures.ImperialeEtCnv
+                        Case dsiMesures.Imperiale, dsiMesures.ImperialeEtCnv
                             upropLignes.prop_DisplayValue(Mt_Grid_Dimension1Sec, , 0)
                             upropLignes.prop_DisplayValue(Mt_Grid_Dimension2Sec, , 0)
                         Case Else
@@ -284,7 +284,7 @@ Partial Public Class FrmMajAffaires
 
         If iCouleur <> 0 Then
             eCouleur = DataTableCouleurs.FindByiCouleur(iCouleur)
-            If evralixDATA.RecordExist(eCouleur) Then
+            If dsiDATA.RecordExist(eCouleur) Then
                 upropLignes.prop_DisplayValue(Mt_Grid_PlusValueDecor, , eCouleur.sPlusValue)
             Else
                 MessageBox.Show(d_TraduitTexte("Erreur VLX002"), Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -318,12 +318,12 @@ Partial Public Class FrmMajAffaires
 
     ' Ne pas modifier si vous ne savez pas s'il y a ou non déplacement dans des fichiers annexes
     Private Sub zActiveDimensions(ByVal Largeur As Boolean, ByVal Hauteur As Boolean, ByVal Longueur As Boolean)
-        ' Labels are translated on the first call only and kept in my to nd.
+        ' Labels are translated on the first call only and kept in mLargeur and mz to nd.
         If mu = False Then
             mx = True
             mv = True
             mw = True
-            my = d_TraduitTexte("Largeur")
+            mLargeur = d_TraduitTexte("Largeur")
             mz = d_TraduitTexte("Largeur Met")
             na = d_TraduitTexte("Largeur Imp")
             ' Ajout pour gestion de longueur en impérial (entre autres le chant)
@@ -337,20 +337,20 @@ Partial Public Class FrmMajAffaires
         ' The secondary row always carries the label of the other measuring system.
         If Longueur Then
             Select Case Ge_Saisie_Imperiale
-                Case evralixMesures.Metrique, evralixMesures.MetriqueEtCnv
+                Case dsiMesures.Metrique, dsiMesures.MetriqueEtCnv
                     upropLignes.prop_Label_Change(Mt_Grid_Dimension1, nb)
                     upropLignes.prop_Label_Change(Mt_Grid_Dimension1Sec, nd)
-                Case evralixMesures.Imperiale, evralixMesures.ImperialeEtCnv
+                Case dsiMesures.Imperiale, dsiMesures.ImperialeEtCnv
                     upropLignes.prop_Label_Change(Mt_Grid_Dimension1, nb)
                     upropLignes.prop_Label_Change(Mt_Grid_Dimension1Sec, nc)
             End Select
         Else
             Select Case Ge_Saisie_Imperiale
-                Case evralixMesures.Metrique, evralixMesures.MetriqueEtCnv
-                    upropLignes.prop_Label_Change(Mt_Grid_Dimension1, my)
+                Case dsiMesures.Metrique, dsiMesures.MetriqueEtCnv
+                    upropLignes.prop_Label_Change(Mt_Grid_Dimension1, mLargeur)
                     upropLignes.prop_Label_Change(Mt_Grid_Dimension1Sec, na)
-                Case evralixMesures.Imperiale, evralixMesures.ImperialeEtCnv
-                    upropLignes.prop_Label_Change(Mt_Grid_Dimension1, my)
+                Case dsiMesures.Imperiale, dsiMesures.ImperialeEtCnv
+                    upropLignes.prop_Label_Change(Mt_Grid_Dimension1, mLargeur)
                     upropLignes.prop_Label_Change(Mt_Grid_Dimension1Sec, mz)
             End Select
         End If
@@ -365,7 +365,7 @@ Partial Public Class FrmMajAffaires
                 upropLignes.prop_Enable(Mt_Grid_Dimension1)
                 ' In the ...EtCnv modes the secondary row stays read-only even when the dimension
                 ' is active.
-                If Ge_Saisie_Imperiale = evralixMesures.ImperialeEtCnv Or Ge_Saisie_Imperiale = evralixMesures.MetriqueEtCnv Then
+                If Ge_Saisie_Imperiale = dsiMesures.ImperialeEtCnv Or Ge_Saisie_Imperiale = dsiMesures.MetriqueEtCnv Then
                     upropLignes.prop_Disable(Mt_Grid_Dimension1Sec)
                 End If
                 MbRowDim1Enabled = True
@@ -383,7 +383,7 @@ Partial Public Class FrmMajAffaires
         If Hauteur <> mv Then
             If Hauteur Then
                 upropLignes.prop_Enable(Mt_Grid_Dimension2)
-                If Ge_Saisie_Imperiale = evralixMesures.ImperialeEtCnv Or Ge_Saisie_Imperiale = evralixMesures.MetriqueEtCnv Then
+                If Ge_Saisie_Imperiale = dsiMesures.ImperialeEtCnv Or Ge_Saisie_Imperiale = dsiMesures.MetriqueEtCnv Then
                     upropLignes.prop_Disable(Mt_Grid_Dimension2Sec)
                 End If
                 MbRowDim2Enabled = True
@@ -415,7 +415,7 @@ Partial Public Class FrmMajAffaires
 
     Private Sub zActiverDesactiverZones()
         'Modifie les zones visibles
-        If evralixDATA.RecordExist(Ligne) Then
+        If dsiDATA.RecordExist(Ligne) Then
             ' On DevisVelox lines the reference and article description cannot be edited, and the
             ' article description is forced off.
             If Ligne.iTypeLigne = evralixTypeLigne.DevisVelox Then
@@ -482,7 +482,7 @@ Partial Public Class FrmMajAffaires
 
         ' Looks up the article by the reference as entered. An unknown reference changes nothing.
         Garticle = DataTableArticles.FindBytReference(upropLignes.prop_ReadText(Mt_Grid_Reference))
-        If (evralixDATA.RecordExist(Garticle)) Then
+        If (dsiDATA.RecordExist(Garticle)) Then
             ' A drawing name such as "12.BMP" (in any letter case) gives drawing 12. A non-numeric
             ' name or a value of 0 or less loads no drawing.
             codeDessin = Garticle.tDessin.ToUpper.Replace(".BMP", String.Empty)
@@ -491,7 +491,7 @@ Partial Public Class FrmMajAffaires
                 If Integer.Parse(codeDessin) > 0 Then
                     Dim eDessin As Velox300.tbl_DessinsRow
                     eDessin = DataTableDessins.FindByIdDessin(CInt(codeDessin))
-                    If evralixDATA.RecordExist(eDessin) Then
+                    If dsiDATA.RecordExist(eDessin) Then
                         ' Both drawing files are written before the VLX file is read into
                         ' DessinEnreg. Its width and height then fill the dimension rows for the
                         ' current entry mode.
@@ -500,7 +500,7 @@ Partial Public Class FrmMajAffaires
                         LitFichierDessin(GtFichierVLX)
 
                         Select Case Ge_Saisie_Imperiale
-                            Case evralixMesures.Imperiale, evralixMesures.ImperialeEtCnv
+                            Case dsiMesures.Imperiale, dsiMesures.ImperialeEtCnv
                                 upropLignes.prop_DisplayValue(Mt_Grid_Dimension1Sec, , DessinEnreg.MesureL)
                                 upropLignes.prop_DisplayValue(Mt_Grid_Dimension2Sec, , DessinEnreg.MesureH)
                             Case Else

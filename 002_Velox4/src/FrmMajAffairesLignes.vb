@@ -115,7 +115,7 @@ Partial Public Class FrmMajAffaires
 
     End Sub
     '----------------------------------------------------------------------------------
-    Private Sub RenumeroterLignes(ByVal VarianteOuColler As Boolean)
+    Private Sub RenumeroterLignes(Optional ByVal VarianteOuColler As Boolean = False)
 
         ' Recherche de l'ordre saisie le plus grand
         Dim OrdreSaisHorsTarif As Integer

@@ -247,19 +247,15 @@ Partial Public Class FrmMajArticles
         End Select
 
         If MbNewArt = True Then
-            With v_mod_DbVelox
-                ' The row is added to the table before Update so the adapter inserts it. The list
-                ' is then rebuilt so navigation includes the new article.
-                .DataTableArticles.Addtbl_ArticlesRow(.Garticle)
-                .TableAdapterArticles.Update(.Garticle)
-            End With
+            ' The row is added to the table before Update so the adapter inserts it. The list
+            ' is then rebuilt so navigation includes the new article.
+            v_mod_DbVelox.DataTableArticles.Addtbl_ArticlesRow(v_mod_DbVelox.Garticle)
+            v_mod_DbVelox.TableAdapterArticles.Update(v_mod_DbVelox.Garticle)
             RemplirListArticle()
         Else
             Try
                 'Le 22/02/2006'
-                With v_mod_DbVelox
-                    .TableAdapterArticles.Update(.Garticle)
-                End With
+                v_mod_DbVelox.TableAdapterArticles.Update(v_mod_DbVelox.Garticle)
             Catch Erreur As OleDb.OleDbException
                 If GbVisualBasic Then
                     MessageBox.Show(Erreur.Message)

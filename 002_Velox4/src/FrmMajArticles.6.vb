@@ -148,7 +148,7 @@ Partial Public Class FrmMajArticles
         Dim Art As Velox300.tbl_ArticlesRow
 
         ' MbSaisirValeur lets the user type a reference that is not in the list yet.
-        FrmListe.MoTypeListe = FrmListe.evralixTypeListe.evralixTypeListe_Articles
+        FrmListe.MoTypeListe = FrmListe.dsiTypeListe.dsiTypeListe_Articles
         FrmListe.FgListe.DataSource = DataTableArticles
         FrmListe.FgListe.Sort(C1.Win.C1FlexGrid.SortFlags.Ascending, 0)
         FrmListe.MbSaisirValeur = True
@@ -161,7 +161,7 @@ Partial Public Class FrmMajArticles
             Description = FrmListe.MtKey.Trim
             Art = DataTableArticles.FindBytReference(Description)
             bAjout = False
-            If evralixDATA.RecordExist(Art) Then
+            If dsiDATA.RecordExist(Art) Then
                 If d_Message(d_TraduitTexte("EnregistrementExisteDeja!Ecraser"), "", Msg_Icons.Question, Msg_Buttons.YesNo, Msg_DefaultButtons.Default_Button2, Msg_Style.Application) = MsgBoxResult.Yes Then
                     SauverArticle(Art, Description)
                     TableAdapterArticles.Update(Art)
@@ -398,7 +398,7 @@ Partial Public Class FrmMajArticles
                 ' is then removed from the in-memory table by hand, and the list is rebuilt from
                 ' it.
                 DataTableSupp = DataTableArticles.GetChanges(DataRowState.Deleted)
-                If evralixDATA.DataTableExists(DataTableSupp) Then
+                If dsiDATA.DataTableExists(DataTableSupp) Then
                     TableAdapterArticles.Update(CType(DataTableSupp, Velox300.tbl_ArticlesDataTable))
                     If DataTableArticles.Contains(Garticle) Then
                         DataTableArticles.Removetbl_ArticlesRow(Garticle)

@@ -190,7 +190,7 @@ Partial Public Class FrmMajArticlesUtilisation3
         ' Excludes the header and the last row. MListMatieres must already be filled by
         ' FillFgMatieres.
         If FgMatieres.Row > 0 And FgMatieres.Row < FgMatieres.Rows.Count - 1 Then
-            MListGammes = v_mod_DbVelox.DataTableGammes.AsEnumerable.Where(Function(Gamme) Gamme.iMatiere = MListMatieres(FgMatieres.Row - 1).iMatiere).OrderBy(Function(Gamme) Gamme.tGamme).ToList
+            MListGammes = v_mod_DbVelox.DataTableGammes.AsEnumerable.Where(Function(Gamme) Gamme.iMatiereValeur = MListMatieres(FgMatieres.Row - 1).iMatiere).OrderBy(Function(Gamme) Gamme.tGamme).ToList
             ' Rows are listed only while MiMatiere is also above -1.
             If dsiDATA.RecordExist(MListGammes) And MiMatiere > -1 Then
                 Dim Row As Row
@@ -223,7 +223,7 @@ Partial Public Class FrmMajArticlesUtilisation3
         If FgGammes.Row > 0 And FgGammes.Row < FgGammes.Rows.Count - 1 Then
 
             ' Filtered on both the selected matière and the selected gamme.
-            MListFamilles = v_mod_DbVelox.DataTableFamilles.AsEnumerable.Where(Function(Famille) Famille.iMatiere = MListMatieres(FgMatieres.Row - 1).iMatiere And Famille.iGamme = MListGammes(FgGammes.Row - 1).iGamme).OrderBy(Function(Famille) Famille.tFamille).ToList
+            MListFamilles = v_mod_DbVelox.DataTableFamilles.AsEnumerable.Where(Function(Famille) Famille.iMatiereValeur = MListMatieres(FgMatieres.Row - 1).iMatiere And Famille.iGammeValeur = MListGammes(FgGammes.Row - 1).iGamme).OrderBy(Function(Famille) Famille.tFamille).ToList
             ' Needs both MiMatiere and MiGamme above -1.
             If dsiDATA.RecordExist(MListFamilles) And MiMatiere > -1 And MiGamme > -1 Then
                 Dim Row As Row
@@ -248,7 +248,7 @@ Partial Public Class FrmMajArticlesUtilisation3
 
         If FgGammes.Row > 0 And FgGammes.Row < FgGammes.Rows.Count - 1 Then
             ' Same filter and row mapping as the familles.
-            MListDecors = v_mod_DbVelox.DataTableCouleurs.AsEnumerable.Where(Function(Decor) Decor.iMatiere = MListMatieres(FgMatieres.Row - 1).iMatiere And Decor.iGamme = MListGammes(FgGammes.Row - 1).iGamme).OrderBy(Function(Decor) Decor.tCouleur).ToList
+            MListDecors = v_mod_DbVelox.DataTableCouleurs.AsEnumerable.Where(Function(Decor) Decor.iMatiereValeur = MListMatieres(FgMatieres.Row - 1).iMatiere And Decor.iGammeValeur = MListGammes(FgGammes.Row - 1).iGamme).OrderBy(Function(Decor) Decor.tCouleur).ToList
             If dsiDATA.RecordExist(MListDecors) And MiMatiere > -1 And MiGamme > -1 Then
                 Dim Row As Row
                 Dim Decor As Velox300.tbl_CouleursRow

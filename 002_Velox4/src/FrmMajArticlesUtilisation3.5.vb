@@ -3,7 +3,7 @@
 Imports Microsoft.VisualBasic.Strings
 Imports System.Math
 Imports C1.Win.C1FlexGrid
-Imports evralixDATA
+Imports dsiDATA
 Imports System.Data
 Imports evralixSTRING.Strings
 Imports Velox300

@@ -115,7 +115,7 @@ Public Class FrmMajAssociations
         Dim listArticlesAssociations = (From ArtAssoc In DataTableArticlesAssociations
                                         Where ArtAssoc.lAssociation = AssOrigine
                                         Select ArtAssoc).ToList
-        If evralixDATA.RecordExist(listArticlesAssociations) Then
+        If dsiDATA.RecordExist(listArticlesAssociations) Then
 
             ' Filled only when the origin group has rows. The set of ranges is kept in the public
             ' field after the call.
@@ -131,12 +131,12 @@ Public Class FrmMajAssociations
         Dim listOfGammes = (From ArtAssoc In DataTableArticlesAssociations
                             Where ArtAssoc.lAssociation = AssDestination
                             Select ArtAssoc.iGamme).ToList
-        If evralixDATA.RecordExist(listOfGammes) Then
+        If dsiDATA.RecordExist(listOfGammes) Then
             Dim List = (From Gamme In listOfGammes
                         From Item In bPresentDansGamme
                        Where (Gamme = Item.Key) And (Item.Value = True)
                        Select ValIGamme = Item.Key, ValBooleen = Item.Value).ToList
-            If evralixDATA.RecordExist(List) Then
+            If dsiDATA.RecordExist(List) Then
                 If List.Count > 0 Then
                     bAssociationPossible = False
                 End If
@@ -237,7 +237,7 @@ Public Class FrmMajAssociations
             ' are deleted.
             If (LstDestination.Items(I).Tag + 1) <> Liens(1, I) And Liens(1, I) > 0 Then
                 listArticlesAssociations = (From Art In DataTableArticlesAssociations Where Art.iGamme = Destination And Art.lAssociation = NumerosAssociations(1, I) Select Art).ToList
-                If evralixDATA.RecordExist(listArticlesAssociations) Then
+                If dsiDATA.RecordExist(listArticlesAssociations) Then
                     For J As Integer = 0 To listArticlesAssociations.Count - 1
                         listArticlesAssociations(J).Delete()
                         TableAdapterArticleAssociations.Update(listArticlesAssociations(J))
@@ -277,7 +277,7 @@ Public Class FrmMajAssociations
                         ' Every row of the destination's group, in every range, takes the origin's
                         ' number, so the two groups become one.
                         listArticlesAssociations = (From Art In DataTableArticlesAssociations Where Art.lAssociation = NumDest Select Art).ToList
-                        If evralixDATA.RecordExist(listArticlesAssociations) Then
+                        If dsiDATA.RecordExist(listArticlesAssociations) Then
                             For J As Integer = 0 To listArticlesAssociations.Count - 1
                                 listArticlesAssociations(J).lAssociation = NumAssociation
                             Next J
@@ -341,7 +341,7 @@ Public Class FrmMajAssociations
         Dim ListeGamme As New List(Of Short)
 
         Dim Associations = (From Art In DataTableArticlesAssociations Order By Art.tReference Ascending Select Art).ToList
-        If evralixDATA.RecordExist(Associations) Then
+        If dsiDATA.RecordExist(Associations) Then
             For I = 0 To Associations.Count - 1
                 ActRef = Associations(I).tReference
                 If ActRef <> AncienRef Then
@@ -350,7 +350,7 @@ Public Class FrmMajAssociations
 
                     ListeGamme = (From UneGamme In DataTableArticles Where UneGamme.tReference.Equals(ActRef) Select UneGamme.iGamme).ToList
 
-                    If evralixDATA.RecordExist(ListeGamme) Then
+                    If dsiDATA.RecordExist(ListeGamme) Then
                         LargerValue = ListeGamme(0)
                     Else
                         Supression = True
@@ -369,7 +369,7 @@ Public Class FrmMajAssociations
             Next I
 
             Dim DataTableChanges As DataTable = DataTableArticlesAssociations.GetChanges
-            If evralixDATA.DataTableExists(DataTableChanges) Then
+            If dsiDATA.DataTableExists(DataTableChanges) Then
                 TableAdapterArticleAssociations.Update(DataTableChanges)
                 DataTableArticlesAssociations = TableAdapterArticleAssociations.GetData
             End If
@@ -439,7 +439,7 @@ Public Class FrmMajAssociations
                                 Where ArtAssoc.iGamme = Origine
                                 Select ArtAssoc.tReference, ArtAssoc.lAssociation).ToList
 
-        If evralixDATA.RecordExist(listAssociations) Then
+        If dsiDATA.RecordExist(listAssociations) Then
             For I As Integer = 0 To Cpt1
                 For J As Integer = 0 To listAssociations.Count - 1
                     If LstOrigine.Items(I).Value = listAssociations(J).tReference Then NumerosAssociations(0, I) = listAssociations(J).lAssociation
@@ -451,7 +451,7 @@ Public Class FrmMajAssociations
                             Where ArtAssoc.iGamme = Destination
                             Select ArtAssoc.tReference, ArtAssoc.lAssociation).ToList
 
-        If evralixDATA.RecordExist(listAssociations) Then
+        If dsiDATA.RecordExist(listAssociations) Then
             For I As Integer = 0 To Cpt2
                 For J As Integer = 0 To listAssociations.Count - 1
                     If LstDestination.Items(I).Value = listAssociations(J).tReference Then NumerosAssociations(1, I) = listAssociations(J).lAssociation
@@ -545,7 +545,7 @@ Public Class FrmMajAssociations
             ListeGamme = (From Gamme In DataTableGammes _
                            Order By Gamme.iGamme Ascending _
                            Select Gamme).ToList
-            If evralixDATA.RecordExist(ListeGamme) Then
+            If dsiDATA.RecordExist(ListeGamme) Then
                 For I As Integer = 0 To ListeGamme.Count - 1
                     If ListeGamme.Item(I).iGamme > 0 Then
                         GammesCSV.Add(ListeGamme.Item(I).iGamme)
@@ -561,7 +561,7 @@ Public Class FrmMajAssociations
             Associations = (From Art In DataTableArticlesAssociations _
                             Order By Art.lAssociation Ascending, Art.iGamme Ascending _
                             Select Art).ToList
-            If evralixDATA.RecordExist(Associations) Then
+            If dsiDATA.RecordExist(Associations) Then
                 For I As Integer = 0 To Associations.Count - 1
                     ' A new line starts at each new association number, and the column counter is
                     ' reset so ranges are matched from the first column again.

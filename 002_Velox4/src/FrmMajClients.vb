@@ -265,7 +265,7 @@ Public Class FrmMajClients
 
         If AnnulerDeplacement() = False Then
             With FrmListe
-                .MoTypeListe = FrmListe.evralixTypeListe.evralixTypeListe_Clients
+                .MoTypeListe = FrmListe.dsiTypeListe.dsiTypeListe_Clients
                 .MbSaisirValeur = False
                 .Utb.Visible = False
                 .ShowDialog(Me)

@@ -212,7 +212,7 @@ Partial Public Class FrmMajDessin
 
                     ' The image and the VLX file are written to disk first, because the row's
                     ' binary fields are read back from those files.
-                    PicSauveDessin.Image.Save(GtFichierBMP)
+                    EnregistreImage(PicSauveDessin.Image, GtFichierBMP)
                     EcritFichierDessin(GtFichierVLX)
 
                     NouveauEnCours = False
@@ -243,7 +243,7 @@ Partial Public Class FrmMajDessin
                         ' it was.
                         If d_Message(d_TraduitTexte("DesEcrase"), "", Msg_Icons.Question, Msg_Buttons.OkCancel, Msg_DefaultButtons.Default_Button2, Msg_Style.Application) <> MsgBoxResult.Ok Then
                         Else
-                            PicSauveDessin.Image.Save(GtFichierBMP)
+                            EnregistreImage(PicSauveDessin.Image, GtFichierBMP)
                             EcritFichierDessin(GtFichierVLX)
 
                             ldbrow = DataTableDessins.FindByIdDessin(DessinNumeroEnregistrement)
@@ -266,7 +266,7 @@ Partial Public Class FrmMajDessin
                     Else
                         lpos = ChercheNouveauDessin(NTot)
 
-                        PicSauveDessin.Image.Save(GtFichierBMP)
+                        EnregistreImage(PicSauveDessin.Image, GtFichierBMP)
                         EcritFichierDessin(GtFichierVLX)
 
                         ldbrow = DataTableDessins.Newtbl_DessinsRow

@@ -167,7 +167,7 @@ Partial Public Class FrmMajDocument
         MtPoliceDefault = d_TraduitTexte("Defaut")
         MtTxtEchelleDefaut = d_TraduitTexte("Echelle")
 
-        UpropDoc.prop_Init(d_ctrl_Properties.dsiProp_TypeAffichage.Autre, False, False, True, d_ctrl_Properties.dsiProp_ViewMode.OneCol)
+        UpropDoc.prop_Init(d_ctrl_Properties.evralixProp_TypeAffichage.Autre, False, False, True, d_ctrl_Properties.evralixProp_ViewMode.OneCol)
 
 #Region "Les proprietes principales"
         UpropDoc.prop_AddTitle("Propriete du document", Mt_Grid_TitrePropDoc, Nothing)

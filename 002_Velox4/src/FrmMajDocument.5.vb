@@ -198,7 +198,7 @@ Partial Public Class FrmMajDocument
 
         ' Only the data reports folder is searched, so a name already used in the system reports
         ' folder is not rejected here.
-        LaFilename = Directory.GetFiles(GtCheminDataReports, "*.MRT")
+        LaFilename = Directory.GetFiles(GtCheminDataReports, "*.mrt")
 
         If LaFilename IsNot Nothing Then
 

@@ -129,11 +129,11 @@ Public Class FrmMiseEnPage
         ' Count = 1 keeps only the header row, so a refill never duplicates rows.
         FgListe.Rows.Count = 1
         If Directory.Exists(GtCheminSystemReports) Then
-            TabFileMRT = Directory.GetFiles(GtCheminSystemReports, "*.MRT")
+            TabFileMRT = Directory.GetFiles(GtCheminSystemReports, "*.mrt")
             FillFgListe(TabFileMRT, Iml.Images("Lock1"), "*S")
         End If
         If Directory.Exists(GtCheminDataReports) Then
-            TabFileMRT = Directory.GetFiles(GtCheminDataReports, "*.MRT")
+            TabFileMRT = Directory.GetFiles(GtCheminDataReports, "*.mrt")
             FillFgListe(TabFileMRT, Nothing, "*D")
         End If
         ' Sorts ascending on the name column across both folders, so the per-folder Array.Sort
@@ -423,7 +423,7 @@ Public Class FrmMiseEnPage
         ' existing.
         If Not Rowx.Item(MoColShortName).Equals(tNewFileName) And Not String.IsNullOrEmpty(tNewFileName) Then
             '--- LECTURE DE TOUS LES FICHIERS MRT DANS LE DOSSIER tDirectory POUR COMPARER LES NOMS
-            TabFiles = Directory.GetFiles(tDirectory, "*.MRT")
+            TabFiles = Directory.GetFiles(tDirectory, "*.mrt")
             If Not TabFiles Is Nothing Then
                 '--- NETTOIE LES NOMS
                 For iCounter As Int16 = 0 To TabFiles.Length - 1
@@ -466,7 +466,7 @@ Public Class FrmMiseEnPage
         Rowx = FgListe.Rows(FgListe.Row)
         If Not Rowx Is Nothing Then
             '--- LECTURE DE TOUS LES FICHIERS MRT PRESENTS DANS LE REPERTOIRE GtCheminDataReports
-            TabNomFileMRT = Directory.GetFiles(GtCheminDataReports, "*.MRT")
+            TabNomFileMRT = Directory.GetFiles(GtCheminDataReports, "*.mrt")
             If Not TabNomFileMRT Is Nothing Then
                 '--- EPURE ET COMPARE LES NOMS DE TabNomFileMRT AVEC LE NOUVEAU tShortName
                 For iCounter As Int16 = 0 To TabNomFileMRT.Length - 1

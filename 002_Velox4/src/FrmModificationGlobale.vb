@@ -35,12 +35,12 @@ Public Class FrmModificationGlobale
         Next
 
         'Test de l'existence de la DataTbale WorkLignes
-        If evralixDATA.DataTableExists(v_mod_DbWork.DataTableWorkLignes) Then
+        If dsiDATA.DataTableExists(v_mod_DbWork.DataTableWorkLignes) Then
             'Recherche des lignes a traiter
             Dim qry As List(Of DF_Travail.tbl_WorkLignesRow) = (From Wl In v_mod_DbWork.DataTableWorkLignes
                                                         Order By Wl.lOrdreSaisie Descending
                                                         Select Wl).ToList()
-            If evralixDATA.RecordExist(qry) Then
+            If dsiDATA.RecordExist(qry) Then
                 For iLigne As Integer = 0 To qry.Count - 1
                     For Idx As Integer = 0 To DecorLoop.Count - 1
                         If qry(iLigne).iCouleur = DecorLoop(Idx) Then
@@ -127,24 +127,24 @@ Public Class FrmModificationGlobale
 
             'Fiche article
             Dim Article As Velox300.tbl_ArticlesRow = v_mod_DbVelox.DataTableArticles.FindBytReference(Reference)
-            If evralixDATA.RecordExist(Article) Then
+            If dsiDATA.RecordExist(Article) Then
                 'Récupération de la famille
                 iFamille = Article.iFamille
 
                 'Plus value de la couleur
                 Dim Couleur As Velox300.tbl_CouleursRow = v_mod_DbVelox.DataTableCouleurs.FindByiCouleur(Wl.iCouleur)
-                If evralixDATA.RecordExist(Couleur) Then
+                If dsiDATA.RecordExist(Couleur) Then
                     sSupplement = Couleur.sPlusValue
                 End If
                 'Plus value de la gamme
                 Dim rGamme As Velox300.tbl_GammesRow = v_mod_DbVelox.DataTableGammes.FindByiGamme(Wl.iGamme)
-                If evralixDATA.RecordExist(rGamme) Then ' si enr de Gamme trouvé
+                If dsiDATA.RecordExist(rGamme) Then ' si enr de Gamme trouvé
                     sPrix = rGamme.sPlusValue 'Récup de la plus value de la gamme
                     sCoursDeviseFournisseur = rGamme.sCoursDevise 'Récup cours devise de la gamme
                     sTarif = rGamme.sRemiseFournisseur          'Récup taux remise 1 de la gamme (Dans cette version c'un % de taux, mais avant pouvait etre un prix)
                     'Remise sur le poste "Fournisseur"
                     Dim Famille As Velox300.tbl_FamillesRow = v_mod_DbVelox.DataTableFamilles.FindByiFamille(iFamille)
-                    If evralixDATA.RecordExist(Famille) Then
+                    If dsiDATA.RecordExist(Famille) Then
                         sRemiseFournisseurDef = Famille.sRemiseFournisseur
                     End If
                 End If
@@ -191,7 +191,7 @@ Public Class FrmModificationGlobale
             QueryGamme = "(iGammeValeur=0 OR iGammeValeur=" & CStr(ValeurGamme) & ")"
 
             Dim Gamme As Velox300.tbl_GammesRow = v_mod_DbVelox.DataTableGammes.FindByiGamme(ValeurGamme)
-            If evralixDATA.RecordExist(Gamme) Then
+            If dsiDATA.RecordExist(Gamme) Then
                 ' Material comes from the range row; if the range is not found the material
                 ' condition is left out.
                 MatiereValeur = Gamme.iMatiereValeur
@@ -213,13 +213,13 @@ Public Class FrmModificationGlobale
 
         'Sélection de la couleurs
         'Note: p/r aux ver précédentes, l'ajout des cond sur le num de la gamme et la matière est pr tester le Datatable des couleurs (lesquels sont filtrés par L'én client associé à la commande en cours)
-        If evralixDATA.DataTableExists(v_mod_DbVelox.DataTableCouleurs) Then
+        If dsiDATA.DataTableExists(v_mod_DbVelox.DataTableCouleurs) Then
             Dim rowsCouleurs As List(Of System.Data.DataRow) = v_mod_DbVelox.DataTableCouleurs.Select(Query, "iCouleur ASC").ToList()
-            If evralixDATA.RecordExist(rowsCouleurs) Then
+            If dsiDATA.RecordExist(rowsCouleurs) Then
                 Dim rows As System.Data.DataRow = (From UneCouleur As DataRow In rowsCouleurs
                                                    Where UneCouleur.Item("iCouleur") = Couleur
                                                    Select UneCouleur).FirstOrDefault
-                CouleurTrouve = evralixDATA.RecordExist(rows)
+                CouleurTrouve = dsiDATA.RecordExist(rows)
             End If
         End If
         ' False when the colours table is missing, the filter returns no rows, or the colour is

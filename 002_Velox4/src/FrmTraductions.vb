@@ -221,7 +221,7 @@ Public Class FrmTraductions
         Dim MiCpt As Integer
 
         MiCpt = DataTableArticles.Rows.Count - 1
-        Dim ListArt = (From Art In DataTableArticles Select Art.tReference, Art.mDescription).ToList
+        Dim ListArt = (From Art In DataTableArticles Select Art).ToList
         For i As Integer = 0 To MiCpt
             Pc = Int(i / MiCpt * 100)
             Usb.Panels("Pourcent").ProgressBarInfo.Value = Pc

@@ -6,4 +6,7 @@ Public Enum Msg_Icons As Integer
     Exclamation = 48
     Information = 64
     Question = 32
+    Error_Icon = Critical
+    Warning = Exclamation
+    Message = Information
 End Enum

@@ -10,9 +10,6 @@ Imports System.Windows.Forms
 ''' every level of the tree.
 ''' </summary>
 Module tvw_Subs
-    <DllImport("uxtheme.dll", EntryPoint:="SetWindowTheme", ExactSpelling:=True, CharSet:=CharSet.Unicode)> _
-    Private Function SetWindowTheme(ByVal hWnd As System.IntPtr, ByVal appName As String, ByVal partList As String) As Integer
-    End Function
     Public Sub lvw_SetWindowTheme(ByVal lvwHandle As System.IntPtr)
         ' Applies the Explorer visual style to the control. Passing Nothing as the part list
         ' leaves every part on that style.
@@ -403,7 +400,7 @@ Module tvw_Subs
     Public Sub Grp_Grp_ResetToGlobal(ByVal IdGrp As Integer, Optional ByVal IdGrpGlobal As Integer = 0)
         Dim oRowG As Velox300.tbl_GrpRow
         oRowG = GDataTableGrp.FindByIdGrp(IdGrp)
-        If evralixDATA.RecordExist(oRowG) Then
+        If dsiDATA.RecordExist(oRowG) Then
             oRowG.oOrdre = 0
             oRowG.IdGrpParent = IdGrpGlobal
             GTableAdapterGrp.Update(oRowG)

@@ -612,18 +612,6 @@ Partial Public Class VeloxTrfData
             End Get
         End Property
 
-        <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Public Event tbl_ArticlesRowChanging As tbl_ArticlesRowChangeEventHandler
-
-        <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Public Event tbl_ArticlesRowChanged As tbl_ArticlesRowChangeEventHandler
-
-        <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Public Event tbl_ArticlesRowDeleting As tbl_ArticlesRowChangeEventHandler
-
-        <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-        Public Event tbl_ArticlesRowDeleted As tbl_ArticlesRowChangeEventHandler
-
     End Class
 
 End Class

@@ -6,25 +6,8 @@ Public Class d_cls_IniFiles
 
 #Region " Provide windows API functions "
 
-    ' Declare IniFile functions in the Windows API 32 bit
-    Private Declare Auto Function WritePrivateProfileString Lib "kernel32" ( _
-                ByVal lpAppName As String, _
-                ByVal lpKeyName As String, _
-                ByVal lpString As String, _
-                ByVal lpFileName As String _
-                ) As Boolean
-
-    ''' <summary>
-    ''' Returns the number of characters copied, not counting the terminating null.
-    ''' </summary>
-    Private Declare Auto Function GetPrivateProfileString Lib "kernel32" ( _
-                ByVal lpAppName As String, _
-                ByVal lpKeyName As String, _
-                ByVal lpDefault As String, _
-                ByVal lpReturnedString As String, _
-                ByVal nSize As Int32, _
-                ByVal lpFileName As String _
-                ) As Int32
+    ' GetPrivateProfileString and WritePrivateProfileString are the managed ones of stubs/Win32
+    ' (Kernel32): the Windows DLL cannot load here.
 
 #End Region
 
@@ -110,7 +93,6 @@ Public Class d_cls_IniFiles
 
         ' api
         RetourFonction = WritePrivateProfileString(SectionName, KeyName, MyValue, FileName)
-        ' LastDllError holds the Win32 code because Declare functions record the last error.
         If RetourFonction = False Then MsgBox("Edit ini file failed" & vbNewLine & vbNewLine _
                                           & "File : " & FileName & vbNewLine _
                                           & "SectionName : " & SectionName & vbNewLine _
@@ -151,12 +133,12 @@ Public Class d_cls_IniFiles
 
     '++
     Public Shared Sub WriteIniEVRALIX(ByVal vbVarType As Short, ByVal SectionName As String, ByVal KeyName As String, ByVal Value As String)
-        API_WriteIniFile(vbVarType, GtFichierEVRALIX, SectionName, KeyName, Value)
+        API_WriteIniFile(vbVarType, GtFichierDSI, SectionName, KeyName, Value)
     End Sub
 
     '++
     Public Shared Function ReadIniEVRALIX(ByVal vbVarType As Short, ByVal SectionName As String, ByVal KeyName As String, ByVal wDefault As String) As Object
-        Return API_ReadIniFile(vbVarType, GtFichierEVRALIX, SectionName, KeyName, wDefault)
+        Return API_ReadIniFile(vbVarType, GtFichierDSI, SectionName, KeyName, wDefault)
     End Function
 
 End Class

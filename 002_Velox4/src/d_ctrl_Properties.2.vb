@@ -29,7 +29,7 @@ Partial Public Class d_ctrl_Properties
     Public Function prop_RowExists(ByVal Key As String) As Boolean
         Return m_VEC_KeyExists(Key)
     End Function
-    Public Sub prop_Init(ByVal ViewType As dsiProp_TypeAffichage, ByVal ShowButton_ViewAll As Boolean, ByVal ShowButton_Define As Boolean, Optional ByVal ShowButton_ViewMode As Boolean = True, Optional ByVal ForceToViewMode As dsiProp_ViewMode = dsiProp_ViewMode.Automatic)
+    Public Sub prop_Init(ByVal ViewType As evralixProp_TypeAffichage, ByVal ShowButton_ViewAll As Boolean, ByVal ShowButton_Define As Boolean, Optional ByVal ShowButton_ViewMode As Boolean = True, Optional ByVal ForceToViewMode As evralixProp_ViewMode = evralixProp_ViewMode.Automatic)
         MtDefineView_ControlName = prop_ControlName(ViewType)
         MtDefineView_DataUserFileName = GtCheminDataUser & dsiProp_NomFichier
         MtDefineView_DataConfigFileName = GtCheminDataConfig & dsiProp_NomFichier
@@ -98,8 +98,8 @@ Partial Public Class d_ctrl_Properties
 
         ' Automatic is replaced by the stored S_Log_TypePropertyGrid setting. CByte throws if that
         ' flag is outside 0 to 255.
-        If ForceToViewMode = dsiProp_ViewMode.Automatic Then
-            ForceToViewMode = CType(CByte(ReadFlag("S_Log_TypePropertyGrid")), dsiProp_ViewMode)
+        If ForceToViewMode = evralixProp_ViewMode.Automatic Then
+            ForceToViewMode = CType(CByte(ReadFlag("S_Log_TypePropertyGrid")), evralixProp_ViewMode)
         End If
         m_ViewMode_Set(ForceToViewMode, False)
     End Sub
@@ -110,7 +110,7 @@ Partial Public Class d_ctrl_Properties
         MbUpdatingIsFalse = True
         m_Show_Grid(255)
     End Sub
-    Public Function prop_AddAlphanumeric(ByVal Caption As String, ByVal Key As String, ByVal ima As Image, ByVal Value As String, ByVal Taille As Byte) As Integer
+    Public Function prop_AddAlphanumeric(ByVal Caption As String, ByVal Key As String, Optional ByVal ima As Image = Nothing, Optional ByVal Value As String = "", Optional ByVal Taille As Byte = 0) As Integer
         If GbVisualBasic Then
             ' A duplicate key stops in the debugger only when GbVisualBasic is set. Otherwise the
             ' row is still added.
@@ -130,7 +130,7 @@ Partial Public Class d_ctrl_Properties
         ' The returned index is MiVec_NB as it stands after m_VEC_AddRow.
         Return MiVec_NB
     End Function
-    Public Function prop_AddBoolean(ByVal Caption As String, ByVal Key As String, ByVal ima As Image, ByVal Value As Boolean) As Integer
+    Public Function prop_AddBoolean(ByVal Caption As String, ByVal Key As String, Optional ByVal ima As Image = Nothing, Optional ByVal Value As Boolean = False) As Integer
         If GbVisualBasic Then
             If m_VEC_KeyExists(Key) Then Stop
         End If

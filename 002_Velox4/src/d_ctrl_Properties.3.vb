@@ -17,7 +17,7 @@ Partial Public Class d_ctrl_Properties
 #Region "Code d'accès aux propriétés"
 
 
-    Public Function prop_AddCombo(ByVal Caption As String, ByVal Key As String, ByVal ima As Image, ByVal Text As String, ByVal Id As Integer, ByVal ComboList As String) As Integer
+    Public Function prop_AddCombo(ByVal Caption As String, ByVal Key As String, Optional ByVal ima As Image = Nothing, Optional ByVal Text As String = "", Optional ByVal Id As Integer = 0, Optional ByVal ComboList As String = "") As Integer
 
         ' When GbVisualBasic is set, a duplicate key halts here. Otherwise the duplicate is added,
         ' and prop_FindRow only ever reaches the first one.
@@ -39,7 +39,7 @@ Partial Public Class d_ctrl_Properties
         Return MiVec_NB
     End Function
 
-    Public Function prop_AddNumeric(ByVal Caption As String, ByVal Key As String, ByVal ima As Image, ByVal Valeur As Object, ByVal NumFormat As String, ByVal Min As Object, ByVal Max As Object) As Integer
+    Public Function prop_AddNumeric(ByVal Caption As String, ByVal Key As String, Optional ByVal ima As Image = Nothing, Optional ByVal Valeur As Object = 0, Optional ByVal NumFormat As String = "", Optional ByVal Min As Object = 0, Optional ByVal Max As Object = 999999) As Integer
         If GbVisualBasic = True Then
             If m_VEC_KeyExists(Key) = True Then Stop
         End If
@@ -58,7 +58,7 @@ Partial Public Class d_ctrl_Properties
         Return MiVec_NB
     End Function
 
-    Public Function prop_AddTitle(ByVal Caption As String, ByVal Key As String, ByVal ima As Image) As Integer
+    Public Function prop_AddTitle(ByVal Caption As String, ByVal Key As String, Optional ByVal ima As Image = Nothing) As Integer
         If GbVisualBasic = True Then
             If m_VEC_KeyExists(Key) = True Then Stop
         End If
@@ -710,10 +710,10 @@ Partial Public Class d_ctrl_Properties
                 ' current mode.
                 If utb_State_ReadChecked(e.Tool) Then
                     Select Case e.Tool.Key
-                        Case "ID_View1" : m_ViewMode_Set(dsiProp_ViewMode.OneCol, True)
-                        Case "ID_View1T" : m_ViewMode_Set(dsiProp_ViewMode.OneColTitle, True)
-                        Case "ID_View2" : m_ViewMode_Set(dsiProp_ViewMode.TwoCols, True)
-                        Case "ID_ViewAuto" : m_ViewMode_Set(dsiProp_ViewMode.Automatic, True)
+                        Case "ID_View1" : m_ViewMode_Set(evralixProp_ViewMode.OneCol, True)
+                        Case "ID_View1T" : m_ViewMode_Set(evralixProp_ViewMode.OneColTitle, True)
+                        Case "ID_View2" : m_ViewMode_Set(evralixProp_ViewMode.TwoCols, True)
+                        Case "ID_ViewAuto" : m_ViewMode_Set(evralixProp_ViewMode.Automatic, True)
                     End Select
                 End If
 
@@ -738,7 +738,7 @@ Partial Public Class d_ctrl_Properties
     End Sub
 
 
-    Public Shared Function prop_ReadTitle(ByVal View As dsiProp_TypeAffichage, ByVal Idx As Byte, ByVal Defaut As String) As String
+    Public Shared Function prop_ReadTitle(ByVal View As evralixProp_TypeAffichage, ByVal Idx As Byte, ByVal Defaut As String) As String
         Dim TitleViewFile As String
         Dim ControlName As String
         Dim w, iw As String
@@ -754,24 +754,24 @@ Partial Public Class d_ctrl_Properties
         Return w
     End Function
 
-    Public Shared Function prop_ControlName(ByVal wValeur As dsiProp_TypeAffichage) As String
+    Public Shared Function prop_ControlName(ByVal wValeur As evralixProp_TypeAffichage) As String
 
         ' An unlisted value returns "", so reads then use an empty section name.
         Dim wControlName As String = ""
         Select Case wValeur
-            Case dsiProp_TypeAffichage.Client
+            Case evralixProp_TypeAffichage.Client
                 wControlName = "frmClient"
 
-            Case dsiProp_TypeAffichage.Dossier
+            Case evralixProp_TypeAffichage.Dossier
                 wControlName = "frmDossier"
 
-            Case dsiProp_TypeAffichage.Repere
+            Case evralixProp_TypeAffichage.Repere
                 wControlName = "frmRepere"
 
-            Case dsiProp_TypeAffichage.ClientAdresses
+            Case evralixProp_TypeAffichage.ClientAdresses
                 wControlName = "frmClientAdresses"
 
-            Case dsiProp_TypeAffichage.Autre
+            Case evralixProp_TypeAffichage.Autre
                 wControlName = "frmAutres"
 
         End Select

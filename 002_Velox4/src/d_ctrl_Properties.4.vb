@@ -144,7 +144,7 @@ Partial Public Class d_ctrl_Properties
         'Find nb of cols for Autosize case
         If CalculateCols Or MoNbCols = -1 Then 'Autosize
             Select Case MoCurrentViewMode
-                Case dsiProp_ViewMode.Automatic
+                Case evralixProp_ViewMode.Automatic
                     'Calculate size max for the two sizes
                     'Calculer la longueur max du Label
                     For i = 1 To MiVec_NB
@@ -188,10 +188,10 @@ Partial Public Class d_ctrl_Properties
 
                     fg.Cols.MaxSize = (pnlProp.ClientSize.Width + fg.Cols(0).WidthDisplay - SystemInformation.VerticalScrollBarWidth) / (MoNbCols * 2)
 
-                Case dsiProp_ViewMode.OneColTitle, dsiProp_ViewMode.OneCol
+                Case evralixProp_ViewMode.OneColTitle, evralixProp_ViewMode.OneCol
                     MoNbCols = 1 'One col only to show
                     fg.Cols.MaxSize = (pnlProp.ClientSize.Width + fg.Cols(0).WidthDisplay - SystemInformation.VerticalScrollBarWidth) / 2
-                Case dsiProp_ViewMode.TwoCols
+                Case evralixProp_ViewMode.TwoCols
                     MoNbCols = 2
                     fg.Cols.MaxSize = (pnlProp.ClientSize.Width + fg.Cols(0).WidthDisplay - SystemInformation.VerticalScrollBarWidth) / (MoNbCols * 2)
             End Select
@@ -366,7 +366,7 @@ Partial Public Class d_ctrl_Properties
         Next iii
 
         fg = Nothing
-        If MoCurrentViewMode = dsiProp_ViewMode.OneColTitle Then
+        If MoCurrentViewMode = evralixProp_ViewMode.OneColTitle Then
             iii = -1
             With fgTitlebar
 
@@ -397,7 +397,7 @@ Partial Public Class d_ctrl_Properties
         End If
 
         With fgProp
-            If MoCurrentViewMode = dsiProp_ViewMode.OneColTitle Then
+            If MoCurrentViewMode = evralixProp_ViewMode.OneColTitle Then
 
                 ' The heading index appears only with more than one heading. It gets MaxLbl + 20
                 ' pixels, and the grid starts 4 pixels to its right.
@@ -559,7 +559,7 @@ Partial Public Class d_ctrl_Properties
                 Dim iIndexGroupe As Short
                 Dim iRowTitlebar As Short
 
-                If MoCurrentViewMode = dsiProp_ViewMode.OneColTitle Then
+                If MoCurrentViewMode = evralixProp_ViewMode.OneColTitle Then
                     i = iCurProp
                     iIndexGroupe = -1
 

@@ -192,7 +192,7 @@ Partial Public Class d_ctrl_Properties
         Next
     End Sub
 
-    Private Sub m_ViewMode_Set(ByVal ViewMode As dsiProp_ViewMode, ByVal Show As Boolean)
+    Private Sub m_ViewMode_Set(ByVal ViewMode As evralixProp_ViewMode, ByVal Show As Boolean)
 
         MoCurrentViewMode = ViewMode
         If Show Then
@@ -289,7 +289,7 @@ Partial Public Class d_ctrl_Properties
     End Sub
 
     'For parent control
-    Public Overloads Sub prop_Update_End(ByVal SelectFirtsVar As Boolean)
+    Public Overloads Sub prop_Update_End(Optional ByVal SelectFirtsVar As Boolean = False)
         MiUpdateCount -= 1
         If MiUpdateCount <= 0 Then
             MbUpdatingIsTrue = False

@@ -12,6 +12,7 @@ Partial Public Class d_ctrl_Properties
         Prop_Num = 2
         Prop_Alpha = 3
         Prop_Combo = 4
+        Prop_Void = Prop_Title
     End Enum
 
     Private Enum Enum_TypeRow As Byte

@@ -36,7 +36,7 @@ Partial Public Class d_ctrl_Properties
     '============================ Proprietes ... =========================================
     '=====================================================================================
 
-    Private MoCurrentViewMode As dsiProp_ViewMode
+    Private MoCurrentViewMode As evralixProp_ViewMode
     ''' <summary>
     ''' Int16 caps each of these heights and widths at 32767.
     ''' </summary>

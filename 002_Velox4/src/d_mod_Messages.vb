@@ -25,7 +25,7 @@ Module d_mod_Messages
         d_Message(MsgText, InsTexte, IconToShow, Msg_Buttons.OkOnly, Msg_DefaultButtons.Default_Button1, Msg_Style.Application)
     End Sub
 
-    Public Function d_Message(ByVal MsgText As String, ByVal InsText As String, ByVal IconToShow As Msg_Icons, ByVal Buttons As Msg_Buttons, ByVal DefaultButton As Msg_DefaultButtons, Optional ByVal Style As Msg_Style = Msg_Style.Application) As MsgBoxResult
+    Public Function d_Message(ByVal MsgText As String, Optional ByVal InsText As String = "", Optional ByVal IconToShow As Msg_Icons = Msg_Icons.Information, Optional ByVal Buttons As Msg_Buttons = Msg_Buttons.OkOnly, Optional ByVal DefaultButton As Msg_DefaultButtons = Msg_DefaultButtons.Default_Button1, Optional ByVal Style As Msg_Style = Msg_Style.Application) As MsgBoxResult
         Dim TmpMsg As String
         Dim TmpStyle As Integer
 

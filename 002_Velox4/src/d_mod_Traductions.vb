@@ -486,9 +486,9 @@ Module d_mod_Traductions
 		End If
 
 		If bCaptionsReadOnly = False Then
-			Mcn_Captions = EvralixDATA.OpenConnection(TCheminComplet, 3)
+			Mcn_Captions = dsiDATA.OpenConnection(TCheminComplet, 3)
 		Else
-			Mcn_Captions = EvralixDATA.OpenConnection(TCheminComplet, 1)
+			Mcn_Captions = dsiDATA.OpenConnection(TCheminComplet, 1)
 		End If
 
 		' Commande SQL à exécuter
@@ -614,7 +614,7 @@ Module d_mod_Traductions
 
 	''' <summary>
 	''' Called when the key is missing from the screen language table. In development mode or with
-	''' GbCleEVRALIX it reads the secondary table, then the base table, and records keys that are
+	''' GbCleDSI it reads the secondary table, then the base table, and records keys that are
 	''' new everywhere. Otherwise it only reads.
 	''' </summary>
 	Private Sub TradNotFound(ByVal RefTraduction As String, ByVal RefRecherche As String, ByRef TexteTraduit As String)
@@ -625,7 +625,7 @@ Module d_mod_Traductions
 
 		Dim dtr_rowTrad As DataRow
 
-		If GbVisualBasic Or GbCleEVRALIX Then
+		If GbVisualBasic Or GbCleDSI Then
 			'There is no translation defined. If a translation is not found, that means
 			'that a traduction needs to be completed in the "Captions_VLX.MDB" file.
 
@@ -781,7 +781,7 @@ Module d_mod_Traductions
 
 		StrSQL = "SELECT tRefTraduction, tFonctionLogiciel, tTraduction FROM tbl_FRA_BEL WHERE tRefTraduction=?"
 
-		Cnx_DbNewKeys = EvralixDATA.OpenConnection(TCheminComplet, 3)
+		Cnx_DbNewKeys = dsiDATA.OpenConnection(TCheminComplet, 3)
 
 		Cmd_bases = New OleDb.OleDbCommand(StrSQL, Cnx_DbNewKeys)
 		' OLE DB parameters are positional. The value binds to the ? by order, and the name is
@@ -804,7 +804,7 @@ Module d_mod_Traductions
 			Dta_bases.Update(TblBase)
 		End If
 
-		EvralixDATA.CloseConnection(Cnx_DbNewKeys)
+		dsiDATA.CloseConnection(Cnx_DbNewKeys)
 
 	End Sub
 

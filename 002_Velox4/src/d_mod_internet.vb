@@ -87,9 +87,9 @@ Module d_mod_internet
 
     Public Sub x_AProposDe()
 
-        Call Velox4.frmAProposDe.ShowDialog()
+        Call frmAProposDe.ShowDialog()
         ' ShowDialog does not dispose the form when it closes, so it is disposed here.
-        Call Velox4.frmAProposDe.Dispose()
+        Call frmAProposDe.Dispose()
 
     End Sub
 

@@ -115,7 +115,7 @@ Public Class FrmUtilisateur
                     End If
                 End If
             Else
-                If sMotDePasse = MotDePasseDuJour() Or GbVisualBasic Or GbCleEVRALIX Then
+                If sMotDePasse = MotDePasseDuJour() Or GbVisualBasic Or GbCleDSI Then
                     Initiales = "MaxiEVRALIX"
                     Nom = "EVRALIX"
                     Admin = True
@@ -180,7 +180,7 @@ Public Class FrmUtilisateur
             End If
         End If
 
-        If GbVisualBasic Or GbCleEVRALIX Then
+        If GbVisualBasic Or GbCleDSI Then
             sUserName = My.User.Name.ToLower
             If Not bUserSansMP Then
                 If sUserName = "pc-poste\utilisateur" Or sUserName = "poste2\ab" Or sUserName = "poste2\cd" Then

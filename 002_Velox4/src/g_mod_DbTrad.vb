@@ -2,6 +2,14 @@ Imports System.Data.OleDb
 
 Module g_mod_DbTrad
 
+    ''' <summary>
+    ''' Origin of a translation: D for list labels, A for articles by reference.
+    ''' </summary>
+    Public Enum eOriTraduction As Byte
+        D = 1
+        A = 2
+    End Enum
+
     Private Cnx As OleDbConnection
     Private DataReader As OleDbDataReader
     Private SqlCmd As OleDbCommand

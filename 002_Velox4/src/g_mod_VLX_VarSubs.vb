@@ -75,7 +75,7 @@ Module g_mod_VLX_VarSubs
 #End Region
 
    Sub ShowHelpFile()
-      Dim oProcess As System.Diagnostics.Process
+      Dim oProcess As Process
       Dim sFile As String
       Select Case GoLangueEcran
          Case Go_Langue.FRA_BEL, Go_Langue.FRA_FRA, Go_Langue.FRA_CAN
@@ -92,7 +92,7 @@ Module g_mod_VLX_VarSubs
       End Select
       ' If even the French file is missing, only a translated message is shown.
       If File.Exists(sFile) Then
-         oProcess = New System.Diagnostics.Process
+         oProcess = New Process
          ' Starting a .pdf path goes through its file association, since UseShellExecute defaults
          ' to True in .NET Framework.
          oProcess.StartInfo.FileName = sFile

@@ -110,7 +110,7 @@ Friend Module i_mod_Document
 
             ' A missing job stops here, before any line is formatted, and Lignes is returned
             ' unchanged.
-            If Not evralixDATA.RecordExist(MAffaires) Then
+            If Not dsiDATA.RecordExist(MAffaires) Then
                 MbErreurAffaire = True
                 MessageBox.Show("Velox 4 - Error 32000", "", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
@@ -184,18 +184,18 @@ Friend Module i_mod_Document
 
                 'V4 Dim = "Metrique" de base
                 Select Case Ge_Saisie_Imperiale
-                    Case evralixMesures.Metrique
+                    Case dsiMesures.Metrique
                         ' CInt turns a fractional dimension into a whole number, rounding
                         ' halves to even.
                         ValDim1 = CInt(V4DevisLigne.Dimension1)
                         ValDim2 = CInt(V4DevisLigne.Dimension2)
-                    Case evralixMesures.Imperiale
+                    Case dsiMesures.Imperiale
                         ValDim1 = DecimalfromImperial(V4DevisLigne.Dimension1, Gb_Saisie_UniteDeMesureAvecPied)
                         ValDim2 = DecimalfromImperial(V4DevisLigne.Dimension2, Gb_Saisie_UniteDeMesureAvecPied)
-                    Case evralixMesures.MetriqueEtCnv
+                    Case dsiMesures.MetriqueEtCnv
                         ValDim1 = CInt(V4DevisLigne.Dimension1)
                         ValDim2 = CInt(V4DevisLigne.Dimension2)
-                    Case evralixMesures.ImperialeEtCnv
+                    Case dsiMesures.ImperialeEtCnv
                         ValDim1 = CInt(V4DevisLigne.SecDimension1)
                         ValDim2 = CInt(V4DevisLigne.SecDimension2)
                 End Select
@@ -264,16 +264,16 @@ Friend Module i_mod_Document
                         End Select
                         'Aplique une nouvelle valeur par rapport aux options Metrique/imp
                         Select Case Ge_Saisie_Imperiale
-                            Case evralixMesures.Metrique
+                            Case dsiMesures.Metrique
                                 V4DevisLigne.Dimensions = FormatMetric
                                 V4DevisLigne.SecDimensions = FormatMetric
-                            Case evralixMesures.Imperiale
+                            Case dsiMesures.Imperiale
                                 V4DevisLigne.Dimensions = vFormatDimTemp
                                 V4DevisLigne.SecDimensions = vFormatDimTemp
-                            Case evralixMesures.MetriqueEtCnv
+                            Case dsiMesures.MetriqueEtCnv
                                 V4DevisLigne.Dimensions = FormatMetric
                                 V4DevisLigne.SecDimensions = vFormatDimTemp
-                            Case evralixMesures.ImperialeEtCnv
+                            Case dsiMesures.ImperialeEtCnv
                                 V4DevisLigne.Dimensions = vFormatDimTemp
                                 V4DevisLigne.SecDimensions = FormatMetric
                         End Select
@@ -424,7 +424,7 @@ Friend Module i_mod_Document
         ' so net 1000 and VAT 200 at TauxEuro 1 give 1200, and a deposit of 300 leaves 900 in
         ' slot 30. The deposit uses Math.Round, which rounds midpoints to even, so 2.125 gives
         ' 2.12.
-        If evralixDATA.RecordExist(MAffaires) Then
+        If dsiDATA.RecordExist(MAffaires) Then
             'Vérifie si l'affaire est definie avec une remise
             MbTests(1) = Int(d_txtNumVal(CStr(MAffaires.curMontantRemise) & [String].Empty) + 0.99) <> 0
             'Date d'impression
@@ -459,7 +459,7 @@ Friend Module i_mod_Document
 
     Public Sub DiversLignes()
         Dim I As Short
-        If evralixDATA.RecordExist(MLignes) Then
+        If dsiDATA.RecordExist(MLignes) Then
             'Extrait les dessins des lignes dans le dossier temporaire
             For Each uneMLigne In MLignes
                 If v_mod_DbVelox.DSIRTrim(uneMLigne.tDessin & "") <> "" Then

@@ -58,9 +58,9 @@ Module v_mod_DbVelox
 
     Public Sub OuvreDBVelox()
         If Veloxdongle.GbOptReseau Or GbVisualBasic Then
-            GcnVelox = evralixDATA.OpenConnection(GtFichierData, 3)
+            GcnVelox = dsiDATA.OpenConnection(GtFichierData, 3)
         Else
-            GcnVelox = evralixDATA.OpenConnection(GtFichierData, 12)
+            GcnVelox = dsiDATA.OpenConnection(GtFichierData, 12)
         End If
         Try
             v_InitTableAdapter()
@@ -72,7 +72,7 @@ Module v_mod_DbVelox
     End Sub
 
     Public Sub FermeDbVelox()
-        evralixDATA.CloseConnection(GcnVelox)
+        dsiDATA.CloseConnection(GcnVelox)
     End Sub
 
 
@@ -205,16 +205,16 @@ Module v_mod_DbVelox
         Dim rsGammes As Velox300.tbl_GammesRow
         If iGamme > 0 Then
             rsGammes = DataTableGammes.FindByiGamme(CShort(iGamme))
-            If evralixDATA.RecordExist(rsGammes) Then iMatiere = rsGammes.iMatiereValeur
+            If dsiDATA.RecordExist(rsGammes) Then iMatiere = rsGammes.iMatiereValeur
 
             sCondition = "(iGammeValeur=0 OR iGammeValeur=" & iGamme & ")"
             If iMatiere Then
                 sCondition &= " AND (iMatiereValeur=0 OR iMatiereValeur=" & iMatiere & ")"
             End If
         End If
-        If evralixDATA.DataTableExists(DataTableCouleurs) Then
+        If dsiDATA.DataTableExists(DataTableCouleurs) Then
             Dim lstRowsCouleurs As List(Of DataRow) = DataTableCouleurs.Select(sCondition, "tCouleur ASC").ToList
-            If evralixDATA.RecordExist(lstRowsCouleurs) Then
+            If dsiDATA.RecordExist(lstRowsCouleurs) Then
                 For Each rowCouleurs As DataRow In lstRowsCouleurs
                     tListeCouleurs += ("#" & rowCouleurs("iCouleur") & ";" & rowCouleurs("tCouleur") & "|")
                 Next
@@ -227,9 +227,9 @@ Module v_mod_DbVelox
     'Cbo: combo à remplir
     Public Sub v_ListeCouleurs(ByRef Cbo As Infragistics.Win.UltraWinEditors.UltraComboEditor, ByVal Condition As String)
         Cbo.ValueList.ValueListItems.Clear()
-        If evralixDATA.DataTableExists(DataTableCouleurs) Then
+        If dsiDATA.DataTableExists(DataTableCouleurs) Then
             Dim lstRowsCouleurs As List(Of DataRow) = DataTableCouleurs.Select(Condition, "tCouleur ASC").ToList
-            If evralixDATA.RecordExist(lstRowsCouleurs) Then
+            If dsiDATA.RecordExist(lstRowsCouleurs) Then
                 For Each rowCouleurs As DataRow In lstRowsCouleurs
                     Cbo.ValueList.ValueListItems.Add(rowCouleurs("iCouleur"), rowCouleurs("tCouleur"))
                 Next
@@ -253,7 +253,7 @@ Module v_mod_DbVelox
     Public Function v_ListeGammes_Combolist() As String
         Dim sGammes As String = String.Empty
         Dim Lstval = (From Gamme As Velox300.tbl_GammesRow In DataTableGammes Order By Gamme.tGamme Select Gamme.iGamme, Gamme.tGamme).ToList
-        If evralixDATA.RecordExist(Lstval) Then
+        If dsiDATA.RecordExist(Lstval) Then
             For iPos As Integer = 0 To Lstval.Count - 1
                 sGammes &= "#" & CStr(Lstval.Item(iPos).iGamme) & ";" & Lstval.Item(iPos).tGamme & "|"
             Next
@@ -266,7 +266,7 @@ Module v_mod_DbVelox
         Dim LstGammes As New List(Of Velox300.tbl_GammesRow)
 
         LstGammes = (From Gamme As Velox300.tbl_GammesRow In DataTableGammes Where Gamme.iGamme > 0 Order By Gamme.tGamme Select Gamme).ToList
-        If evralixDATA.RecordExist(LstGammes) Then
+        If dsiDATA.RecordExist(LstGammes) Then
             For iPos As Integer = 0 To LstGammes.Count - 1
                 Cbo.ValueList.ValueListItems.Add(LstGammes.Item(iPos).iGamme, LstGammes.Item(iPos).tGamme)
             Next
@@ -413,7 +413,7 @@ Module v_mod_DbVelox
         If Not String.IsNullOrEmpty(Reference) Then
             Dim LinqArticles = From RowLinq As Velox300.tbl_ArticlesRow In DataTableArticles Where RowLinq.tReference.Trim.ToUpper.Equals(Reference)
             Dim rsArticles As Velox300.tbl_ArticlesRow = LinqArticles.Select(Function(RowLinq) RowLinq).FirstOrDefault
-            If evralixDATA.RecordExist(rsArticles) Then
+            If dsiDATA.RecordExist(rsArticles) Then
                 Return rsArticles.mDescription
             Else
                 Return "?" & Reference & "?"
@@ -509,7 +509,7 @@ Module v_mod_DbVelox
             Next
 
             Dim DtTp As DataTable = DataTableLignes.GetChanges(DataRowState.Deleted)
-            If evralixDATA.DataTableExists(DtTp) Then
+            If dsiDATA.DataTableExists(DtTp) Then
                 TableAdapterLignes.Update(CType(DtTp, Velox300.tbl_LignesDataTable))
                 For Nb As Integer = 0 To LstLignes.Count - 1
                     If DataTableLignes.Contains(LstLignes.Item(Nb)) Then
@@ -520,7 +520,7 @@ Module v_mod_DbVelox
 
 
             Dim rows As Velox300.tbl_AffairesRow = DataTableAffaires.FindBylNumero(Numero)
-            If evralixDATA.RecordExist(rows) Then
+            If dsiDATA.RecordExist(rows) Then
                 rows.Delete()
                 TableAdapterAffaires.Update(CType(rows, DataRow))
                 If (DataTableAffaires.Contains(rows)) Then

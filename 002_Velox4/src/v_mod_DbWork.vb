@@ -34,7 +34,7 @@ Module v_mod_DbWork
 			End If
 		End Try
 		
-		GcnWork = evralixDATA.OpenConnection(GtFichierWork, 3)
+		GcnWork = dsiDATA.OpenConnection(GtFichierWork, 3)
 		
 	End Sub
 	
@@ -85,7 +85,7 @@ Module v_mod_DbWork
 			If TableAdapterWorkLignes IsNot Nothing Then TableAdapterWorkLignes.Dispose()
 		End If
 		
-		evralixDATA.CloseConnection(GcnWork)
+		dsiDATA.CloseConnection(GcnWork)
 		
 	End Sub
 	

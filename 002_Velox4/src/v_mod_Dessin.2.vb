@@ -71,38 +71,39 @@ Partial Module v_mod_Dessin
     ' cette variable contient toutes les mesures CORRIGEES
 
     ' cette variable contient toutes les mesures en Primworks
-    Public MesurePri(,) As Short
+    Public MesurePri(1, NhMax) As Short
 
     ' --- Positionnement des menuiseries  --------------------------
     ' Mémorisation des hauteurs
-    Public Hauteur() As Short
+    Public Hauteur(NTotMax) As Short
 
     ' Mémorisation de la position gauche
-    Public Gauche() As Short
+    Public Gauche(NTotMax) As Short
 
     ' Mémorisation de la largeur
-    Public Largeur() As Short
+    Public Largeur(NTotMax) As Short
 
     ' Mémorisation de la position haute
-    Public Haut() As Short
+    Public Haut(NTotMax) As Short
 
     ' Mémorisation des conntours
-    Public Contour() As Short
+    Public Contour(NTotMax) As Short
+    ' Utilisé pour définir les ouvrants.
 
     ' Mémorisation de la position horizontale (droite, gauche, centre)
-    Public PositionHor() As Short
+    Public PositionHor(NTotMax) As Short
 
     ' Largeur d'une forme
-    Public LargeurForme() As Short
+    Public LargeurForme(NTotMax) As Short
 
     ' Hauteur d'une forme
-    Public HauteurForme() As Short
+    Public HauteurForme(NTotMax) As Short
 
     ' forme d'une menuiserie
-    Public GenreOuvrant() As Short
+    Public GenreOuvrant(NTotMax) As Short
 
     ' Cas Spéciaux
-    Public CasSpeciaux() As Short
+    Public CasSpeciaux(NTotMax) As Short
 
 #End Region
 
@@ -113,16 +114,16 @@ Partial Module v_mod_Dessin
     ' Position des croisillons horizontaux
     ' Position des croisillons verticaux 
     ' Indicateur d'autorisation des croisillons
-    Public CroisAutorises() As Boolean
+    Public CroisAutorises(NTotMax) As Boolean
 
     ' --- Positionnement des planches laine ----------------------------------------
     ' Angle de rotation
-    Public PlanchAngle() As Short
+    Public PlanchAngle(NTotMax) As Short
     ' Taux de bombé
-    Public PlanchTaux() As Short
+    Public PlanchTaux(NTotMax) As Short
 
     ' --- Positionnement des vitrages -----------------------------------------------
-    <VBFixedString(8)> Public Vitrage() As String
+    <VBFixedString(8)> Public Vitrage(NTotMax) As String
 
 
 #End Region
@@ -131,19 +132,19 @@ Partial Module v_mod_Dessin
 #Region "Variables administratives"
 
     ' --------Variables de type colonne ou ligne -------------
-    Public NBorne() As Short        ' Nombre de bornes par cotes
+    Public NBorne(1) As Short        ' Nombre de bornes par cotes
 
     ' --- Mémorisation des bornes ----------------------------
-    Public Present(,) As Short
+    Public Present(NlMax, NhMax) As Short
 
-    <VBFixedString(12)> Public DessinPerso() As String
+    <VBFixedString(12)> Public DessinPerso(NTotMax) As String
 
     ''' <summary>
     ''' Reused as the buffer for every row record on both read and write. Fields keep their last
     ''' values between records and between calls.
     ''' </summary>
-    Public DessinEnreg As TDessin
-    Public DessinEnreg1 As DessinBase
+    Public DessinEnreg As TDessin = New TDessin
+    Public DessinEnreg1 As DessinBase = New DessinBase
 
 #End Region
 

@@ -25,6 +25,7 @@ Partial Module v_mod_Dessin
     Public TailleSigleVitragemm As Short
 
     Public NCroisVer As Short
+    ' valeurs utilisées pour creer les croisillons
     Public NCroisHor As Short
 
     Public Sub RepartirHorsTout(ByVal NouvelleLargeur As Short, ByVal NouvelleHauteur As Short)
@@ -166,7 +167,7 @@ Partial Module v_mod_Dessin
         Next
     End Sub
 
-    Public Sub Retrace(ByVal Saisie As Boolean, ByVal Imprime As Boolean, ByRef Ou As PictureBox, ByVal Dessiner As Boolean, ByVal Index As Short, Optional ByVal bDessinAffaire As Boolean = False, Optional ByRef TxtLargeur As TextBox = Nothing, Optional ByRef TxtHauteur As TextBox = Nothing, Optional bCanDrawFauxCintre As Boolean = True, Optional ByVal bCoteForDoc As Boolean = False)
+    Public Sub Retrace(ByVal Saisie As Boolean, ByVal Imprime As Boolean, ByRef Ou As PictureBox, ByVal Dessiner As Boolean, Optional ByVal Index As Short = -1, Optional ByVal bDessinAffaire As Boolean = False, Optional ByRef TxtLargeur As TextBox = Nothing, Optional ByRef TxtHauteur As TextBox = Nothing, Optional bCanDrawFauxCintre As Boolean = True, Optional ByVal bCoteForDoc As Boolean = False)
 
         Dim Stylo As Pen
         Dim Pinceau As SolidBrush

@@ -4,7 +4,7 @@ Partial Module v_mod_Dessin
     Public GbGuillotineH As Boolean
     Public GbGuillotineB As Boolean
 
-    Public HPoignee() As Short
+    Public HPoignee(8) As Short
 
     Public HauteurPorteFenetre, LargeurVoletmm As Short
     '____________________________________________________________________________________________________
@@ -15,9 +15,9 @@ Partial Module v_mod_Dessin
 
     '____________________________________________________________________________________________________
 
-    Private Couleurchassis As Color
+    Private Couleurchassis As Color = SystemColors.WindowText
 
-    Public Minimum() As Short
+    Public Minimum(1) As Short
 
     Private Sub RetraceVolet(ByRef Stylo As Pen, ByVal EpDo As Short)
         If Volet = 0 Then Exit Sub

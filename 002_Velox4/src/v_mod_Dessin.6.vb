@@ -4,7 +4,6 @@ Partial Module v_mod_Dessin
    Public EncadrerCotes As Short
    Public ImprimerSol As Short
    Public GererAxe As Short
-   Public PointsParMM As Single
 
    ''' <summary>
    ''' Draws every dimension label first and then every line, so the lines can leave gaps around

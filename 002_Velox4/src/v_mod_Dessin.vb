@@ -486,27 +486,27 @@ Partial Module v_mod_Dessin
     End Sub
 
     '---------------------------------------------------------------------------
-    Public PosiCotesHor() As Short
-    Public PosiCotesVer() As Short
+    Public PosiCotesHor(1) As Short
+    Public PosiCotesVer(1) As Short
     ''' <summary>
     ''' Maps a box number to its row in Borne.
     ''' </summary>
-    Public QuelleBorne(,) As Short 'Interface avec le monde en VB6, indexe sur Les Cotes
+    Public QuelleBorne(1, NTotMax1) As Short 'Interface avec le monde en VB6, indexe sur Les Cotes
     ''' <summary>
     ''' Holds the bound index of the frame's far edge on each axis.
     ''' </summary>
-    Public Maximum() As Short
-    Public NombreCotes() As Short
+    Public Maximum(1) As Short
+    Public NombreCotes(1) As Short
     ''' <summary>
     ''' The last index is 0 for a span's start bound and 1 for its end bound; both values index
     ''' Mesure.
     ''' </summary>
-    Public Borne(,,) As Short
-    Public Mesure(,) As Short
-    Public CroisNombreH() As Short
-    Public CroisNombreV() As Short
-    Public CroisFilH() As Short
-    Public CroisFilV() As Short
-    Private CouleurCotes As System.Drawing.Color
+    Public Borne(1, 99, 4) As Short
+    Public Mesure(1, NhMax) As Short
+    Public CroisNombreH(NTotMax) As Short
+    Public CroisNombreV(NTotMax) As Short
+    Public CroisFilH(NTotMax) As Short
+    Public CroisFilV(NTotMax) As Short
+    Private CouleurCotes As System.Drawing.Color = SystemColors.ButtonShadow
     '---------------------------------------------------------------------------
 End Module

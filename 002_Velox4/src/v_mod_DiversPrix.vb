@@ -38,7 +38,7 @@ Module v_mod_DiversPrix
     Public groupeLIBELLE(MiTailleGrp) As String
 
     '''''' POUR CORRIGER LES PRIX
-    Public Sub CalculerPrixLignes(ByVal Numero1 As Short, ByVal NumeroVar As Short, ByVal RemiseModifiee As Boolean)
+    Public Sub CalculerPrixLignes(ByVal Numero1 As Short, ByVal NumeroVar As Short, Optional ByVal RemiseModifiee As Boolean = False)
 
         Dim ListLignes As List(Of DF_Travail.tbl_WorkLignesRow)
         Dim [Rem] As Single

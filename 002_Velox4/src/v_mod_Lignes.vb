@@ -45,7 +45,7 @@ Module v_mod_Lignes
     ''' A negative Numero1 takes the order of the first counted row in table order. FirstOrDefault
     ''' gives 0 when nothing matches.
     ''' </summary>
-    Public Function lig_TrouverOrdreSaisie(ByVal Numero1 As Integer, ByVal NumeroVar As Integer) As Integer
+    Public Function lig_TrouverOrdreSaisie(ByVal Numero1 As Integer, Optional ByVal NumeroVar As Integer = 0) As Integer
         If Numero1 < 0 Then
             lig_TrouverOrdreSaisie = (From OrdSaisie As DF_Travail.tbl_WorkLignesRow In DataTableWorkLignes _
                                   Where OrdSaisie.lCompteur <> 0 _
@@ -58,7 +58,7 @@ Module v_mod_Lignes
         End If
     End Function
 
-    Public Function lig_TrouverOrdreSaisieLePlusGrand(ByVal Numero1 As Integer, ByVal NumeroVar As Integer) As Integer
+    Public Function lig_TrouverOrdreSaisieLePlusGrand(Optional ByVal Numero1 As Integer = -1, Optional ByVal NumeroVar As Integer = -1) As Integer
         If DataTableWorkLignes.Rows.Count > 0 Then
             lig_TrouverOrdreSaisieLePlusGrand = (From OrdSaisie As DF_Travail.tbl_WorkLignesRow In DataTableWorkLignes _
                                                      Select OrdSaisie.lOrdreSaisie).Max

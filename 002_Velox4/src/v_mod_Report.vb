@@ -13,7 +13,7 @@ Imports System.Drawing.Printing
 Imports System.Text.RegularExpressions
 Imports TextFunctions
 Imports Velox4.DF_Travail
-Imports Velox4.evralixDATA
+Imports Velox4.dsiDATA
 Imports Velox4.d_mod_Traductions
 Imports Velox4.g_mod_VLX_VarSubs
 Imports Velox4.d_mod_ListControl
@@ -272,7 +272,7 @@ Module v_mod_Report
     Public Function UnDessin(Ligne As DF_Travail.tbl_WorkLignesRow, bCoteDessin As Boolean, sLargeurMax As Single, sHauteurMax As Single, iEchelleDessin As Short) As Bitmap
 
         ' If File exist: decrypt in binVLXtemp
-        If evralixDATA.RecordExist(Ligne) Then
+        If dsiDATA.RecordExist(Ligne) Then
             If Not Ligne.IsbinVLXNull Then
                 ' The blob is written to the one shared file GtFichierVLX, and the module-level
                 ' drawing settings below are global, so drawings must be produced one at a time.
@@ -1016,7 +1016,7 @@ Module v_mod_Report
                         ' With the file's responsible option, the current affaire's responsible is
                         ' used, or nothing when no affaire record exists. Otherwise the title and
                         ' name are joined with a space.
-                        Dim tResponsable As Boolean = evralixDATA.RecordExist(v_mod_DbVelox.Gaffaire)
+                        Dim tResponsable As Boolean = dsiDATA.RecordExist(v_mod_DbVelox.Gaffaire)
                         If tResponsable Then
                             ' Appending String.Empty turns a Nothing value into an empty string.
                             stiTxtRespo.Text = v_mod_DbVelox.Gaffaire.tResponsable & String.Empty
@@ -1208,12 +1208,12 @@ Module v_mod_Report
         Try
             ' System reports are listed first and clear the combo. Personal reports are appended
             ' after them.
-            Td = Directory.GetFiles(GtCheminSystemReports, "*.MRT")
+            Td = Directory.GetFiles(GtCheminSystemReports, "*.mrt")
 
             If Td IsNot Nothing Then
                 tStr = GetReportsFiles(Td, Cbo)
             End If
-            Td = Directory.GetFiles(GtCheminDataReports, "*.MRT")
+            Td = Directory.GetFiles(GtCheminDataReports, "*.mrt")
 
         Catch ex As Exception
             ' Any folder error skips the personal list, while entries already added from the

@@ -1,93 +1,11 @@
 Option Strict Off
 Option Explicit On
 
-Imports Velox4
-Namespace Global.Sellanix
-Partial Public Class Zalvovel300
+Partial Public Class Velox300
     Inherits Global.System.Data.DataSet
     
     Partial Public Class tbl_AffairesDataTable
         Inherits Global.System.Data.TypedTableBase(Of tbl_AffairesRow)
-        
-        Private columnlNumero As Global.System.Data.DataColumn
-        
-        Private columnoEtat As Global.System.Data.DataColumn
-        
-        Private columntResponsable As Global.System.Data.DataColumn
-        
-        Private columndCreation As Global.System.Data.DataColumn
-        
-        Private columndModification As Global.System.Data.DataColumn
-        
-        Private columndDevis As Global.System.Data.DataColumn
-        
-        Private columnmDescription As Global.System.Data.DataColumn
-        
-        Private columntClient As Global.System.Data.DataColumn
-        
-        Private columntContact_Chantier As Global.System.Data.DataColumn
-        
-        Private columntAdresse1_Chantier As Global.System.Data.DataColumn
-        
-        Private columntAdresse2_Chantier As Global.System.Data.DataColumn
-        
-        Private columntCodePostal_Chantier As Global.System.Data.DataColumn
-        
-        Private columntLocalite_Chantier As Global.System.Data.DataColumn
-        
-        Private columntTel_Chantier As Global.System.Data.DataColumn
-        
-        Private columntFax_Chantier As Global.System.Data.DataColumn
-        
-        Private columntMobile_Chantier As Global.System.Data.DataColumn
-        
-        Private columntEmail_Chantier As Global.System.Data.DataColumn
-        
-        Private columntReference As Global.System.Data.DataColumn
-        
-        Private columntReference2 As Global.System.Data.DataColumn
-        
-        Private columnbATransferer As Global.System.Data.DataColumn
-        
-        Private columncurPrixBrut As Global.System.Data.DataColumn
-        
-        Private columncurPrixBrutRemisable As Global.System.Data.DataColumn
-        
-        Private columnsTauxRemise As Global.System.Data.DataColumn
-        
-        Private columncurMontantRemise As Global.System.Data.DataColumn
-        
-        Private columncurPrixNet As Global.System.Data.DataColumn
-        
-        Private columncurMontantTVA As Global.System.Data.DataColumn
-        
-        Private columnsTauxTVA As Global.System.Data.DataColumn
-        
-        Private columncurPrixTTC As Global.System.Data.DataColumn
-        
-        Private columnsTauxTPS As Global.System.Data.DataColumn
-        
-        Private columncurMontantTPS As Global.System.Data.DataColumn
-        
-        Private columnsTauxTVQ As Global.System.Data.DataColumn
-        
-        Private columncurMontantTVQ As Global.System.Data.DataColumn
-        
-        Private columncurAcompte As Global.System.Data.DataColumn
-        
-        Private columncurPrixAPayer As Global.System.Data.DataColumn
-        
-        Private columnoTypePrix As Global.System.Data.DataColumn
-        
-        Private columntDocument As Global.System.Data.DataColumn
-        
-        Private columnsCoefficientVente As Global.System.Data.DataColumn
-        
-        Private columniGammePreferee As Global.System.Data.DataColumn
-        
-        Private columniDecorPrefereLP As Global.System.Data.DataColumn
-        
-        Private columniDecorPrefereOPT As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -96,18 +14,6 @@ Partial Public Class Zalvovel300
                 Return CType(Me.Rows(index),tbl_AffairesRow)
             End Get
         End Property
-        
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event tbl_AffairesRowChanging As tbl_AffairesRowChangeEventHandler
-        
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event tbl_AffairesRowChanged As tbl_AffairesRowChangeEventHandler
-        
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event tbl_AffairesRowDeleting As tbl_AffairesRowChangeEventHandler
-        
-        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Event tbl_AffairesRowDeleted As tbl_AffairesRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -432,4 +338,3 @@ Partial Public Class Zalvovel300
     End Class
     
 End Class
-End Namespace

@@ -5,24 +5,18 @@ Imports System.Drawing
 Imports System.Drawing.Bitmap
 Imports System.Drawing.Point
 Imports VB = Microsoft.VisualBasic
-Imports Sellanix.d_mod_Messages
-Imports Sellanix.v_mod_Types
+Imports Velox4.d_mod_Messages
+Imports Velox4.v_mod_Types
 Imports System.Linq
 Imports Sellanix.v_frm_PopupX
 Imports Sellanix.v_frm_PopupXTextes
 Imports Sellanix.v_frm_PopupXVoletsThermiques
-Namespace Global.Sellanix
 ''' <summary>
 ''' Module de gestion des dessins
 ''' </summary>
 Partial Module v_mod_Dessin
-    Public G As System.Drawing.Graphics
-    Public Img As System.Drawing.Bitmap
     Public ImgSave As System.Drawing.Bitmap
-    Public GTxtCoteX() As TextBox
-    Public GTxtCoteY() As TextBox
     Public HLimOuvrantPoignee(8) As Short
-    Public HPoignee(8) As Short
     Public HLimOuvrantPaumelles(4) As Short
     Public Const Gx As Short = 0
     Public Const Gy As Short = 1
@@ -40,53 +34,20 @@ Partial Module v_mod_Dessin
     Private Const EchelleMaxi As Double = 3
     Private Const EchelleMaxiSauve As Double = 1
     ' en mm.
-    Public GbGuillotineH As Boolean
-    Public GbGuillotineB As Boolean
-    Public Const GMinCote As Integer = 100
     Public Const GMaxCote As Integer = 32000
-    Public ChassisZALVOVELVisible As Boolean
-    Public BattementLarge As Byte
-    Public HauteurSol As Short
     Public HauteurStandardBase As Short
     Public LargeurStandardBase As Short
-    Public HauteurPorteFenetre As Short
     Public LargeurStandardElement As Short
     Public HauteurStandardElement As Short
-    Public LargeurVoletmm As Short
-    Public CroisementCotes As Short
-    Public BaseFlecheCotes As Short
-    Public GsTexteCote As Single
-    Public LongFlecheCotes As Short
-    Public EpaisseurDormantmm As Short
-    Public EpaisseurOuvrantmm As Short
-    Public EpaisseurParclosesmm As Short
     Public RapportMaxCroisillons As Short
-    Public EpaisseurOuvrantBatmm As Short
-    Public DistEntreCoteEtChassis As Short
     Public LargeurMaxDefautCroisillons As Short
-    Public EpaisseurTraversesOuvrantmm As Short
-    Public EpaisseurTrait As Short
     Public LargeurPlanchettesmm As Short
     Public EpaisseurTraitCrois As Short
     Public PositionPremPaumelle As Short
-    Public LargeurPaumellemm As Short
-    Public HauteurPaumellemm As Short
-    Public LargeurPoigneemm As Short
-    Public HauteurPoigneemm As Short
-    Public LCachePoigneemm As Short
-    Public HCachePoigneemm As Short
-    Public EncadrerCotes As Short
     Public SigleVitrage As Short
-    Public TailleSigleVitragemm As Short
-    Public GererSol As Short
-    Public ImprimerSol As Short
-    Public GererBattement As Short
     Public GererParcloses As Short
-    Public GererAxe As Short
     Public DessinSelectionne As Boolean
     Public DessinNumeroEnregistrement As Integer
-    Private Couleurchassis As Color = SystemColors.WindowText
-    Private CouleurCotes As Color = SystemColors.ButtonShadow
     Private CouleurFond As Color = SystemColors.Window
     Private CouleurActif As Color = SystemColors.GrayText
     Private CouleurInactif As Color = SystemColors.Window
@@ -109,7 +70,6 @@ Partial Module v_mod_Dessin
     ' binaire 1 0 0 0
     Public Const GResolution As Short = 360
     Public CroisDefaut As Boolean
-    Public GtRepertoire As String
     Public FormeActive As Short
     Public XActif As Short
     Public Yactif As Short
@@ -120,50 +80,22 @@ Partial Module v_mod_Dessin
     Public DActif As Short
     Public BActif As Short
     Public NombreElementsActifs As Short
-    Public PremierActif As Short
-    Public DernierActif As Short
     Public NHCrois As Short
     ' pour valeurs du choix utilisateurs
     Public NlCrois As Short
-    Public NCroisVer As Short
-    ' valeurs utilisées pour creer les croisillons
-    Public NCroisHor As Short
     Public ModifLHAutorisee As Boolean
-    Public Maximum(1) As Short
-    Public Minimum(1) As Short
-    Public XCourant As Short
-    Public YCourant As Short
     Public PositionSourisX As Short
     Public PositionSourisY As Short
     Public LargHautModifie As Boolean
     Public MesureLModifiee As Boolean
     Public MesureHModifiee As Boolean
     Public TraitementEnCours As Short
-    Public DessinAvecCotes As Boolean
     Public GeometrieModifiable As Boolean
     Public TraitementPlanchettesEnCours As Short
     Public NouveauEnCours As Boolean
-    Public VueExterieure As Short
-    Public Echelle As Single
-    Public X0 As Short
-    Public Y0 As Short
     Public LargeurMaxCotes As Short
     Public HauteurMaxCotes As Short
-    Public Nh As Short
-    Public Nl As Short
-    Public NTot As Short
-    Public NombreCotes(1) As Short
-    Public Borne(1, 99, 4) As Short
-    Public NBorne(1) As Short
     Public MesureOK(1, NhMax) As Short
-    Public Mesure(1, NhMax) As Short
-    Public MesurePri(1, NhMax) As Short
-    Public CroisTravHorFil As Short
-    Public CroisTravVerFil As Short
-    Public FauxCintre As Boolean
-    Public Volet As Byte
-    Public Priorite As Short
-    Public Present(NlMax, NhMax) As Short
     Public XUtil(NhCroisMax, NlCroisMax) As Short
     Public YUtil(NlCroisMax, NhCroisMax) As Short
     Public XCroisVer(CroisMax) As Short
@@ -172,18 +104,6 @@ Partial Module v_mod_Dessin
     Public CroisElementV(CroisMax) As Short
     Public PlacePourCotesVerticales As Short
     Public PlacePourCotesHorizontales As Short
-    Public XLigne1 As Short
-    Public XLigne2 As Short
-    Public XLigne3 As Short
-    Public XLigne4 As Short
-    Public YLigne1 As Short
-    Public YLigne2 As Short
-    Public YLigne3 As Short
-    Public YLigne4 As Short
-    Public PosiCotesVer(1) As Short
-    Public PosiCotesHor(1) As Short
-    Public PosiCourHor As Short
-    Public PosiCourVer As Short
     Public NbCasesTot As Short
     Public NbCasesLarg As Short
     Public NbCasesHaut As Short
@@ -196,7 +116,6 @@ Partial Module v_mod_Dessin
     Public ImprHPos As Single
     Public ImprLMaxEffectif As Single
     Public ImprHMaxEffectif As Single
-    Public LargeurCroisillons As Short
     Public GtEcranDOrigine As String
     Dim GD As Boolean
     Dim Dd As Boolean
@@ -232,28 +151,7 @@ Partial Module v_mod_Dessin
     Dim YHF As Integer
     Dim YIF As Integer
     Dim YJF As Integer
-    Public Hauteur(NTotMax) As Short
-    Public Gauche(NTotMax) As Short
-    Public Largeur(NTotMax) As Short
-    Public Haut(NTotMax) As Short
     Public Actif(NTotMax) As Boolean
-    Public Contour(NTotMax) As Short
-    ' Utilisé pour définir les ouvrants.
-    Public PositionHor(NTotMax) As Short
-    Public LargeurForme(NTotMax) As Short
-    Public QuelleBorne(1, NTotMax1) As Short
-    Public HauteurForme(NTotMax) As Short
-    Public GenreOuvrant(NTotMax) As Short
-    Public CasSpeciaux(NTotMax) As Short
-    Public CroisNombreH(NTotMax) As Short
-    Public CroisNombreV(NTotMax) As Short
-    Public CroisFilH(NTotMax) As Short
-    Public CroisFilV(NTotMax) As Short
-    Public CroisAutorises(NTotMax) As Boolean
-    Public PlanchAngle(NTotMax) As Short
-    Public PlanchTaux(NTotMax) As Short
-    <VBFixedString(8)> Public Vitrage(NTotMax) As String
-    <VBFixedString(12)> Public DessinPerso(NTotMax) As String
     Public PixelsParCM As Short = 142 'Constante selon machine
     ''' <summary>
     ''' 142 / 10 = 14.2, which CShort stores as 14.
@@ -264,8 +162,6 @@ Partial Module v_mod_Dessin
     ''' </summary>
     Public PointsParCM As Single = 28.35 'Constante selon machine
     Public PointsParMM As Single = PointsParCM / 10 'Constante selon machine
-    Public DessinEnreg As TDessin = New TDessin
-    Public DessinEnreg1 As DessinBase = New DessinBase
 
     ''' <summary>
     ''' Verifier la validité du dessin en cours
@@ -603,7 +499,7 @@ Partial Module v_mod_Dessin
         'Vérifie fort du temps ou le nouveau n° de dessin existe déjà:
         'Rarissime mais sait-on jamais...
         Dim DessinExist = (From Dessin In DataTableDessins _
-                           Where Dessin.Id = IdWanted _
+                           Where Dessin.IdDessin = IdWanted _
                            Select Dessin)
         Dim total As Short = DessinExist.Count
         Do While total > 0
@@ -612,7 +508,7 @@ Partial Module v_mod_Dessin
             longueur = ((longueur + 97) Mod 99999) + 1
             IdWanted = Nombre * 100000 + longueur
             DessinExist = (From Dessin In DataTableDessins _
-                                         Where Dessin.Id = IdWanted _
+                                         Where Dessin.IdDessin = IdWanted _
                                          Select Dessin)
             total = DessinExist.Count
         Loop
@@ -666,4 +562,3 @@ Partial Module v_mod_Dessin
 
 
 End Module
-End Namespace

@@ -1,7 +1,7 @@
 Namespace Velox300TableAdapters
     
     Partial Public Class tbl_DocumentsTableAdapter
-        Inherits Global.System.ComponentModel.Component
+        Inherits Velox300TableAdapter(Of Velox300.tbl_DocumentsDataTable)
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
