@@ -3,7 +3,7 @@
 # and ends with one line "N passed, N failed".
 set -uo pipefail
 cd "$(dirname "$0")/.."
-export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+export MONO_IOMAP=all MONO_HELP_VIEWER=xdg-open DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 for p in 002_Velox4/src/Velox4.vbproj 001_Tools4/src/Tools4.vbproj tests/Velox4.Tests/Velox4.Tests.vbproj; do
   dotnet build "$p" -nologo -v q -clp:ErrorsOnly || { echo "build failed: $p"; echo "0 passed, 1 failed"; exit 1; }
 done
