@@ -11,7 +11,7 @@ bash 002_Velox4/setup/install.sh install >/dev/null 2>&1 || true
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 dll=tests/Velox4.Tests/bin/Debug/net48/Velox4.Tests.dll
 xml=$(mktemp --suffix=.xml)
-xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow -xml "$xml"
+timeout 1500 xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow -xml "$xml"
 rc=$?
 python3 - "$xml" <<'PY'
 import sys, xml.etree.ElementTree as ET

@@ -14,18 +14,23 @@ Partial Public Class FrmMajAffaires
 
 #Region "Modification de la ligne"
     ''' <summary>
-    ''' Marks the current line as changed or not and switches its save tool. A change also marks
-    ''' the job as modified, so leaving it asks to save. Calls made while AfficherLigne fills the
-    ''' grid are ignored; it sets the final state itself.
+    ''' A line is being added: the job's lines change, so leaving the job asks to save it.
     ''' </summary>
-    Private Sub zModification(Optional ByVal bValeur As Boolean = True)
+    Private Sub zModification()
+        bModificationLignes = True
+        Modification(True)
+    End Sub
+
+    ''' <summary>
+    ''' Marks the current line as changed or not and switches its save tool; a changed line also
+    ''' changes the job. Calls made while AfficherLigne fills the grid are ignored, it sets the
+    ''' final state itself.
+    ''' </summary>
+    Private Sub zModification(ByVal bValeur As Boolean)
         If AffichageEnCours Then Exit Sub
         bModificationLigne = bValeur
         zModificationTB(bValeur, Onglet.Lignes)
-        If bValeur Then
-            bModificationLignes = True
-            Modification(True)
-        End If
+        If bValeur Then zModification()
     End Sub
 
     ''' <summary>
@@ -324,13 +329,17 @@ Partial Public Class FrmMajAffaires
         MdicImgRapport = New Dictionary(Of Integer, String)
         MdicToolTip = New Dictionary(Of String, String)
         FgDessin.Rows.Count = 0
+        If MPicVLX IsNot Nothing Then MPicVLX.Visible = False
         If Not dsiDATA.DataTableExists(DataTableWorkLignes) Then Exit Sub
 
         For Each Wl As DF_Travail.tbl_WorkLignesRow In (From w In DataTableWorkLignes Where Not w.IsbinVLXNull Order By w.lOrdreSaisie).ToList
             Vignette = UnDessin(Wl, False, 3, 3, 0)
             If Vignette IsNot Nothing Then
                 tFichier = GtCheminTmp & "Vignette" & Wl.lCompteur & ".png"
-                Vignette.Save(tFichier, System.Drawing.Imaging.ImageFormat.Png)
+                ' Through a stream, so the file name goes the way of the other files (MONO_IOMAP).
+                Using Flux As New FileStream(tFichier, FileMode.Create)
+                    Vignette.Save(Flux, System.Drawing.Imaging.ImageFormat.Png)
+                End Using
                 Vignette.Dispose()
                 MdicImgRapport(Wl.lCompteur) = tFichier
                 MdicToolTip(CStr(Wl.lCompteur)) = zFormatCleLigne(Wl.iNumero1, Wl.iNumeroVar, Wl.iNumero2) & " " & EVRALIXTrimEnd(Wl.mLibelle)
@@ -366,7 +375,7 @@ Partial Public Class FrmMajAffaires
         If Not MdicImgRapport.TryGetValue(CInt(FgDessin(e.Row, e.Col)), tFichier) OrElse Not File.Exists(tFichier) Then Exit Sub
 
         e.DrawCell(C1.Win.C1FlexGrid.DrawCellFlags.Background Or C1.Win.C1FlexGrid.DrawCellFlags.Border)
-        Using Vignette As Image = Image.FromFile(tFichier)
+        Using Vignette As Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(tFichier)))
             ' The drawing keeps its proportions, centred in the cell.
             Zone = Rectangle.Inflate(e.Bounds, -2, -2)
             Echelle = Math.Min(Zone.Width / Vignette.Width, Zone.Height / Vignette.Height)
@@ -375,15 +384,40 @@ Partial Public Class FrmMajAffaires
         e.Handled = True
     End Sub
 
+    ''' <summary>
+    ''' The drawing under the mouse is shown in MPicVLX laid over its cell, with the line's number
+    ''' and label as tooltip; the PicVLX handlers highlight it and open its line.
+    ''' </summary>
     Private Sub FgDessin_MouseEnterCell(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles FgDessin.MouseEnterCell
+        Dim tFichier As String = Nothing
         Dim tTexte As String = Nothing
-        If MdicToolTip IsNot Nothing AndAlso MdicToolTip.TryGetValue(CStr(FgDessin(e.Row, e.Col)), tTexte) Then
-            ToolTip.SetToolTip(FgDessin, tTexte)
+
+        If MdicImgRapport Is Nothing OrElse Not IsNumeric(FgDessin(e.Row, e.Col)) Then Exit Sub
+        If Not MdicImgRapport.TryGetValue(CInt(FgDessin(e.Row, e.Col)), tFichier) OrElse Not File.Exists(tFichier) Then Exit Sub
+
+        If MPicVLX Is Nothing Then
+            MPicVLX = New PictureBox With {.SizeMode = PictureBoxSizeMode.Zoom, .BackColor = SystemColors.Window}
+            AddHandler MPicVLX.Click, AddressOf PicVLX_Click
+            AddHandler MPicVLX.MouseEnter, AddressOf PicVLX_MouseEnter
+            AddHandler MPicVLX.MouseLeave, AddressOf PicVLX_MouseLeave
+            FgDessin.Controls.Add(MPicVLX)
         End If
+        If MPicVLX.Image IsNot Nothing Then MPicVLX.Image.Dispose()
+        MPicVLX.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(tFichier)))
+        MPicVLX.Tag = CInt(FgDessin(e.Row, e.Col))
+        MPicVLX.Bounds = FgDessin.GetCellRect(e.Row, e.Col)
+        MdicToolTip.TryGetValue(CStr(MPicVLX.Tag), tTexte)
+        ToolTip.SetToolTip(MPicVLX, tTexte)
+        MPicVLX.Visible = True
     End Sub
 
+    ''' <summary>
+    ''' Leaving a cell for anything but its MPicVLX takes the picture away.
+    ''' </summary>
     Private Sub FgDessin_MouseLeaveCell(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles FgDessin.MouseLeaveCell
-        ToolTip.SetToolTip(FgDessin, String.Empty)
+        If MPicVLX IsNot Nothing AndAlso Not MPicVLX.ClientRectangle.Contains(MPicVLX.PointToClient(Control.MousePosition)) Then
+            MPicVLX.Visible = False
+        End If
     End Sub
 
     ''' <summary>

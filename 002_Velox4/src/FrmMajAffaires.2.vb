@@ -220,7 +220,7 @@ Partial Public Class FrmMajAffaires
 
         ' LitFichierDessin must run right after v_BinToFile and before HauteurSol is read. Every
         ' line reuses the same file name, so FloorHeight comes from the drawing last written.
-        If Wl.binVLX IsNot Nothing Then
+        If Not Wl.IsbinVLXNull Then
             v_BinToFile(Wl.binVLX, GtFichierVLX & ".VLX") : LitFichierDessin(GtFichierVLX & ".VLX")
             LigneToPrint.FloorHeight = HauteurSol
         Else

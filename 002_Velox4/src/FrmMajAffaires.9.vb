@@ -104,7 +104,7 @@ Partial Public Class FrmMajAffaires
                     ' resets its value to 0.
                     SelectionneDimensions()
 
-                    If Ligne.binVLX IsNot Nothing Then
+                    If Not Ligne.IsbinVLXNull Then
                         v_BinToFile(Ligne.binVLX, GtFichierVLX)
                     End If
 

@@ -555,11 +555,11 @@ Partial Public Class FrmMajArticles
         ModificationDonnees()
     End Sub
 
-    Private Sub txtHauteurMinimum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtHauteurMinimum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHauteurMinimum.ValueChanged
         ModificationDonnees()
     End Sub
 
-    Private Sub txtHauteurMaximum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtHauteurMaximum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHauteurMaximum.ValueChanged
         ModificationDonnees()
     End Sub
 

@@ -1,79 +1,46 @@
-' The databases: SQLite files laid out by setup/install.sh, read through the OleDb stand-in.
+Imports System.Globalization
+Imports System.Threading
+
+' The flags of System_VLX.mdb kept in the station and company settings files, and the reading
+' of typed numbers by the regional separators.
 Public Class DatabaseTests
 
-    ' A fresh install folder in a scratch directory, as the install command makes it.
-    Private Shared Function NewInstall() As String
-        Dim Dir As String = Path.Combine(Path.GetTempPath(), "vlxdb" & Guid.NewGuid().ToString("N"))
-        Dim Setup As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../002_Velox4/setup/install.sh"))
-        Using P As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", """" & Setup & """ """ & Dir & """") With {.UseShellExecute = False})
-            P.WaitForExit()
-            Assert.Equal(0, P.ExitCode)
-        End Using
-        Return Dir
-    End Function
-
     <Fact>
-    Public Sub Velox400_ClientWrittenFoundInOtherCaseAndJetDeleteRuns()
-        Dim Cnx = dsiDATA.OpenConnection(NewInstall() & "\DATA\Velox400.mdb")
-        Dim Ta As New Velox300TableAdapters.tbl_ClientsTableAdapter With {.Connection = Cnx}
-        Dim Dt As Velox300.tbl_ClientsDataTable = Ta.GetData()
-        Dim Client As Velox300.tbl_ClientsRow = Dt.Newtbl_ClientsRow()
-        Client.tAbrege = "Dupont"
-        Client.tNom = "Jean Dupont"
-        Client.sRemise = 2.5F
-        Dt.Addtbl_ClientsRow(Client)
-        Assert.Equal(1, Ta.Update(Dt))
-
-        Dt = Ta.GetDataBytAbrege("DUPONT")
-        Assert.Equal(1, Dt.Count)
-        Assert.Equal("Jean Dupont", Dt(0).tNom)
-        Assert.Equal(2.5F, Dt(0).sRemise)
-        Assert.Equal(1, dsiDATA.ExecuteScalar(Cnx, "SELECT COUNT(*) FROM tbl_Clients WHERE tAbrege='dupont'", False))
-
-        Assert.True(dsiDATA.DeleteAll(Cnx, "DELETE * FROM tbl_Clients", False))
-        Assert.Equal(0, dsiDATA.RecordCount(Cnx, "SELECT COUNT(*) FROM tbl_Clients"))
-        dsiDATA.CloseConnection(Cnx)
-    End Sub
-
-    ' The stand-in's OleDb types live in Velox4 and System.Data has its own by the same names,
-    ' so they are reached through dsiDATA rather than named here.
-    <Fact>
-    Public Sub SqlErrors_AreOleDbExceptions()
-        Dim Cnx = dsiDATA.OpenConnection(NewInstall() & "\DATA\Trad400.mdb")
-        Dim Cmd = Cnx.CreateCommand()
-        Cmd.CommandText = "SELECT nothing FROM tbl_Traductions"
-        Dim Ex As Exception = Assert.ThrowsAny(Of Exception)(Sub() Cmd.ExecuteNonQuery())
-        Assert.Equal("System.Data.OleDb.OleDbException", Ex.GetType().FullName)
-        Assert.Equal("Velox4", Ex.GetType().Assembly.GetName().Name)
-        dsiDATA.CloseConnection(Cnx)
-    End Sub
-
-    <Fact>
-    Public Sub Flags_ReadTheirDefaultsAndTheSettingsFiles()
-        Dim Dir As String = NewInstall()
-        GtCheminSystemMDB = Dir & "\System\Mdb\"
-        GtFichierStation = Dir & "/DataUser/VELOXStation.dat"
-        GtFichierSociete = Dir & "/DATA/VeloxSociete.dat"
-        sys_Init()
-        Assert.Equal(1, CInt(ReadFlag("S_Log_LangueEcran")))
-        Assert.Equal(1, CInt(ReadFlag("E_Affaires_ProchainNumero")))
+    Public Sub Flags_DefautsPuisFichiersStationEtSociete()
+        DemarreVelox()
+        ' Unwritten flags read the defaults of tbl_FlagDefinition.
+        Assert.False(CBool(ReadFlag("S_Log_ToucheTABgridCell")))
+        Assert.Equal("Devis", CStr(ReadFlag("E_Affaires_TexteEtat1")))
         Assert.Equal(3.0F, CSng(ReadFlag("E_Dessin_Cote_Texte")))
-        Assert.False(CBool(ReadFlag("E_NumLigne_Sur_Tvw")))
+        WriteFlag("S_Log_ToucheTABgridCell", "True")
+        WriteFlag("E_Affaires_TexteEtat1", "Offre")
         WriteFlag("E_Affaires_ProchainNumero", "42")
+        ' A value longer than the first 255-character read buffer comes back whole.
+        Dim Chemin As String = "/srv/" & New String("d"c, 300) & "/"
+        WriteFlag("S_Log_CheminBD", Chemin)
+        Assert.True(CBool(ReadFlag("S_Log_ToucheTABgridCell")))
+        Assert.Equal("Offre", CStr(ReadFlag("E_Affaires_TexteEtat1")))
         Assert.Equal(42, CInt(ReadFlag("E_Affaires_ProchainNumero")))
-        sys_CloseDB()
+        Assert.Equal(Chemin, CStr(ReadFlag("S_Log_CheminBD")))
+        ' A station flag goes to the station file, an enterprise flag to the company file.
+        Assert.Contains("S_Log_ToucheTABgridCell=-1", File.ReadAllText(GtFichierStation))
+        Assert.Contains("E_Affaires_TexteEtat1=Offre", File.ReadAllText(GtFichierSociete))
     End Sub
 
     <Fact>
-    Public Sub Administrator_LogsInWithItsPassword()
-        Dim Cnx = dsiDATA.OpenConnection(NewInstall() & "\DATA\Velox400.mdb")
-        TableAdapterUtilisateurs = New Velox300TableAdapters.tbl_UtilisateursTableAdapter With {.Connection = Cnx}
-        DataTableUtilisateurs = TableAdapterUtilisateurs.GetData()
-        Dim Nom As String = "", PassWord As String = "", Divers As String = "", Admin As Boolean
-        Assert.False(v_LireUtilisateur("admin", Nom, PassWord, Divers, Admin))
-        Assert.Equal("VELOX", PassWord)
-        Assert.True(Admin)
-        dsiDATA.CloseConnection(Cnx)
+    Public Sub TxtNumVal_SeparateurDeMilliers()
+        Dim Avant As CultureInfo = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        Try
+            d_ReadConfigIntl()
+            ' The thousands separator goes before the decimal one becomes a point.
+            Assert.Equal(1234.5, d_txtNumVal("1.234,5"))
+            ' Text that is no number keeps its digits and decimal separator.
+            Assert.Equal(1234.5, d_txtNumVal("1 234,5 €"))
+        Finally
+            Thread.CurrentThread.CurrentCulture = Avant
+            d_ReadConfigIntl()
+        End Try
     End Sub
 
 End Class

@@ -1,93 +1,71 @@
 ' The Velox300 typed dataset and its table adapters, used through v_mod_DbVelox as the forms use
-' them, on an SQLite Velox400.mdb made from setup/System/Mdb/Velox400.mdb.sql.
+' them, on the Velox400.mdb the started program has open.
 Public Class Velox300Tests
-
-    Private Shared Sub OpenScratchVelox400()
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(root, "002_Velox4"))
-            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "velox300-" & Guid.NewGuid.ToString("N"))
-        Directory.CreateDirectory(folder)
-        GtFichierData = Path.Combine(folder, "Velox400.mdb")
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & GtFichierData)
-            cn.Open()
-            Using cmd As Mono.Data.Sqlite.SqliteCommand = cn.CreateCommand()
-                cmd.CommandText = File.ReadAllText(Path.Combine(root, "002_Velox4", "setup", "System", "Mdb", "Velox400.mdb.sql"))
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        v_mod_DbVelox.OuvreDBVelox()
-    End Sub
 
     <Fact>
     Public Sub ClientArticleAndJob_SaveAndReadBack()
-        OpenScratchVelox400()
-        Try
-            ' A client as FrmMajClients saves it: added to DataTableClients, then Update(GetChanges()).
-            Dim client As Velox300.tbl_ClientsRow = DataTableClients.Newtbl_ClientsRow()
-            client.tAbrege = "DUPONT"
-            client.tNom = "Dupont SA"
-            client.sRemise = 5
-            DataTableClients.Addtbl_ClientsRow(client)
-            TableAdapterClients.Update(DataTableClients.GetChanges())
-            Assert.True(AbregeExist("dupont"))
-            DataTableClients = TableAdapterClients.GetDataBytAbrege("Dupont")
-            DataTableClients(0).tNom = "Dupont SARL"
-            TableAdapterClients.Update(DataTableClients.GetChanges(DataRowState.Modified))
-            Assert.Equal("Dupont SARL", TableAdapterClients.GetDataBytAbrege("DUPONT")(0).tNom)
-            Assert.Equal(5.0F, TableAdapterClients.GetDataBytAbrege("DUPONT")(0).sRemise)
+        DemarreVelox()
+        ' A client as FrmMajClients saves it: added to DataTableClients, then Update(GetChanges()).
+        Dim client As Velox300.tbl_ClientsRow = DataTableClients.Newtbl_ClientsRow()
+        client.tAbrege = "DUPONT"
+        client.tNom = "Dupont SA"
+        client.sRemise = 5
+        DataTableClients.Addtbl_ClientsRow(client)
+        TableAdapterClients.Update(DataTableClients.GetChanges())
+        Assert.True(AbregeExist("dupont"))
+        DataTableClients = TableAdapterClients.GetDataBytAbrege("Dupont")
+        DataTableClients(0).tNom = "Dupont SARL"
+        TableAdapterClients.Update(DataTableClients.GetChanges(DataRowState.Modified))
+        Assert.Equal("Dupont SARL", TableAdapterClients.GetDataBytAbrege("DUPONT")(0).tNom)
+        Assert.Equal(5.0F, TableAdapterClients.GetDataBytAbrege("DUPONT")(0).sRemise)
 
-            ' An article as FrmMajArticles saves it: Garticle added, then Update of the row.
-            Garticle = DataTableArticles.Newtbl_ArticlesRow
-            Garticle.tReference = "FEN01"
-            Garticle.mDescription = "Fenêtre 2 vantaux"
-            Garticle.sLargeur = 1.5F
-            Garticle.bNonRemise = True
-            DataTableArticles.Addtbl_ArticlesRow(Garticle)
-            TableAdapterArticles.Update(Garticle)
-            Dim article As Velox300.tbl_ArticlesRow = TableAdapterArticles.GetData().FindBytReference("fen01")
-            Assert.Equal("Fenêtre 2 vantaux", article.mDescription)
-            Assert.Equal(1.5F, article.sLargeur)
-            Assert.True(article.bNonRemise)
+        ' An article as FrmMajArticles saves it: Garticle added, then Update of the row.
+        Garticle = DataTableArticles.Newtbl_ArticlesRow
+        Garticle.tReference = "FEN01"
+        Garticle.mDescription = "Fenêtre 2 vantaux"
+        Garticle.sLargeur = 1.5F
+        Garticle.bNonRemise = True
+        DataTableArticles.Addtbl_ArticlesRow(Garticle)
+        TableAdapterArticles.Update(Garticle)
+        Dim article As Velox300.tbl_ArticlesRow = TableAdapterArticles.GetData().FindBytReference("fen01")
+        Assert.Equal("Fenêtre 2 vantaux", article.mDescription)
+        Assert.Equal(1.5F, article.sLargeur)
+        Assert.True(article.bNonRemise)
 
-            ' A job with two lines, read back with GetDataBylNumero and GetDataBylAffaire.
-            DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(0)
-            Gaffaire = DataTableAffaires.Newtbl_AffairesRow
-            Gaffaire.lNumero = 7
-            Gaffaire.tClient = "DUPONT"
-            Gaffaire.dCreation = New Date(2024, 5, 17)
-            Gaffaire.curPrixNet = 1234.5D
-            DataTableAffaires.Addtbl_AffairesRow(Gaffaire)
-            TableAdapterAffaires.Update(CType(Gaffaire, DataRow))
-            DataTableLignes = TableAdapterLignes.GetDataBylAffaire(7)
-            For i As Short = 1 To 2
-                Dim ligne As Velox300.tbl_LignesRow = DataTableLignes.Newtbl_LignesRow
-                ligne.lAffaire = 7
-                ligne.lOrdreSaisie = i
-                ligne.iNumero1 = i
-                ligne.iNumeroVar = 0
-                ligne.iNumero2 = 0
-                ligne.tReference = "FEN01"
-                ligne.sQuantite = 2 * i
-                DataTableLignes.Addtbl_LignesRow(ligne)
-            Next
-            TableAdapterLignes.Update(CType(DataTableLignes.GetChanges(DataRowState.Added), Velox300.tbl_LignesDataTable))
-            Assert.Equal("DUPONT", TableAdapterAffaires.GetDataBylNumero(7)(0).tClient)
-            Assert.Equal(1234.5D, TableAdapterAffaires.GetDataBylNumero(7)(0).curPrixNet)
-            Assert.Equal(New Date(2024, 5, 17), TableAdapterAffaires.GetDataBylNumero(7)(0).dCreation)
-            DataTableLignes = TableAdapterLignes.GetDataBylAffaire(7)
-            Assert.Equal(2, DataTableLignes.Count)
-            Assert.Equal(4.0F, DataTableLignes(1).sQuantite)
+        ' A job with two lines, read back with GetDataBylNumero and GetDataBylAffaire.
+        DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(0)
+        Gaffaire = DataTableAffaires.Newtbl_AffairesRow
+        Gaffaire.lNumero = 7
+        Gaffaire.tClient = "DUPONT"
+        Gaffaire.dCreation = New Date(2024, 5, 17)
+        Gaffaire.curPrixNet = 1234.5D
+        DataTableAffaires.Addtbl_AffairesRow(Gaffaire)
+        TableAdapterAffaires.Update(CType(Gaffaire, DataRow))
+        DataTableLignes = TableAdapterLignes.GetDataBylAffaire(7)
+        For i As Short = 1 To 2
+            Dim ligne As Velox300.tbl_LignesRow = DataTableLignes.Newtbl_LignesRow
+            ligne.lAffaire = 7
+            ligne.lOrdreSaisie = i
+            ligne.iNumero1 = i
+            ligne.iNumeroVar = 0
+            ligne.iNumero2 = 0
+            ligne.tReference = "FEN01"
+            ligne.sQuantite = 2 * i
+            DataTableLignes.Addtbl_LignesRow(ligne)
+        Next
+        TableAdapterLignes.Update(CType(DataTableLignes.GetChanges(DataRowState.Added), Velox300.tbl_LignesDataTable))
+        Assert.Equal("DUPONT", TableAdapterAffaires.GetDataBylNumero(7)(0).tClient)
+        Assert.Equal(1234.5D, TableAdapterAffaires.GetDataBylNumero(7)(0).curPrixNet)
+        Assert.Equal(New Date(2024, 5, 17), TableAdapterAffaires.GetDataBylNumero(7)(0).dCreation)
+        DataTableLignes = TableAdapterLignes.GetDataBylAffaire(7)
+        Assert.Equal(2, DataTableLignes.Count)
+        Assert.Equal(4.0F, DataTableLignes(1).sQuantite)
 
-            ' v_SupprimerAffaire deletes the lines and the job.
-            DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(7)
-            v_SupprimerAffaire(7)
-            Assert.Equal(0, TableAdapterLignes.GetDataBylAffaire(7).Count)
-            Assert.Equal(0, TableAdapterAffaires.GetDataBylNumero(7).Count)
-        Finally
-            GcnVelox.Close()
-        End Try
+        ' v_SupprimerAffaire deletes the lines and the job.
+        DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(7)
+        v_SupprimerAffaire(7)
+        Assert.Equal(0, TableAdapterLignes.GetDataBylAffaire(7).Count)
+        Assert.Equal(0, TableAdapterAffaires.GetDataBylNumero(7).Count)
     End Sub
 
 End Class

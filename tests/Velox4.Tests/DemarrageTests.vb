@@ -1,0 +1,29 @@
+' The start behind the licence check (Harness.DemarreVelox) and the login's refusal.
+Public Class DemarrageTests
+
+    <Fact>
+    Public Sub Demarrage_JusquauLoginAdministrateur()
+        Dim Dir As String = DemarreVelox()
+        Assert.Equal("ADMIN", GtInitialesUtilisateur)
+        Assert.True(GbAdministrateur)
+        Assert.Equal(Dir & "\DATA\", GtCheminData)
+        Assert.Equal(ConnectionState.Open, GcnVelox.State)
+        Assert.True(File.Exists(GtFichierWork))
+        Assert.False(GbDaldebex)
+        ' VerifierSiDejaLance marks the station as started.
+        Assert.Equal(-1, CInt(d_cls_IniFiles.ReadIniStation(255, "Divers", "DejaLance", "0")))
+    End Sub
+
+    <Fact>
+    Public Sub Login_MotDePasseStockeTelQuel_EstRefuse()
+        DemarreVelox()
+        ' The password is stored encoded: typing the stored text itself does not log in.
+        Dim U As New FrmUtilisateur
+        U.txtInitiales.Text = "admin"
+        U.txtMotDePasse.Text = "WGOS]"
+        Dim Messages As List(Of String) = Repondre(Sub() Appel(U, "cmdOK_Click", U.cmdOK, EventArgs.Empty))
+        Assert.False(U.bOK)
+        Assert.Single(Messages)
+    End Sub
+
+End Class

@@ -1,0 +1,81 @@
+' The drawing editor (FrmMajDessin) on a scratch install: a new 2-by-1 element with a sash, its
+' overall sizes typed in, saved to tbl_Dessins and read back the same.
+Public Class DessinTests
+
+    ' The editor's own steps are Private: they are run as its toolbar and text boxes run them.
+    Private Shared Sub Etape(ByVal Nom As String, ParamArray Args() As Object)
+        Appel(Global.Velox4.My.MyProject.Forms.FrmMajDessin, Nom, Args)
+    End Sub
+
+    <Fact>
+    Public Sub NouveauDessin_EnregistreEtRelu()
+        DemarreVelox()
+        Dim F As FrmMajDessin = Global.Velox4.My.MyProject.Forms.FrmMajDessin
+        ' Bibliothèque (mode 0, depuis le menu) : le chargement de la fenêtre, sans l'afficher
+        GtEcranDOrigine = "VELOX"
+        F.MiAppelDessin = 0
+        Etape("FrmMajDessin_Load", F, EventArgs.Empty)
+
+        ' Nouveau, 2 cases en largeur et 1 en hauteur, géométrie terminée
+        NbCasesTot = 2 : NbCasesLarg = 2 : NbCasesHaut = 1
+        Etape("Nouveau")
+        Etape("GeoTerminer")
+        Assert.Equal(2S, NTot)
+        ' Deux cotes de section en largeur (indices 0 et 1), aucune en hauteur
+        Assert.Equal(1S, NombreCotes(0))
+        Assert.Equal(-1S, NombreCotes(1))
+
+        ' Un ouvrant à la française sur l'élément de gauche
+        Actif(0) = True
+        AnalyseForme()
+        Etape("OuvrantsFrappe")
+        Etape("DessinOuvrants", 5S)
+        Assert.Equal(3S, GenreOuvrant(0))
+
+        ' Largeur et hauteur saisies
+        F.TxtLargeur.Text = "1500"
+        F.TxtHauteur.Text = "1200"
+        Etape("ValideLargeurHauteur")
+        Assert.Equal(1500S, Mesure(0, 2))
+        Assert.Equal(750S, Mesure(0, 1))
+        Assert.Equal(1200S, Mesure(1, 1))
+
+        Etape("SauverDessin", False)
+        Dim Id As Integer = DessinNumeroEnregistrement
+        F.Dispose()
+
+        ' Relu de la base comme la liste des dessins le fait
+        NTot = 0 : GenreOuvrant(0) = 0 : Mesure(0, 2) = 0
+        DataTableDessins = TableAdapterDessins.GetData()
+        Dim Row As Velox300.tbl_DessinsRow = DataTableDessins.FindByIdDessin(Id)
+        Assert.NotNull(Row)
+        Assert.Equal(2S, Row.iNbre_Elements)
+        evralixCompression.v_BinToFile(Row.binVLX, GtFichierVLX)
+        GtRepertoire = String.Empty
+        LitFichierDessin(GtFichierVLX)
+        Assert.Equal(2S, NTot)
+        Assert.Equal(3S, GenreOuvrant(0))
+        Assert.Equal(0S, GenreOuvrant(1))
+        Assert.Equal(1500S, Borne(0, 0, 2))
+        Assert.Equal(1200S, Borne(1, 0, 2))
+        Assert.Equal(750S, Mesure(0, 1))
+
+        ' Depuis une ligne de devis (mode 3) : le même dessin, aux cotes de la ligne
+        Dim A As FrmMajAffaires = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
+        A.AffTxtLargeur.Text = "1800"
+        A.AffTxtHauteur.Text = "1000"
+        GtEcranDOrigine = "LIGNES"
+        F = Global.Velox4.My.MyProject.Forms.FrmMajDessin
+        F.MiAppelDessin = 3
+        F.Show()
+        System.Windows.Forms.Application.DoEvents()
+        Assert.Equal(3S, GenreOuvrant(0))
+        Assert.Equal(1800S, Borne(0, 0, 2))
+        Assert.Equal(900S, Mesure(0, 1))
+        Assert.Equal(1000S, Mesure(1, 1))
+        Assert.Equal("1800", F.TxtLargeur.Text)
+        F.Close()
+        Assert.Equal("LIGNES", GtEcranDOrigine)
+    End Sub
+
+End Class
