@@ -236,7 +236,7 @@ Partial Public Class FrmMajAffaires
             CalculerPrixLignes(Numero1, NumeroVar, False)
             RenumeroterLignes(False)
             ListeDesLignes()
-            Modification(True)
+            zModification()
             CalculPrixTotalAffaire()
             CalculPrixEcranAffaire()
         Else
@@ -325,6 +325,7 @@ Partial Public Class FrmMajAffaires
         Dim iCellule As Integer
         Dim Vignette As Bitmap
         Dim tFichier As String
+        Dim binCourant() As Byte = Nothing
 
         MdicImgRapport = New Dictionary(Of Integer, String)
         MdicToolTip = New Dictionary(Of String, String)
@@ -332,6 +333,7 @@ Partial Public Class FrmMajAffaires
         If MPicVLX IsNot Nothing Then MPicVLX.Visible = False
         If Not dsiDATA.DataTableExists(DataTableWorkLignes) Then Exit Sub
 
+        If File.Exists(GtFichierVLX) Then binCourant = File.ReadAllBytes(GtFichierVLX)
         For Each Wl As DF_Travail.tbl_WorkLignesRow In (From w In DataTableWorkLignes Where Not w.IsbinVLXNull Order By w.lOrdreSaisie).ToList
             Vignette = UnDessin(Wl, False, 3, 3, 0)
             If Vignette IsNot Nothing Then
@@ -342,14 +344,18 @@ Partial Public Class FrmMajAffaires
                 End Using
                 Vignette.Dispose()
                 MdicImgRapport(Wl.lCompteur) = tFichier
-                MdicToolTip(CStr(Wl.lCompteur)) = zFormatCleLigne(Wl.iNumero1, Wl.iNumeroVar, Wl.iNumero2) & " " & EVRALIXTrimEnd(Wl.mLibelle)
+                MdicToolTip(CStr(Wl.lCompteur)) = Wl.iNumero1 & If(Wl.iNumeroVar > 0, " ( " & Wl.iNumeroVar & " )", "") & " " & EVRALIXTrimEnd(Wl.mLibelle)
                 If iCellule Mod FgDessin.Cols.Count = 0 Then FgDessin.Rows.Count += 1
                 FgDessin(iCellule \ FgDessin.Cols.Count, iCellule Mod FgDessin.Cols.Count) = Wl.lCompteur
                 iCellule += 1
             End If
         Next
-        ' UnDessin left the last line's drawing in the shared file.
-        If File.Exists(GtFichierVLX) Then File.Delete(GtFichierVLX)
+        ' UnDessin wrote each drawing in the shared file: the current line's drawing goes back.
+        If binCourant IsNot Nothing Then
+            File.WriteAllBytes(GtFichierVLX, binCourant)
+        ElseIf File.Exists(GtFichierVLX) Then
+            File.Delete(GtFichierVLX)
+        End If
         FgDessin_Resize(FgDessin, EventArgs.Empty)
     End Sub
 
