@@ -28,7 +28,7 @@ Public Class FrmImportsExportDonnees
     Public Sub ImportationAuto(ByVal bImport As Boolean, ByVal bImportAuto As Boolean)
         MbImportation = bImport
         MbImportationAuto = bImportAuto
-        ShowDialog(Me)
+        ShowDialog()
         Dispose()
     End Sub
     ''' <summary>

@@ -50,7 +50,9 @@ Module v_mod_Divers
         vProcess = System.Diagnostics.Process.GetProcessesByName("Tools4")
         If Not GbVisualBasic Then
             Try
-                If vProcess.Length = 0 Then System.Diagnostics.Process.Start(GtCheminEXE & "Tools4.exe")
+                ' The path is given with the system's separator: a started program takes its
+                ' folder, where it finds its libraries, from the path as written.
+                If vProcess.Length = 0 Then System.Diagnostics.Process.Start((GtCheminEXE & "Tools4.exe").Replace("\"c, IO.Path.DirectorySeparatorChar))
             Catch ex As Exception
                 ' A failed start only shows the message and does not prevent the close below.
                 MessageBox.Show(ex.Message, "Tools4.exe")

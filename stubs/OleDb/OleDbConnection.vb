@@ -5,11 +5,29 @@ Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
 
+    ' SQLite's NOCASE (A-Z folded, then the code order) less the trailing spaces.
+    <SqliteFunction(Name:="NOCASE", Arguments:=2, FuncType:=FunctionType.Collation)>
+    Friend Class JetNoCase
+        Inherits SqliteFunction
+        Public Overrides Function Compare(a As String, b As String) As Integer
+            Return String.CompareOrdinal(Cle(a), Cle(b))
+        End Function
+        Private Shared Function Cle(s As String) As String
+            Return New String(s.TrimEnd(" "c).Select(Function(c) If(c >= "A"c AndAlso c <= "Z"c, ChrW(AscW(c) + 32), c)).ToArray)
+        End Function
+    End Class
+
     Public Class OleDbConnection
         Inherits DbConnection
 
         Private _cs As String = ""
         Friend Sq As SqliteConnection
+
+        ' Jet's "=" and sorts also pass over trailing spaces ('AB  ' = 'ab'): the NOCASE columns
+        ' compare so on every connection.
+        Shared Sub New()
+            SqliteFunction.RegisterFunction(GetType(JetNoCase))
+        End Sub
 
         Public Sub New()
         End Sub

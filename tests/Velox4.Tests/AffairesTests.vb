@@ -48,19 +48,7 @@ Public Class AffairesTests
     ' Velox4 started behind the licence check, with a job already on file (number 5), one range, a
     ' window article (100 + 50 per m²) and an option (25), and no sales coefficient.
     Private Sub Demarre()
-        DemarreVelox()
-        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Affaires VALUES (5, 0, '', '2026-01-01 00:00:00', '2026-01-01 00:00:00', '2026-01-01 00:00:00', '', '', '', '', '', '', '', '', '', '', '', '', '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, 0, 0, 0)", False)
-        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Gammes VALUES ('Aucune', 0, 0, 0, 0, 1)", False)
-        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Gammes VALUES ('Gamme 1', 1, 0, 0, 0, 1)", False)
-        For Each Article As String In {"'FEN1', 'Fenetre', 0, 1, 100, 50", "'OPT1', 'Option', 2, 0, 25, 0"}
-            Dim V() As String = Article.Split(","c)
-            dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Articles VALUES (" & V(0) & "," & V(1) & ", 0, 0, 1, 0, 0," & V(2) & "," & V(3) & ", 0, 0, 0, 0, 0, 0, '', 0," & V(4) & ", 0, 0, 0," & V(5) & ", '', '', '', '', 0, 0, 0, 0, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '')", False)
-        Next
-        v_OpenDtGammes()
-        v_OpenDtArticles()
-        WriteFlag("E_Prix_Coefficient", "0")
-        ' StartUp goes on past the check only with the key found, which sets Cle_Presente.
-        Cle_Presente = True
+        DemarreVeloxArticles()
     End Sub
 
     <Fact>

@@ -117,7 +117,7 @@ INSERT INTO tbl_FlagDefinition (bFlagStation, tNomFlag, tTypeFlag, tValeurParDef
 (0, 'E_Prix_Coefficient', 'S', '1'),
 (0, 'E_Prix_Courseuro', 'S', '1'),
 (0, 'E_Prix_TypeCalcul', 'O', '0'),
-(0, 'E_Prix_TypePrix', 'O', '0'),
+(0, 'E_Prix_TypePrix', 'O', '1'),
 (0, 'E_Prix_TypeTaxe', 'B', '0'),
 (0, 'E_Prix_ValeurTPS', 'S', '0'),
 (0, 'E_Prix_ValeurTVQ', 'S', '0'),

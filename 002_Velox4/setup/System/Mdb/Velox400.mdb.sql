@@ -340,3 +340,5 @@ CREATE TABLE tbl_Utilisateurs (
 );
 -- The administrator: password VELOX, encoded as zUpdatePWD does with tDivers 24690; iEtat 1 (administrator) + 12345 Mod 97.
 INSERT INTO tbl_Utilisateurs (tInitiales, tNom, tPassWord, iEtat, tDivers) VALUES ('ADMIN', 'Administrateur', 'WGOS]', 27, '24690');
+-- The shipped quote document: the system template Devis.mrt (*S), block type 0 everywhere, no borders.
+INSERT INTO tbl_Documents VALUES (1, 'Devis', '', 1, 1, 'Arial', 1, 1, 1, 1, '', '', '', '', '', '', '', '', '', '', 0, 0, 0, 0, '', 0, 0, 0, 0, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, 0, 0, '', 0, '', 0, 0, '', 0, '', '*SDevis', 0, '', '', 50, 0, 5, 10);

@@ -1,0 +1,109 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinToolbars
+Imports Stimulsoft.Report
+
+' A quote with a client and two windows, saved, then printed through the main window's print tool:
+' FrmImpDoc previews it with the shipped document "Devis" (System/Reports/Devis.mrt) and prints it
+' to a file, behind the licence check on a scratch install.
+Public Class ImpressionTests
+    Implements IDisposable
+
+    Private F As FrmMajAffaires
+
+    Private Function Etape(ByVal Nom As String, ParamArray Args() As Object) As Object
+        Return GetType(FrmMajAffaires).GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Single(Function(M) M.Name = Nom AndAlso M.GetParameters.Length = Args.Length).Invoke(F, Args)
+    End Function
+
+    Private Sub Outil(ByVal Barre As String, ByVal Cle As String)
+        Dim Utb As UltraToolbarsManager = CType(GetType(FrmMajAffaires).GetProperty(Barre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), UltraToolbarsManager)
+        Etape(Barre & "_ToolClick", Utb, New ToolClickEventArgs(Utb.Tools(Cle)))
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub Devis_DeuxLignes_ApercuEtImpression()
+        Dim Dir As String = DemarreVeloxArticles()
+        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Clients VALUES ('DUPONT', 'Jean Dupont', '', '', '', '', '', '12 rue des Lilas', '', '1000', 'Bruxelles', 0, 0, '', '', '', '', '', '', '', '', '', '')", False)
+        F = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
+        F.Show()
+        F.TmrAlive.Enabled = False
+        Application.DoEvents()
+        Outil("UtbAffaire", "id_newaffaire")
+        F.upropAffaire.prop_DisplayValue(FrmMajAffaires.Gt_Grid_Client, 0, "DUPONT", 0, Nothing)
+        F.upropAffaire.prop_DisplayValue(FrmMajAffaires.Gt_Grid_Document, 0, "", 1, Nothing)
+        F.upropAffaire.prop_DisplayValue("cboGamme", 0, "", 1, Nothing)
+        Etape("zGammeDecor")
+        F.Utc.SelectedTab = F.Utc.Tabs(1)
+        ' Two windows: 1200 x 1000 (160) and 2000 x 1000 (200).
+        For Each Largeur As Integer In {1200, 2000}
+            Outil("UtbLignes", "id_nouvelleligne")
+            F.upropLignes.prop_DisplayValue("tReference", 0, "FEN1", 0, Nothing)
+            Etape("zTraiterArticle")
+            F.upropLignes.prop_DisplayValue("nDimension1", 0, Largeur, 0, Nothing)
+            F.upropLignes.prop_DisplayValue("nDimension2", 0, 1000, 0, Nothing)
+            Etape("zDimensions", 0S)
+            Etape("zModification", True)
+            Outil("UtbLignes", "id_sauver")
+        Next
+        ' Saved under the number proposed in the number list.
+        Repondre(Sub() Outil("UtbAffaire", "id_saveaffaire"),
+                 Function(Fen As Form)
+                     If TypeOf Fen Is FrmListe AndAlso Fen.Visible Then CType(Fen, FrmListe).BtnOk.PerformClick()
+                     Return False
+                 End Function)
+        Assert.Equal(360.0, Gaffaire.curPrixBrut, 2)
+
+        ' The print tool opens FrmImpDoc on the job's document; its preview is read, then printed.
+        ' The print file is named after the job, in the current folder: the install's Tmp here.
+        ' FrmImpDoc is acted on once shown (its MbLoadOK), its preview built during Load.
+        Dim Courant As String = Environment.CurrentDirectory, Apercu As String = Nothing, Document As String = Nothing
+        Environment.CurrentDirectory = Path.Combine(Dir, "Tmp")
+        Dim Messages As List(Of String)
+        Try
+            Messages = Repondre(Sub() Outil("UtbAffaire", "id_imprimer"),
+                Function(Fen As Form)
+                    Dim I As FrmImpDoc = TryCast(Fen, FrmImpDoc)
+                    If I Is Nothing OrElse Not CBool(GetType(FrmImpDoc).GetField("MbLoadOK", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I)) Then Return False
+                    If Document Is Nothing Then
+                        Document = I.CboDocument.Text
+                        If I.StiRapport.RenderedPages IsNot Nothing Then Apercu = StiRenderer.PagesText(I.StiRapport.RenderedPages)
+                        I.BtnPrint.PerformClick()
+                    End If
+                    Return True
+                End Function)
+        Finally
+            Environment.CurrentDirectory = Courant
+        End Try
+        Assert.True(Messages.Count = 0, String.Join(" | ", Messages))
+        Assert.Equal("Devis", Document)
+        Assert.NotNull(Apercu)
+
+        ' What the program's own code registered for the report: the client, the lines, the totals.
+        Dim Devis As DocumentVelox.DevisVelox = F.Gdevis
+        Dim Monnaie As String = "{0:0.00 " & ReadFlag("E_Documents_SigleDevise") & "}"
+        Dim Attendus As New List(Of String) From {"Jean Dupont", "12 rue des Lilas"}
+        Assert.Equal(2, Devis.Lignes.Count)
+        For Each L In Devis.Lignes
+            Attendus.Add(L.LineNumber & vbTab & (L.TranslatedName & " " & L.Dimensions).Trim)
+            Attendus.Add(String.Format(Monnaie, L.TotalNetPrice))
+        Next
+        Assert.Equal(360.0, CDbl(Devis.Affaire.GrossPrice), 2)
+        Assert.Equal(360.0, CDbl(Devis.Affaire.PriceToPay), 2)
+        For Each Total In {Devis.Affaire.GrossPrice, Devis.Affaire.NetPrice, Devis.Affaire.AllTaxInclPrice, Devis.Affaire.PriceToPay}
+            Attendus.Add(String.Format(Monnaie, Total))
+        Next
+        For Each Texte As String In Attendus
+            Assert.True(Apercu.Contains(Texte), Texte & " not in:" & vbLf & Apercu)
+        Next
+        Dim Fichier As String = Path.Combine(Dir, "Tmp", Gaffaire.lNumero & "-Devis")
+        Assert.True(File.Exists(Fichier))
+        Assert.Equal(Apercu, File.ReadAllText(Fichier))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Cle_Presente = False
+        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+    End Sub
+
+End Class

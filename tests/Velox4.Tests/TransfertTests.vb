@@ -1,0 +1,146 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+' Transfers between two installs: the data (FrmImportsExportDonnees, VeloxTrf.zip holding a copy of
+' df_TrfDATA.mdb) and the jobs (FrmImportExportAffaires, a copy of df_TrfAFF.mdb).
+Public Class TransfertTests
+    Implements IDisposable
+
+    ' Velox4 with a range, a group, an article of that group, a drawing and a document, exported
+    ' through the export window with all four sections checked. Returns the zip.
+    Private Function ExporteDonnees() As String
+        DemarreVelox()
+        For Each Sql As String In {"INSERT INTO tbl_Gammes VALUES ('Gamme 1', 1, 0, 0, 0, 1)",
+                                   "INSERT INTO tbl_Grp (IdGrp, tNomGrp, IdGrpParent, oOrdre) VALUES (7, 'Fenetres', 0, 1)",
+                                   "INSERT INTO tbl_Articles (tReference, mDescription, iGamme, PtrIdGrp, sForfait) VALUES ('FEN1', 'Fenetre', 1, 7, 100)",
+                                   "INSERT INTO tbl_Dessins (IdDessin, tNom, iNbre_Elements) VALUES (3, 'D3', 1)",
+                                   "INSERT INTO tbl_Documents (Id, tNomDocument) VALUES (4, 'Offre')"}
+            dsiDATA.Execute(GcnVelox, Sql, False)
+        Next
+        v_OpenDtGammes()
+        v_OpenDtArticles()
+        v_OpenDtDessins()
+        GDataTableGrp = GTableAdapterGrp.GetData
+        GDataTableDocuments = GTableAdapterDocuments.GetData
+        Dim F As New FrmImportsExportDonnees
+        Dim Messages As List(Of String) = Repondre(Sub()
+                                                       F.Show()
+                                                       For Each Nom As String In {"ChkDessins", "ChkArticles", "ChkUtilisation", "ChkTextes"}
+                                                           CObj(F.Controls.Find(Nom, True).Single).Checked = True
+                                                       Next
+                                                       F.BtnOk.PerformClick()
+                                                       F.Close()
+                                                   End Sub)
+        Assert.Equal({"Voir Fichier " & GtFichierTrfDATAZip & "."}, Messages.ToArray)
+        Return GtFichierTrfDATAZip
+    End Function
+
+    ' What the other install holds once the data is in.
+    Private Sub VerifieDonnees()
+        Assert.Equal(7, TableAdapterArticles.GetData.Single.PtrIdGrp)
+        Assert.Equal("Fenetres", GTableAdapterGrp.GetData.Single.tNomGrp)
+        Assert.Equal("Gamme 1", TableAdapterGammes.GetData.Single.tGamme)
+        Assert.Equal("D3", TableAdapterDessins.GetData.Single.tNom)
+        Assert.Equal({"Devis", "Offre"}, GTableAdapterDocuments.GetData.OrderBy(Function(D) D.Id).Select(Function(D) D.tNomDocument).ToArray)
+    End Sub
+
+    ' Imported from the menu's Import item in a new install: confirmed, local articles kept, its
+    ' own document 1 replaced by the one in the file.
+    <Fact>
+    Public Sub Donnees_ExporteesPuisImporteesDepuisLeMenu()
+        Dim Zip As String = ExporteDonnees()
+        DemarreVelox()
+        File.Copy(Zip, GtFichierTrfDATAZip)
+        Dim Messages As List(Of String) = Repondre(Sub() Appel(New FrmMenu, "FrmImpExpDonnees", True), DialogResult.Yes, DialogResult.No, DialogResult.Yes)
+        Assert.Equal({"Confirmer_Importation", "EffacerFichierArticles?", "Remplacer Document 'Devis'?", "Termine"}, Messages.ToArray)
+        VerifieDonnees()
+    End Sub
+
+    ' The file the supplier drops in Trf\Diff_REC is imported when the main window opens.
+    <Fact>
+    Public Sub Donnees_ImportAutomatiqueAuDemarrage()
+        Dim Zip As String = ExporteDonnees()
+        DemarreVelox()
+        File.Copy(Zip, GtFichierTrfDATAZipAuto)
+        Cle_Presente = True
+        Dim F As FrmMajAffaires = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
+        Dim Messages As List(Of String) = Repondre(Sub()
+                                                       F.Show()
+                                                       F.TmrAlive.Enabled = False
+                                                   End Sub)
+        ' Told of the new data, then that it is in and that Velox is to be started again.
+        Assert.True(Messages.Count = 3, String.Join(" | ", Messages))
+        Assert.Equal({"Termine", "Importation terminee! Relancer VELOX."}, Messages.Skip(1).ToArray)
+        Assert.False(File.Exists(GtFichierTrfDATAZipAuto))
+        VerifieDonnees()
+    End Sub
+
+    ' Job 5 of DUPONT, flagged for transfer, exported to VeloxTrfAff400.mdb, then imported from that
+    ' file into a new install.
+    <Fact>
+    Public Sub Affaire_ExporteePuisImportee()
+        DemarreVelox()
+        For Each Sql As String In {"INSERT INTO tbl_Clients (tAbrege, tNom) VALUES ('DUPONT', 'Dupont SA')",
+                                   "INSERT INTO tbl_Affaires (lNumero, tClient, bATransferer, curPrixBrut) VALUES (5, 'DUPONT', 1, 185)",
+                                   "INSERT INTO tbl_Lignes (lAffaire, lOrdreSaisie, iNumero1, iNumeroVar, iNumero2, tReference, sPrix) VALUES (5, 1, 1, 0, 0, 'FEN1', 160)",
+                                   "INSERT INTO tbl_Lignes (lAffaire, lOrdreSaisie, iNumero1, iNumeroVar, iNumero2, tReference, sPrix) VALUES (5, 2, 1, 0, 1, 'OPT1', 25)"}
+            dsiDATA.Execute(GcnVelox, Sql, False)
+        Next
+        ' What the main window holds with job 5 on screen when its Export tool is clicked.
+        DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(5)
+        DataTableLignes = TableAdapterLignes.GetDataBylAffaire(5)
+        DataTableClients = TableAdapterClients.GetDataBytAbrege("DUPONT")
+        Dim Fichier As String = GtCheminTrf & "VeloxTrfAff400.mdb"
+        d_cls_IniFiles.WriteIniStation(8, "Divers", "FichierTrfAffaires", Fichier)
+        Dim E As FrmImportExportAffaires = Global.Velox4.My.MyProject.Forms.FrmImportExportAffaires
+        E.MbImportation = False
+        ' The list shows the flagged job; all of it goes, and the confirmation is accepted. Ok is
+        ' clicked after the timer's tick, since a tick does not run while another one is running.
+        Dim Messages As List(Of String) = Repondre(Sub() E.ShowDialog(),
+                                                   Function(Fenetre As Form)
+                                                       If TypeOf Fenetre Is FrmImportExportAffaires AndAlso E.LstListe.Items.Count > 0 AndAlso E.LstAtraiter.Items.Count = 0 Then
+                                                           E.BtnTous.PerformClick()
+                                                           E.BeginInvoke(New Action(AddressOf E.BtnOk.PerformClick))
+                                                       ElseIf TypeOf Fenetre Is FrmImportExportAffairesConfirmer Then
+                                                           CType(Fenetre, FrmImportExportAffairesConfirmer).BtnOk.PerformClick()
+                                                       End If
+                                                       Return False
+                                                   End Function)
+        E.Dispose()
+        Assert.Equal({"Voir fichier '" & Fichier & "'"}, Messages.ToArray)
+        Assert.False(TableAdapterAffaires.GetDataBylNumero(5).Single.bATransferer)
+
+        ' The new install: the Import tool, the file picked in the file dialog, all jobs imported.
+        DemarreVelox()
+        DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(0)
+        DataTableLignes = TableAdapterLignes.GetDataBylAffaire(0)
+        Dim I As FrmImportExportAffaires = Global.Velox4.My.MyProject.Forms.FrmImportExportAffaires
+        I.MbImportation = True
+        Dim Fd As Type = GetType(FileDialog)
+        Messages = Repondre(Sub() I.ShowDialog(),
+                            Function(Fenetre As Form)
+                                If Fenetre.GetType.Name = "DialogForm" Then
+                                    CType(Fd.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I.Ofd), ComboBox).Text = Fichier
+                                    CType(Fd.GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I.Ofd), Button).PerformClick()
+                                ElseIf TypeOf Fenetre Is FrmImportExportAffaires AndAlso I.LstListe.Items.Count > 0 AndAlso I.LstAtraiter.Items.Count = 0 Then
+                                    I.BtnTous.PerformClick()
+                                    I.BeginInvoke(New Action(AddressOf I.BtnOk.PerformClick))
+                                End If
+                                Return False
+                            End Function)
+        I.Dispose()
+        Assert.Equal({"Termine!"}, Messages.ToArray)
+        Dim Affaire = TableAdapterAffaires.GetDataBylNumero(5).Single
+        Assert.Equal("DUPONT", Affaire.tClient)
+        Assert.Equal(185D, Affaire.curPrixBrut)
+        Assert.Equal({"FEN1", "OPT1"}, TableAdapterLignes.GetDataBylAffaire(5).OrderBy(Function(L) L.lOrdreSaisie).Select(Function(L) L.tReference).ToArray)
+        Assert.Equal("Dupont SA", TableAdapterClients.GetDataBytAbrege("DUPONT").Single.tNom)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Cle_Presente = False
+        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+        Global.Velox4.My.MyProject.Forms.FrmImportExportAffaires = Nothing
+    End Sub
+
+End Class
