@@ -1,7 +1,6 @@
 Imports System.Reflection
 Imports System.Drawing
 Imports System.Windows.Forms
-Imports Infragistics.Win.UltraWinToolbars
 
 ' The main window (FrmMajAffaires) on a scratch install, behind the licence check: a quote with a
 ' window priced on its width and height and an option, the option cut and pasted back, the quote
@@ -31,14 +30,12 @@ Public Class AffairesTests
     End Sub
 
     Private Function Etape(ByVal Nom As String, ParamArray Args() As Object) As Object
-        Return GetType(FrmMajAffaires).GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Single(Function(M) M.Name = Nom AndAlso M.GetParameters.Length = Args.Length).Invoke(F, Args)
+        Return Appel(F, Nom, Args)
     End Function
 
     ' A click on a toolbar tool, as the toolbar raises it.
     Private Sub Outil(ByVal Barre As String, ByVal Cle As String)
-        Dim Utb As UltraToolbarsManager = CType(GetType(FrmMajAffaires).GetProperty(Barre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), UltraToolbarsManager)
-        Etape(Barre & "_ToolClick", Utb, New ToolClickEventArgs(Utb.Tools(Cle)))
-        Application.DoEvents()
+        Harness.Outil(F, Cle, Barre)
     End Sub
 
     Private Sub Saisir(ByVal Cle As String, ByVal Valeur As Object)

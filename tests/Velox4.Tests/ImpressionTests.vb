@@ -1,6 +1,5 @@
 Imports System.Reflection
 Imports System.Windows.Forms
-Imports Infragistics.Win.UltraWinToolbars
 Imports Stimulsoft.Report
 
 ' A quote with a client and two windows, saved, then printed through the main window's print tool:
@@ -12,13 +11,11 @@ Public Class ImpressionTests
     Private F As FrmMajAffaires
 
     Private Function Etape(ByVal Nom As String, ParamArray Args() As Object) As Object
-        Return GetType(FrmMajAffaires).GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Single(Function(M) M.Name = Nom AndAlso M.GetParameters.Length = Args.Length).Invoke(F, Args)
+        Return Appel(F, Nom, Args)
     End Function
 
     Private Sub Outil(ByVal Barre As String, ByVal Cle As String)
-        Dim Utb As UltraToolbarsManager = CType(GetType(FrmMajAffaires).GetProperty(Barre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), UltraToolbarsManager)
-        Etape(Barre & "_ToolClick", Utb, New ToolClickEventArgs(Utb.Tools(Cle)))
-        Application.DoEvents()
+        Harness.Outil(F, Cle, Barre)
     End Sub
 
     <Fact>
