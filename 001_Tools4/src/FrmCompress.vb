@@ -205,7 +205,7 @@ Public Class FrmCompress
 
                     Dim wFichierZip As String
 
-                    wFichierZip = Dir(GtCheminTrf & "\VeloxTRF.Z??")
+                    wFichierZip = Dir(GtCheminTrf & "VeloxFTP.Z??")
                     Dim i As Short
                     i = 0
                     ' Dir() with no argument continues the previous search and returns an empty

@@ -284,6 +284,7 @@ Public Class FrmImportsExportDonnees
             strSQL = "SELECT COUNT(*) FROM tbl_Documents"
             CommandeExport.CommandText = strSQL
             Me.ChkTextes.Checked = CommandeExport.ExecuteScalar > 0
+            Me.ChkParametres.Checked = File.Exists(NomFichierDatSoc)
             CloseConnection(CnExport)
             System.Windows.Forms.Application.DoEvents()
             If ChkDessins.Checked Then
@@ -402,8 +403,7 @@ Public Class FrmImportsExportDonnees
             If ChkParametres.Checked Then
                 File.Copy(NomFichierDatSoc, GtFichierSociete, True)
             End If
-            ' The unzipped database and company file are removed once loaded. The .dat file is
-            ' deleted whether or not it was applied.
+            ' The unzipped database and company file are removed once loaded.
             File.Delete(NomFichierTrfData)
             If File.Exists(NomFichierDatSoc) Then
                 File.Delete(NomFichierDatSoc)

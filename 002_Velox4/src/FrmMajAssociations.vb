@@ -227,7 +227,7 @@ Public Class FrmMajAssociations
 
         Dim listArticlesAssociations As New List(Of Velox300.tbl_Articles_AssociationsRow)
 
-        Dim LargerValue = (From Art In DataTableArticlesAssociations Select Art.lAssociation).Max + 1
+        Dim LargerValue = (From Art In DataTableArticlesAssociations Select Art.lAssociation).DefaultIfEmpty.Max + 1
 
         For I = 0 To LstDestination.Items.Count - 1
             ' Tag is -1 or the current partner index, so Tag + 1 uses the same 1-based form as

@@ -58,6 +58,7 @@ Public Class FrmMajUtilisateurs
         TxtNom.Text = String.Empty
         TxtPassword.Text = String.Empty
         ChkAdmin.Checked = False
+        N_Admin = 0
         bNewUser = True
         TxtInitiales.Enabled = True
         TxtInitiales.Select()
