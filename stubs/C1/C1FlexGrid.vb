@@ -74,6 +74,8 @@ Namespace Global.C1.Win.C1FlexGrid
         AddHandler ed.Leave, AddressOf Editor_Leave
         Controls.Add(ed)
       Next
+      ' Mono's drop-down list raises no TextChanged when an item is picked: the pick is a change too.
+      AddHandler mCombo.SelectedIndexChanged, AddressOf Editor_Changed
       mBtn.Text = "..." : mBtn.Visible = False : mBtn.BorderStyle = Windows.Forms.BorderStyle.FixedSingle : mBtn.TextAlign = ContentAlignment.MiddleCenter : mBtn.BackColor = SystemColors.Control
       Controls.Add(mBtn)
       mText.BorderStyle = Windows.Forms.BorderStyle.None
@@ -1264,6 +1266,8 @@ Namespace Global.C1.Win.C1FlexGrid
       Dim ed As Control = mEditor
       Dim hadFocus As Boolean = ed.Focused
       mEditor = Nothing : mEditRow = Nothing
+      ' The closed list keeps no pick, so ComboBoxEditor gives no stale entry for the next cell.
+      mCombo.SelectedIndex = -1
       ed.Visible = False : mBtn.Visible = False
       If hadFocus Then Focus()
       Invalidate()

@@ -128,7 +128,8 @@ Namespace Global.Infragistics.Win.UltraWinEditors
             For Each ch As Char In t
                 If Char.IsDigit(ch) OrElse ch = "-"c Then
                     s.Append(ch)
-                ElseIf ch = "."c OrElse ch = ","c Then
+                ElseIf (ch = "."c OrElse ch = ","c) AndAlso ch <> CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator Then
+                    ' Either mark is a decimal point, unless it groups thousands here ("1,600.0").
                     s.Append(CultureInfo.InvariantCulture.NumberFormat.NumberDecimalSeparator)
                 End If
             Next

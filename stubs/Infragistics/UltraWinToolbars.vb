@@ -1009,7 +1009,7 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
                         Case ToolDisplayStyle.TextOnlyAlways
                             it.DisplayStyle = ToolStripItemDisplayStyle.Text
                         Case Else
-                            it.DisplayStyle = ToolStripItemDisplayStyle.Image
+                            it.DisplayStyle = If(Blank(app.Image), ToolStripItemDisplayStyle.Text, ToolStripItemDisplayStyle.Image)
                     End Select
                 End If
                 Dim popup As PopupMenuTool = TryCast(r, PopupMenuTool)
@@ -1036,6 +1036,21 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
                 r.SharedProps.Apply()
             Next
         End Sub
+
+        ' An image with no visible pixel, as the forms' placeholders (1 x 1, or an image list's
+        ' empty entries), shows nothing: the tool shows its caption, as one with no image.
+        Private Function Blank(ByVal image As Object) As Boolean
+            Dim b As Bitmap = TryCast(image, Bitmap)
+            If ImageListSmall IsNot Nothing AndAlso TypeOf image Is String Then b = TryCast(ImageListSmall.Images(CStr(image)), Bitmap)
+            If ImageListSmall IsNot Nothing AndAlso TypeOf image Is Integer Then b = TryCast(ImageListSmall.Images(CInt(image)), Bitmap)
+            If b Is Nothing Then Return False
+            For x As Integer = 0 To b.Width - 1
+                For y As Integer = 0 To b.Height - 1
+                    If b.GetPixel(x, y).A > 0 Then Return False
+                Next
+            Next
+            Return True
+        End Function
 
         ' The items of a closed popup no longer show their tools' state.
         Private Sub Forget(ByVal items As ToolStripItemCollection)
