@@ -673,9 +673,9 @@ Public Class FrmListe
                     End If
             End Select
             MbAnnule = False
-            ' The form is hidden, not closed, so the caller can still read GiNumero, MtKey,
-            ' GtTabrege and MiIndexRow. MbAnnule is cleared only here.
-            Me.Visible = False
+            ' Ending the dialog hides the form, not disposing it, so the caller can still read
+            ' GiNumero, MtKey, GtTabrege and MiIndexRow. MbAnnule is cleared only here.
+            Me.DialogResult = Windows.Forms.DialogResult.OK
 
         End If
 
@@ -697,7 +697,7 @@ Public Class FrmListe
         ' Clears MiIndexRow and GtTabrege; MtKey and GiNumero keep their previous values.
         MiIndexRow = -1
         GtTabrege = String.Empty
-        Me.Visible = False
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
 
     End Sub
 

@@ -140,7 +140,8 @@ Partial Public Class FrmMajArticles
     Private Sub AugmentationPrix()
         Dim Confirm As Boolean
 
-        ' The form stays disabled for the whole run and is closed at the end, not re-enabled.
+        ' The form stays disabled for the whole run and is enabled again only to be closed at the
+        ' end (a disabled form does not close under Mono).
         Me.Enabled = False
         d_DebutAttente(False)
         ' Reloaded here so every article is processed in reference order, even if
@@ -190,6 +191,7 @@ SortieBoucle:
         If DataTableExists(dtBack) Then TableAdapterArticles.Update(dtBack)
         d_FinAttente()
         Application.DoEvents()
+        Me.Enabled = True
         Me.Close()
     End Sub
 

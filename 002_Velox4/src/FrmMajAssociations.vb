@@ -591,9 +591,8 @@ Public Class FrmMajAssociations
             ctr.Close()
 
             Try
-                ' The file is opened by the program associated with the extension. The differing
-                ' case matches because Windows file names are case-insensitive.
-                Process.Start(GtCheminTmp & "associat.CSV")
+                ' The file is opened by the program associated with the extension.
+                Process.Start(GtCheminTmp & "Associat.CSV")
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "EVRALIX", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

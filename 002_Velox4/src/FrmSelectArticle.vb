@@ -103,6 +103,8 @@ Public Class FrmSelectArticle
         StateButtonVisible(GbDepuisAffaire)
 
         v_mod_Grp.ShowGrp(Tvw)
+        ' The first group is selected, as Windows does when the tree takes the focus.
+        Tvw.SelectedNode = Tvw.Nodes(0)
 
         d_FinAttente()
 

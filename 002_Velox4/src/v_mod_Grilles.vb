@@ -473,7 +473,9 @@ Module v_mod_Grilles
                     FrmMajGrille.Show()
                     FrmMajGrille.Enabled = False
                     Importe(Fichier, .LblFormatImport.Text, Erreur)
-                    ' zOk is called after every import, whether or not it succeeded.
+                    ' zOk is called after every import, whether or not it succeeded. The form is
+                    ' enabled first, since a disabled form does not close under Mono.
+                    FrmMajGrille.Enabled = True
                     FrmMajGrille.zOk()
                     If Erreur Then
                         ' Report columns: reference, status at 34, format at 44, error text at 52.
