@@ -404,10 +404,13 @@ Partial Public Class FrmMajAffaires
     End Function
 
     ''' <summary>
-    ''' Offers the colours of the line's range, as set by ChargeGamme.
+    ''' Offers the colours of the line's range, as set by ChargeGamme, and keeps them in MdicColor
+    ''' (code, name) for the preferred decors.
     ''' </summary>
     Private Sub ChargeCouleurs()
-        upropLignes.prop_Combo_ChangeList(Mt_Grid_Decor, 0, v_ListeCouleurs_Combolist(GammeLigne))
+        Dim tListe As String = v_ListeCouleurs_Combolist(GammeLigne)
+        upropLignes.prop_Combo_ChangeList(Mt_Grid_Decor, 0, tListe)
+        MdicColor = tListe.Split({"|"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(t) t.Substring(1).Split({";"c}, 2)).ToDictionary(Function(c) CShort(c(0)), Function(c) c(1))
     End Sub
 
     ''' <summary>

@@ -381,10 +381,6 @@ Partial Public Class FrmMajAffaires
                         ord = lig_TrouverOrdreSaisieSuivant(ord1)
                         OrdreSaisie = ord
                     End If
-                    ' The new row is found again by this order value after renumbering and
-                    ' relisting.
-                    lordre = OrdreSaisie
-
                     ' Numero2 zero, as when inserting from a main line, creates no option.
                     If Numero2 Then
                         Ligne = DataTableWorkLignes.Newtbl_WorkLignesRow()
@@ -399,8 +395,10 @@ Partial Public Class FrmMajAffaires
                         Ligne.oCodeRegroupement = 3
                         DataTableWorkLignes.Addtbl_WorkLignesRow(Ligne)
                         UpdateWorkLignes(DataTableWorkLignes, TableAdapterWorkLignes, DataRowState.Added)
+                        r = Ligne
                         RenumeroterLignes()
-
+                        ' The new row is found again by the order value RenumeroterLignes gave it.
+                        lordre = r.lOrdreSaisie
 
                         'LIGNES
                         ListeDesLignes()

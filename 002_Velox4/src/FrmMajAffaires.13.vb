@@ -80,15 +80,15 @@ Partial Public Class FrmMajAffaires
     Private Function bCanDelRow(ByVal iNumero1 As Short) As Boolean
 
         ' Any row sharing iNumero1, including the current line itself, reaches the inner test.
-        ' Under it, a main line can be deleted only when it is a variant (iNumeroVar <> 0), and
-        ' option lines can always be deleted.
+        ' Under it, a main line can be deleted when it is a variant (iNumeroVar <> 0) or when no
+        ' other line (option, variant) shares its number, and option lines can always be deleted.
         Dim wLigne = (From w In DataTableWorkLignes Where w.iNumero1 = iNumero1 Select w).ToList
 
         If wLigne.Count > 0 Then
 
             If Ligne.iNumero2 = 0 Then
 
-                Return Ligne.iNumeroVar <> 0
+                Return Ligne.iNumeroVar <> 0 OrElse wLigne.Count = 1
 
             Else
 

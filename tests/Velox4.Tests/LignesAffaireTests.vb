@@ -1,0 +1,139 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+' Lines of a job in the main window (FrmMajAffaires), behind the licence check: a line in a job
+' with a preferred decor, an option added under a line that is not the last, and the deletion of
+' a main line with and without a variant.
+Public Class LignesAffaireTests
+    Implements IDisposable
+
+    Private F As FrmMajAffaires
+
+    ' A click on a tool, as the toolbar raises it, with each question answered Yes and the number
+    ' list accepted. Returns the texts of the message boxes shown.
+    Private Function Outil(ByVal Cle As String, Optional ByVal Barre As String = "UtbLignes") As List(Of String)
+        Return Repondre(Sub() Harness.Outil(F, Cle, Barre), AddressOf Accepter, DialogResult.Yes, DialogResult.Yes)
+    End Function
+
+    Private Function Accepter(ByVal Fenetre As Form) As Boolean
+        If TypeOf Fenetre Is FrmListe AndAlso Fenetre.Visible Then CType(Fenetre, FrmListe).BtnOk.PerformClick()
+        Return False
+    End Function
+
+    Private Function Etape(ByVal Nom As String, ParamArray Args() As Object) As Object
+        Return Appel(F, Nom, Args)
+    End Function
+
+    Private Sub Saisir(ByVal Cle As String, ByVal Valeur As Object)
+        F.upropLignes.prop_DisplayValue(Cle, 0, Valeur, 0, Nothing)
+    End Sub
+
+    ' Velox4 behind the check (a job 5, a range, FEN1 and OPT1), the main window on a new job for
+    ' DUPONT in range 1 with the preferred decor Decor (none: 0), on the lines tab.
+    Private Sub NouvelleAffaire(ByVal Decor As Integer)
+        F = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
+        F.Show()
+        F.TmrAlive.Enabled = False
+        Application.DoEvents()
+        Outil("id_newaffaire", "UtbAffaire")
+        F.upropAffaire.prop_DisplayValue(FrmMajAffaires.Gt_Grid_Client, 0, "DUPONT", 0, Nothing)
+        F.upropAffaire.prop_DisplayValue("cboGamme", 0, "", 1, Nothing)
+        F.upropAffaire.prop_DisplayValue("cboDecorLP", 0, "", Decor, Nothing)
+        Etape("zGammeDecor")
+        F.Utc.SelectedTab = F.Utc.Tabs(1)
+    End Sub
+
+    ' The article Reference, 1200 x 1000, on the current line.
+    Private Sub Article(ByVal Reference As String)
+        Saisir("tReference", Reference)
+        Etape("zTraiterArticle")
+        Saisir("nDimension1", 1200)
+        Saisir("nDimension2", 1000)
+        Etape("zDimensions", 0S)
+        Etape("zModification", True)
+    End Sub
+
+    ' A new line or option (tool Cle) for the article Reference, saved.
+    Private Sub Ligne(ByVal Cle As String, ByVal Reference As String)
+        Assert.Empty(Outil(Cle))
+        Article(Reference)
+        Assert.Empty(Outil("id_sauver"))
+    End Sub
+
+    ' A preferred decor (white, +10 %) is taken by the window line and priced: 160 + 10 %.
+    <Fact>
+    Public Sub DecorPrefere_LigneAvecDecorEtPrix()
+        DemarreVeloxArticles()
+        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Couleurs VALUES ('Blanc', 7, 0, 0, 10)", False)
+        v_OpenDtCouleurs()
+        NouvelleAffaire(7)
+        Ligne("id_nouvelleligne", "FEN1")
+        Assert.Equal(7, CInt(F.upropLignes.prop_ReadValue("cboDecor", 0)))
+        Assert.Equal(176.0, CDbl(F.upropLignes.prop_ReadValue("nBrutUnitaire", 0)), 2)
+        Assert.Equal(7S, DataTableWorkLignes.Single.iCouleur)
+        Assert.Equal(176.0F, DataTableWorkLignes.Single.sPrix)
+    End Sub
+
+    ' A saved job with lines 1 and 2, then an option under line 1: it is made and shown, saved
+    ' with the job and read again under line 1, and Nouvelle option still works afterwards.
+    <Fact>
+    Public Sub NouvelleOption_SousLaPremiereDeDeuxLignes()
+        DemarreVeloxArticles()
+        NouvelleAffaire(0)
+        Ligne("id_nouvelleligne", "FEN1")
+        Ligne("id_nouvelleligne", "FEN1")
+        Assert.Empty(Outil("id_saveaffaire", "UtbAffaire"))
+        F.ActiverLigne(1)
+        Ligne("id_nouvelleoption", "OPT1")
+        Assert.Equal("LIG001_00_01", F.Tvw.SelectedNode.Name)
+        Outil("id_saveaffaire", "UtbAffaire")
+        Dim Numero As Integer = Gaffaire.lNumero
+        Outil("id_fin", "UtbAffaire")
+        Outil("id_debut", "UtbAffaire")
+        Assert.Equal(Numero, Gaffaire.lNumero)
+        Dim Lignes = DataTableWorkLignes.OrderBy(Function(w) w.lOrdreSaisie).Select(Function(w) w.iNumero1 & "." & w.iNumero2 & " " & w.tReference)
+        Assert.Equal({"1.0 FEN1", "1.1 OPT1", "2.0 FEN1"}, Lignes.ToArray)
+        F.ActiverLigne(1)
+        Ligne("id_nouvelleoption", "OPT1")
+        Assert.Equal("LIG001_00_02", F.Tvw.SelectedNode.Name)
+    End Sub
+
+    ' A plain line is deleted and the job saved without it; a line with a variant is refused until
+    ' its variant is deleted.
+    <Fact>
+    Public Sub Supprimer_LigneSimpleEtLigneAvecVariante()
+        DemarreVeloxArticles()
+        NouvelleAffaire(0)
+        Ligne("id_nouvelleligne", "FEN1")
+        Ligne("id_nouvelleligne", "FEN1")
+        F.ActiverLigne(1)
+        Outil("id_nouvellevariante")
+        Assert.Equal(3, DataTableWorkLignes.Count)
+
+        ' Line 1 has a variant: refused.
+        F.ActiverLigne(1)
+        Assert.Equal({d_TraduitTexte("VarianteExisteSuppDabordVariante")}, Outil("id_supprimer").ToArray)
+        Assert.Equal(3, DataTableWorkLignes.Count)
+
+        ' Line 2 is plain: deleted once confirmed, and the job saved without it.
+        F.ActiverLigne(2)
+        Assert.Equal({d_TraduitTexte("ConfirmerSuppression?")}, Outil("id_supprimer").ToArray)
+        Assert.Equal(2, DataTableWorkLignes.Count)
+        Outil("id_saveaffaire", "UtbAffaire")
+        Assert.Equal(2, TableAdapterLignes.GetDataBylAffaire(Gaffaire.lNumero).Count)
+
+        ' The variant, then line 1.
+        F.ActiverLigne(1, 1)
+        Outil("id_supprimer")
+        F.ActiverLigne(1)
+        Outil("id_supprimer")
+        Assert.Equal(0, DataTableWorkLignes.Count)
+    End Sub
+
+    ' The next test starts on a new window and without the key.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Cle_Presente = False
+        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+    End Sub
+
+End Class
