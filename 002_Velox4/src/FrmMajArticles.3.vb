@@ -122,8 +122,9 @@ Partial Public Class FrmMajArticles
             MbNewArt = False
             If ListArticles.Count > 0 Then
                 v_mod_DbVelox.Garticle = ListArticles.Item(IndiceArt)
-                AfficherArticle()
             End If
+            ' With none on file, the blank article of the Load.
+            AfficherArticle()
 
             With Utb.Tools
                 .Item("id_Debut").SharedProps.Enabled = False

@@ -266,6 +266,10 @@ Partial Public Class FrmMajArticles
         OngletsSelectedTabChanged(0)
 
         RemplirListArticle()
+        ' A blank article is the current one until Debut shows the first on file, so that an
+        ' articles file with none opens and takes its first.
+        Garticle = DataTableArticles.Newtbl_ArticlesRow
+        Garticle.tReference = String.Empty
 
         zListeGammes(CboGamme)
         zListeGammes(CboGammeCompatible)

@@ -183,6 +183,7 @@ Module v_mod_DbVelox
         DataTableMatieres = TableAdapterMatieres.GetData()
         DataTableFamilles = TableAdapterFamilles.GetData()
         DataTableUtilisateurs = TableAdapterUtilisateurs.GetData()
+        v_OpenDtLignes()
         DataTableArticles = TableAdapterArticles.GetData()
         DataTableDessins = TableAdapterDessins.GetData()
         DataTableDivers = TableAdapterDivers.GetData()

@@ -46,6 +46,8 @@ Public Class AffairesTests
     ' window article (100 + 50 per m²) and an option (25), and no sales coefficient.
     Private Sub Demarre()
         DemarreVeloxArticles()
+        ' Without the job the install ships (1), job 5 is the only one on file.
+        dsiDATA.Execute(GcnVelox, "DELETE FROM tbl_Affaires WHERE lNumero=1", False)
     End Sub
 
     <Fact>
@@ -100,7 +102,7 @@ Public Class AffairesTests
         Assert.Equal(2, TableAdapterLignes.GetDataBylAffaire(Numero).Count)
 
         ' Relue : la dernière affaire, puis la première du fichier, le nouveau devis
-        Assert.Equal(1, Numero)
+        Assert.Equal(2, Numero)
         Outil("UtbAffaire", "id_fin")
         Assert.Equal(5, Gaffaire.lNumero)
         Assert.Equal(0, DataTableWorkLignes.Count)

@@ -64,7 +64,7 @@ Public Class OptionsDocumentTests
         Application.DoEvents()
         Dim Affaires As New Velox300.tbl_AffairesDataTable
         Gaffaire = Affaires.Newtbl_AffairesRow
-        Gaffaire.lNumero = 1
+        Gaffaire.lNumero = 2
         Gaffaire.tClient = "DUPONT"
         Gaffaire.dCreation = Now
         Gaffaire.dModification = Now

@@ -342,3 +342,9 @@ CREATE TABLE tbl_Utilisateurs (
 INSERT INTO tbl_Utilisateurs (tInitiales, tNom, tPassWord, iEtat, tDivers) VALUES ('ADMIN', 'Administrateur', 'WGOS]', 27, '24690');
 -- The shipped quote document: the system template Devis.mrt (*S), block type 0 everywhere, no borders.
 INSERT INTO tbl_Documents VALUES (1, 'Devis', '', 1, 1, 'Arial', 1, 1, 1, 1, '', '', '', '', '', '', '', '', '', '', 0, 0, 0, 0, '', 0, 0, 0, 0, '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, 0, 0, '', 0, '', 0, 0, '', 0, '', '*SDevis', 0, '', '', 50, 0, 5, 10);
+-- The first job: the code expects one on file (the number list accepts only with a row, the last job is never deleted); DATA/VeloxSociete.dat's next number follows it.
+INSERT INTO tbl_Affaires VALUES (1, 0, '', '2026-01-01 00:00:00', '2026-01-01 00:00:00', '2026-01-01 00:00:00', '', '', '', '', '', '', '', '', '', '', '', '', '', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, '', 0, 0, 0, 0);
+-- The groupings job lines take by default (1, 2, 3); the groupings window only edits existing rows.
+INSERT INTO tbl_Regroupements VALUES (1, 'Regroupement 1', 'Regroupement 1'), (2, 'Regroupement 2', 'Regroupement 2'), (3, 'Regroupement 3', 'Regroupement 3');
+-- The grid import formats FrmFormatGrille offers, which it only updates: the price grid alone from the file's first cell, ';' between values, lines ended by CR LF, values not enclosed.
+INSERT INTO tbl_FormatGrilles VALUES ('CHACAL', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1), ('EXCEL', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1), ('1', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1), ('2', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1), ('3', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1);
