@@ -46,8 +46,6 @@ Public Class AffairesTests
     ' window article (100 + 50 per m²) and an option (25), and no sales coefficient.
     Private Sub Demarre()
         DemarreVeloxArticles()
-        ' Without the job the install ships (1), job 5 is the only one on file.
-        dsiDATA.Execute(GcnVelox, "DELETE FROM tbl_Affaires WHERE lNumero=1", False)
     End Sub
 
     <Fact>
