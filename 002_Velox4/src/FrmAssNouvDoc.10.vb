@@ -167,6 +167,28 @@ Partial Public Class FrmAssNouvDoc
         ShowFrmText(LblAttest.Text, TxtAttest, MtAttestationRTF, MFontAttestation)
     End Sub
 
+    Private Sub BtnBasPg1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBasPg1.Click
+        ShowFrmText(LblBasPg1.Text, TxtBasPg1, MtBasPg1RTF, MFontBasPg1)
+    End Sub
+
+    Private Sub BtnBasPgNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBasPgNext.Click
+        ShowFrmText(LblBasPgNext.Text, TxtBasPgNext, MtBasPgNextRTF, MFontBasPgNext)
+    End Sub
+
+    ''' <summary>
+    ''' La description est un texte simple, éditée comme dans FrmMajDocument et montrée en entier.
+    ''' </summary>
+    Private Sub BtnDescDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDescDoc.Click
+        FrmEditNote.Gt_texteTitre = LblDescDoc.Text
+        FrmEditNote.Gl_TexteStart = MtDescDoc
+        FrmEditNote.ShowDialog(Me)
+        If Not FrmEditNote.Gb_Annule Then
+            MtDescDoc = FrmEditNote.Gl_TexteEnd
+            TxtDescDoc.Text = MtDescDoc
+        End If
+        FrmEditNote.Dispose()
+    End Sub
+
     ''' <summary>
     ''' Edite le texte RTF d'un bloc. La zone de texte n'en montre que les MoMaxCaract premiers
     ''' caractères suivis de "...".

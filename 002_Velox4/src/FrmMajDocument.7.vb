@@ -53,7 +53,7 @@ Partial Public Class FrmMajDocument
             StateBtnPreview(True)
             '
             MtFontDoc = MDoc.tPolice
-            UpropDoc.prop_DisplayValue(Mt_Grid_LangueDoc, 0, MDoc.oLangue.ToString)
+            UpropDoc.prop_DisplayValue(Mt_Grid_LangueDoc, 0, "", MDoc.oLangue)
             UpropDoc.prop_DisplayValue(Mt_Grid_NbrExplDoc, 0, MDoc.oNbrExemplaire)
             UpropDoc.prop_DisplayValue(Mt_Grid_PoliceDoc, 0, MDoc.tPolice)
             UpropDoc.prop_DisplayValue(Mt_Grid_MargeHDoc, 0, MDoc.sMargeHaut)

@@ -36,7 +36,7 @@ Public Class FrmTraductions
         Dim MiCpt As Integer = ListArtTrad.Count - 1
         Dim Pc As Byte
         For i As Integer = 0 To ListArtTrad.Count - 1
-            Pc = Int(i / MiCpt * 100)
+            Pc = Int((i + 1) / (MiCpt + 1) * 100)
             If Not IsDBNull(ListArtTrad(i)(ChampTrad)) AndAlso Not String.IsNullOrEmpty(ListArtTrad(i)(ChampTrad)) Then
                 ListArtTrad(i).tCle = ListArtTrad(i)(ChampTrad) & String.Empty
             End If
@@ -66,9 +66,9 @@ Public Class FrmTraductions
                 tVar = "tLangue" & MiChoix
                 UsbPanelVisible(True)
                 For i As Integer = 0 To MiCpt
-                    ' Status bar percentage: with 11 rows MiCpt is 10, so row 5 shows 50 and the
-                    ' last row 100.
-                    MiPc = Int(i / MiCpt * 100)
+                    ' Status bar percentage of the rows done: with 10 rows the fifth shows 50 and
+                    ' the last 100.
+                    MiPc = Int((i + 1) / (MiCpt + 1) * 100)
                     Usb.Panels("Pourcent").ProgressBarInfo.Value = MiPc
                     Usb.Refresh()
                     Application.DoEvents()
@@ -114,8 +114,8 @@ Public Class FrmTraductions
     End Sub
 
     ''' <summary>
-    ''' Copies the stored translations of one language into the labels held in memory for articles
-    ''' and lists, then rewrites the list keys to match.
+    ''' Copies the stored translations of one language into the labels of articles and lists and
+    ''' writes them to Velox400, then rewrites the list keys to match.
     ''' </summary>
     Private Sub Exporter()
         Dim MoCle As String = String.Empty
@@ -141,6 +141,16 @@ Public Class FrmTraductions
                 ' Must follow the ExporterFichier calls, because the keys switch to the translated
                 ' text those calls just wrote into the labels.
                 AdapterClefTrad(tVar)
+
+                ' The translated labels are written to Velox400 through their adapters, as the
+                ' keys below are to Trad400.
+                TableAdapterArticles.Update(DataTableArticles)
+                TableAdapterDivers.Update(DataTableDivers)
+                TableAdapterRegroupements.Update(DataTableRegroupements)
+                TableAdapterCouleurs.Update(DataTableCouleurs)
+                TableAdapterFamilles.Update(DataTableFamilles)
+                TableAdapterGammes.Update(DataTableGammes)
+                TableAdapterMatieres.Update(DataTableMatieres)
 
                 Dim rct As System.Data.DataTable = DataTableTrad.GetChanges
                 If dsiDATA.DataTableExists(rct) Then
@@ -177,7 +187,7 @@ Public Class FrmTraductions
         Dim ListArt = (From Art In DataTableArticles Select Art.tReference, Art.mDescription).ToList
 
         For i As Integer = 0 To MiCpt
-            Pc = Int(i / MiCpt * 100)
+            Pc = Int((i + 1) / (MiCpt + 1) * 100)
             Usb.Panels("Pourcent").ProgressBarInfo.Value = Pc
             Usb.Refresh()
             Application.DoEvents()
@@ -223,7 +233,7 @@ Public Class FrmTraductions
         MiCpt = DataTableArticles.Rows.Count - 1
         Dim ListArt = (From Art In DataTableArticles Select Art).ToList
         For i As Integer = 0 To MiCpt
-            Pc = Int(i / MiCpt * 100)
+            Pc = Int((i + 1) / (MiCpt + 1) * 100)
             Usb.Panels("Pourcent").ProgressBarInfo.Value = Pc
             Usb.Refresh()
             Application.DoEvents()
@@ -279,7 +289,7 @@ Public Class FrmTraductions
 
         MiCpt = ListTexte.Count - 1
         For i As Integer = 0 To MiCpt
-            pc = Int(i / MiCpt * 100)
+            pc = Int((i + 1) / (MiCpt + 1) * 100)
             Usb.Panels("Pourcent").ProgressBarInfo.Value = pc
             Usb.Refresh()
             Application.DoEvents()
@@ -344,7 +354,7 @@ Public Class FrmTraductions
 
         MiCpt = ListTexte.Count - 1
         For i As Integer = 0 To MiCpt
-            pc = Int(i / MiCpt * 100)
+            pc = Int((i + 1) / (MiCpt + 1) * 100)
             Usb.Panels("Pourcent").ProgressBarInfo.Value = pc
             Usb.Refresh()
             Application.DoEvents()

@@ -523,7 +523,7 @@ Module v_mod_Grilles
             Try
                 ' The report also overwrites VELOX.LOG. A copy failure is shown only when
                 ' GbVisualBasic is set.
-                File.Copy(FicInImport, GtAppPath & "VELOX.LOG", True)
+                File.Copy(FicInImport, GtAppPath & "\VELOX.LOG", True)
             Catch ex As Exception
                 If GbVisualBasic Then MessageBox.Show(ex.Message, "Importation_Globale", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
