@@ -130,7 +130,7 @@ Namespace Global.System.Data.OleDb
         Public Shadows Function ExecuteReader(behavior As CommandBehavior) As OleDbDataReader
             Try
                 Dim c As SqliteCommand = Sqlite()
-                Return New OleDbDataReader(c.ExecuteReader(behavior), If((behavior And CommandBehavior.CloseConnection) <> 0, _cn, Nothing))
+                Return New OleDbDataReader(c.ExecuteReader(behavior), If((behavior And CommandBehavior.CloseConnection) <> 0, _cn, Nothing), c)
             Catch ex As SqliteException
                 Throw New OleDbException(ex)
             End Try

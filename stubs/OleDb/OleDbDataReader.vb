@@ -11,10 +11,13 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly _r As SqliteDataReader
         Private ReadOnly _closeCn As OleDbConnection
+        ' The SQLite command it reads, disposed with it so that a closed connection holds no lock.
+        Private ReadOnly _c As SqliteCommand
 
-        Friend Sub New(r As SqliteDataReader, closeCn As OleDbConnection)
+        Friend Sub New(r As SqliteDataReader, closeCn As OleDbConnection, c As SqliteCommand)
             _r = r
             _closeCn = closeCn
+            _c = c
         End Sub
 
         Friend Shared Function Jet(v As Object) As Object
@@ -61,6 +64,7 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Sub Close()
             _r.Close()
+            _c.Dispose()
             If _closeCn IsNot Nothing Then _closeCn.Close()
         End Sub
 

@@ -165,12 +165,8 @@ Public Class DocumentsTraductionsTests
         ' Appliquer in language 2.
         Dim Messages As List(Of String) = Traduire("id_appliquer", "2")
         Assert.True(Messages.Count = 1, String.Join(" | ", Messages))
-        ' A restart: the databases closed, then opened again as StartUp opens them. Within this
-        ' process, SQLite keeps the closed file's exclusive lock until the OleDb stand-in's
-        ' commands left undisposed are collected.
+        ' A restart: the databases closed, then opened again as StartUp opens them.
         FermeDbVelox()
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
         InitVelox(GetType(FrmStartUp).Assembly, Dir, 1)
         OuvreDBVelox()
         Assert.Equal("Raam", DataTableArticles.Single(Function(A) A.tReference = "FEN1").mDescription)
