@@ -51,12 +51,8 @@ Public Class AffairesTests
     <Fact>
     Public Sub Devis_DeuxLignes_CoupeColleSauveEtRelu()
         Demarre()
-        F = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
         Minuteur.Start()
-        F.Show()
-        ' The timer that asks the key again is not run here.
-        F.TmrAlive.Enabled = False
-        Application.DoEvents()
+        F = FenetrePrincipale()
         Assert.Equal(5, Gaffaire.lNumero)
         Outil("UtbAffaire", "id_newaffaire")
         F.upropAffaire.prop_DisplayValue(FrmMajAffaires.Gt_Grid_Client, 0, "DUPONT", 0, Nothing)
@@ -142,11 +138,8 @@ Public Class AffairesTests
         v_OpenDtArticles()
         v_OpenDtDessins()
 
-        F = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
         Minuteur.Start()
-        F.Show()
-        F.TmrAlive.Enabled = False
-        Application.DoEvents()
+        F = FenetrePrincipale()
         Outil("UtbAffaire", "id_newaffaire")
         F.upropAffaire.prop_DisplayValue(FrmMajAffaires.Gt_Grid_Client, 0, "DUPONT", 0, Nothing)
         F.upropAffaire.prop_DisplayValue("cboGamme", 0, "", 1, Nothing)
@@ -189,8 +182,7 @@ Public Class AffairesTests
     ' The next test starts on a new window and without the key.
     Public Sub Dispose() Implements IDisposable.Dispose
         Minuteur.Dispose()
-        Cle_Presente = False
-        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+        Termine()
     End Sub
 
 End Class

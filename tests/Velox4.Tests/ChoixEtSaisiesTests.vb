@@ -20,10 +20,7 @@ Public Class ChoixEtSaisiesTests
         Next
         v_OpenDtDivers()
         v_OpenDtCouleurs()
-        F = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
-        F.Show()
-        F.TmrAlive.Enabled = False
-        Application.DoEvents()
+        F = FenetrePrincipale()
     End Sub
 
     ' A pick in a property grid's drop-down list as Mono makes it on a mouse click: the list's
@@ -128,9 +125,7 @@ Public Class ChoixEtSaisiesTests
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Cle_Presente = False
-        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
-        Global.Velox4.My.MyProject.Forms.FrmMajArticles = Nothing
+        Termine()
     End Sub
 
 End Class

@@ -54,10 +54,7 @@ Public Class DocumentsTraductionsTests
     ' The documents window, on the main window's current quote (job 5, with its client) as its
     ' reports need, shown.
     Private Function Documents() As FrmMajDocument
-        Dim F As FrmMajAffaires = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
-        F.Show()
-        F.TmrAlive.Enabled = False
-        Application.DoEvents()
+        Dim F As FrmMajAffaires = FenetrePrincipale()
         dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Clients VALUES ('DUPONT', 'Jean Dupont', '', '', '', '', '', '', '', '', '', 0, 0, '', '', '', '', '', '', '', '', '', '')", False)
         dsiDATA.Execute(GcnVelox, "UPDATE tbl_Affaires SET tClient = 'DUPONT' WHERE lNumero = 5", False)
         Gaffaire = TableAdapterAffaires.GetDataBylNumero(5)(0)
@@ -202,8 +199,7 @@ Public Class DocumentsTraductionsTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Cle_Presente = False
-        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+        Termine()
     End Sub
 
 End Class

@@ -138,7 +138,7 @@ Public Class EtourderiesTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+        Termine()
     End Sub
 
 End Class

@@ -14,10 +14,7 @@ Public Class FenetresMonoTests
     <Fact>
     Public Sub Liste_RendLaMainALaFenetrePrincipale()
         DemarreVeloxArticles()
-        Dim F As FrmMajAffaires = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
-        F.Show()
-        F.TmrAlive.Enabled = False
-        Application.DoEvents()
+        Dim F As FrmMajAffaires = FenetrePrincipale()
         For Each Ok As Boolean In {False, True}
             Repondre(Sub() Outil(F, "id_openaffaire", "UtbAffaire"),
                      Function(L As Form)
@@ -152,9 +149,7 @@ Public Class FenetresMonoTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Cle_Presente = False
-        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
-        Global.Velox4.My.MyProject.Forms.FrmMajArticles = Nothing
+        Termine()
     End Sub
 
 End Class

@@ -22,10 +22,7 @@ Public Class ImpressionTests
     Public Sub Devis_DeuxLignes_ApercuEtImpression()
         Dim Dir As String = DemarreVeloxArticles()
         dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Clients VALUES ('DUPONT', 'Jean Dupont', '', '', '', '', '', '12 rue des Lilas', '', '1000', 'Bruxelles', 0, 0, '', '', '', '', '', '', '', '', '', '')", False)
-        F = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
-        F.Show()
-        F.TmrAlive.Enabled = False
-        Application.DoEvents()
+        F = FenetrePrincipale()
         Outil("UtbAffaire", "id_newaffaire")
         F.upropAffaire.prop_DisplayValue(FrmMajAffaires.Gt_Grid_Client, 0, "DUPONT", 0, Nothing)
         F.upropAffaire.prop_DisplayValue(FrmMajAffaires.Gt_Grid_Document, 0, "", 1, Nothing)
@@ -99,8 +96,7 @@ Public Class ImpressionTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Cle_Presente = False
-        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+        Termine()
     End Sub
 
 End Class

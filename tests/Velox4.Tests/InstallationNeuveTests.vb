@@ -10,12 +10,8 @@ Public Class InstallationNeuveTests
     ' The main window shown as StartUp shows it, each message box answered with the next of
     ' Reponses.
     Private Function Affaires(ParamArray Reponses() As DialogResult) As FrmMajAffaires
-        Dim F As FrmMajAffaires = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
-        Repondre(Sub()
-                     F.Show()
-                     F.TmrAlive.Enabled = False
-                     Application.DoEvents()
-                 End Sub, Reponses)
+        Dim F As FrmMajAffaires = Nothing
+        Repondre(Sub() F = FenetrePrincipale(), Reponses)
         Return F
     End Function
 
@@ -163,8 +159,7 @@ Public Class InstallationNeuveTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Cle_Presente = False
-        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+        Termine()
     End Sub
 
 End Class

@@ -31,10 +31,7 @@ Public Class LignesAffaireTests
     ' Velox4 behind the check (a job 5, a range, FEN1 and OPT1), the main window on a new job for
     ' DUPONT in range 1 with the preferred decor Decor (none: 0), on the lines tab.
     Private Sub NouvelleAffaire(ByVal Decor As Integer)
-        F = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
-        F.Show()
-        F.TmrAlive.Enabled = False
-        Application.DoEvents()
+        F = FenetrePrincipale()
         Outil("id_newaffaire", "UtbAffaire")
         F.upropAffaire.prop_DisplayValue(FrmMajAffaires.Gt_Grid_Client, 0, "DUPONT", 0, Nothing)
         F.upropAffaire.prop_DisplayValue("cboGamme", 0, "", 1, Nothing)
@@ -132,8 +129,7 @@ Public Class LignesAffaireTests
 
     ' The next test starts on a new window and without the key.
     Public Sub Dispose() Implements IDisposable.Dispose
-        Cle_Presente = False
-        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+        Termine()
     End Sub
 
 End Class

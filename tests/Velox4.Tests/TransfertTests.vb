@@ -63,11 +63,7 @@ Public Class TransfertTests
         DemarreVelox()
         File.Copy(Zip, GtFichierTrfDATAZipAuto)
         Cle_Presente = True
-        Dim F As FrmMajAffaires = Global.Velox4.My.MyProject.Forms.FrmMajAffaires
-        Dim Messages As List(Of String) = Repondre(Sub()
-                                                       F.Show()
-                                                       F.TmrAlive.Enabled = False
-                                                   End Sub)
+        Dim Messages As List(Of String) = Repondre(Sub() FenetrePrincipale())
         ' Told of the new data, then that it is in and that Velox is to be started again.
         Assert.True(Messages.Count = 3, String.Join(" | ", Messages))
         Assert.Equal({"Termine", "Importation terminee! Relancer VELOX."}, Messages.Skip(1).ToArray)
@@ -138,8 +134,7 @@ Public Class TransfertTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Cle_Presente = False
-        Global.Velox4.My.MyProject.Forms.FrmMajAffaires = Nothing
+        Termine()
         Global.Velox4.My.MyProject.Forms.FrmImportExportAffaires = Nothing
     End Sub
 
