@@ -495,14 +495,15 @@ Public Class FrmImportsExportDonnees
                 Kill(GtFichierTrfDATAZip)
                 GtFichierTrfDATAZip = GtFichierTrfDATAZip.Replace(".*", ".ZIP")
             End If
-            ' The company file is only added when the database was zipped successfully and the
-            ' .dat file exists.
+            ' The company file, copied only when ChkParametres is checked, is added when the database
+            ' was zipped successfully, then removed so that no later export or import takes it.
             GBFichierTrfDATAMdbOk = evralixCompression.ZipFile(GtFichierTrfDATAZip, NomFichierTrfData, True)
             If GBFichierTrfDATAMdbOk = True Then
                 If d_FileExists(NomFichierDatSoc) Then
                     GBFichierTrfDATAMdbOk = evralixCompression.ZipFile(GtFichierTrfDATAZip, NomFichierDatSoc, False)
                 End If
             End If
+            File.Delete(NomFichierDatSoc)
             If GBFichierTrfDATAMdbOk Then
                 d_MessageOk(d_TraduitTexte("Voir Fichier #."), GtFichierTrfDATAZip, Msg_Icons.Information)
             Else

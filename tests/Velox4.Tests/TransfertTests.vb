@@ -71,6 +71,31 @@ Public Class TransfertTests
         VerifieDonnees()
     End Sub
 
+    ' Exported with Parametres, then without them: that second file, imported in a new install,
+    ' leaves its company settings as they were.
+    <Fact>
+    Public Sub Donnees_ExporteesSansParametresApresAvec()
+        DemarreVelox()
+        WriteFlag("E_Affaires_ProchainNumero", "9")
+        Dim F As New FrmImportsExportDonnees
+        Dim Parametres As Object = F.Controls.Find("ChkParametres", True).Single
+        Repondre(Sub()
+                     F.Show()
+                     Parametres.Checked = True
+                     F.BtnOk.PerformClick()
+                     Parametres.Checked = False
+                     CObj(F.Controls.Find("ChkDessins", True).Single).Checked = True
+                     F.BtnOk.PerformClick()
+                     F.Close()
+                 End Sub)
+        Dim Zip As String = GtFichierTrfDATAZip
+        DemarreVelox()
+        Dim Societe As String = File.ReadAllText(GtFichierSociete)
+        File.Copy(Zip, GtFichierTrfDATAZip)
+        Assert.Equal({"Confirmer_Importation", "Termine"}, Repondre(Sub() Appel(New FrmMenu, "FrmImpExpDonnees", True), DialogResult.Yes).ToArray)
+        Assert.Equal(Societe, File.ReadAllText(GtFichierSociete))
+    End Sub
+
     ' Job 5 of DUPONT, flagged for transfer, exported to VeloxTrfAff400.mdb, then imported from that
     ' file into a new install.
     <Fact>
