@@ -156,8 +156,8 @@ Partial Public Class FrmMajArticlesUtilisation3
     Private Sub FillFgMatieres()
         If dsiDATA.DataTableExists(v_mod_DbVelox.DataTableMatieres) Then
 
-            ' Sorted by name. Grid row n (row 0 is the header) shows MListMatieres(n - 1), and the
-            ' child fills index the list that way.
+            ' Sorted by name. Each grid row keeps its iMatiere in UserData, which the child fills
+            ' filter on.
             MListMatieres = v_mod_DbVelox.DataTableMatieres.AsEnumerable.OrderBy(Function(Matiere) Matiere.tMatiere).ToList
 
             ' This grid is not cleared first, so each call appends rows.
@@ -187,10 +187,10 @@ Partial Public Class FrmMajArticlesUtilisation3
         ' Only the header row is kept.
         FgGammes.Rows.Count = 1
 
-        ' Excludes the header and the last row. MListMatieres must already be filled by
-        ' FillFgMatieres.
+        ' Excludes the header and the last row. The selected row's UserData is its iMatiere, set
+        ' by FillFgMatieres or by SauverMatiere for a new entry.
         If FgMatieres.Row > 0 And FgMatieres.Row < FgMatieres.Rows.Count - 1 Then
-            MListGammes = v_mod_DbVelox.DataTableGammes.AsEnumerable.Where(Function(Gamme) Gamme.iMatiereValeur = MListMatieres(FgMatieres.Row - 1).iMatiere).OrderBy(Function(Gamme) Gamme.tGamme).ToList
+            MListGammes = v_mod_DbVelox.DataTableGammes.AsEnumerable.Where(Function(Gamme) Gamme.iMatiereValeur = FgMatieres.Rows(FgMatieres.Row).UserData).OrderBy(Function(Gamme) Gamme.tGamme).ToList
             ' Rows are listed only while MiMatiere is also above -1.
             If dsiDATA.RecordExist(MListGammes) And MiMatiere > -1 Then
                 Dim Row As Row
@@ -206,7 +206,7 @@ Partial Public Class FrmMajArticlesUtilisation3
                 If FgGammes.Rows.Count > 1 Then FgGammes.Rows(FgGammes.Rows.Count - 1).UserData = -1
             End If
         End If
-        ' Both children read FgGammes.Row and MListGammes, so they run after the gammes are
+        ' Both children read FgGammes.Row and its UserData, so they run after the gammes are
         ' filled. With no valid matière, FgGammes keeps only its header, and the children stay
         ' empty.
         FillFgFamilles()
@@ -223,9 +223,9 @@ Partial Public Class FrmMajArticlesUtilisation3
         If FgGammes.Row > 0 And FgGammes.Row < FgGammes.Rows.Count - 1 Then
 
             ' Filtered on both the selected matière and the selected gamme.
-            MListFamilles = v_mod_DbVelox.DataTableFamilles.AsEnumerable.Where(Function(Famille) Famille.iMatiereValeur = MListMatieres(FgMatieres.Row - 1).iMatiere And Famille.iGammeValeur = MListGammes(FgGammes.Row - 1).iGamme).OrderBy(Function(Famille) Famille.tFamille).ToList
-            ' Needs both MiMatiere and MiGamme above -1.
-            If dsiDATA.RecordExist(MListFamilles) And MiMatiere > -1 And MiGamme > -1 Then
+            MListFamilles = v_mod_DbVelox.DataTableFamilles.AsEnumerable.Where(Function(Famille) Famille.iMatiereValeur = FgMatieres.Rows(FgMatieres.Row).UserData And Famille.iGammeValeur = FgGammes.Rows(FgGammes.Row).UserData).OrderBy(Function(Famille) Famille.tFamille).ToList
+            ' Needs both MiMatiere and the selected range's key above -1.
+            If dsiDATA.RecordExist(MListFamilles) And MiMatiere > -1 And FgGammes.Rows(FgGammes.Row).UserData > -1 Then
                 Dim Row As Row
                 Dim Famille As Velox300.tbl_FamillesRow
                 For Each Famille In MListFamilles
@@ -248,8 +248,8 @@ Partial Public Class FrmMajArticlesUtilisation3
 
         If FgGammes.Row > 0 And FgGammes.Row < FgGammes.Rows.Count - 1 Then
             ' Same filter and row mapping as the familles.
-            MListDecors = v_mod_DbVelox.DataTableCouleurs.AsEnumerable.Where(Function(Decor) Decor.iMatiereValeur = MListMatieres(FgMatieres.Row - 1).iMatiere And Decor.iGammeValeur = MListGammes(FgGammes.Row - 1).iGamme).OrderBy(Function(Decor) Decor.tCouleur).ToList
-            If dsiDATA.RecordExist(MListDecors) And MiMatiere > -1 And MiGamme > -1 Then
+            MListDecors = v_mod_DbVelox.DataTableCouleurs.AsEnumerable.Where(Function(Decor) Decor.iMatiereValeur = FgMatieres.Rows(FgMatieres.Row).UserData And Decor.iGammeValeur = FgGammes.Rows(FgGammes.Row).UserData).OrderBy(Function(Decor) Decor.tCouleur).ToList
+            If dsiDATA.RecordExist(MListDecors) And MiMatiere > -1 And FgGammes.Rows(FgGammes.Row).UserData > -1 Then
                 Dim Row As Row
                 Dim Decor As Velox300.tbl_CouleursRow
                 For Each Decor In MListDecors
