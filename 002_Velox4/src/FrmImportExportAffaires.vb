@@ -316,6 +316,7 @@ Public Class FrmImportExportAffaires
         For LiBcle As Integer = 0 To LlListeClients.Count - 1
             LtArt = LlListeClients(LiBcle)
             LbErr = False
+            TableAdapterClients.FillBytAbrege(DataTableClients, LtArt)
             LrClientImp = DataTableClients.FindBytAbrege(LtArt)
             If dsiDATA.RecordExist(LrClientImp) Then
                 If Not LbVeloxTrfAff400 Then

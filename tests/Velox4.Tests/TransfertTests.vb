@@ -75,8 +75,20 @@ Public Class TransfertTests
     ' file into a new install.
     <Fact>
     Public Sub Affaire_ExporteePuisImportee()
+        ExporteImporteAffaire5("DUPONT")
+    End Sub
+
+    ' The same after MARTIN was the client picked last: job 5 still takes DUPONT along.
+    <Fact>
+    Public Sub Affaire_ExporteeAvecSonClientApresUnAutre()
+        ExporteImporteAffaire5("MARTIN")
+    End Sub
+
+    ' Job 5 exported with Montre the client picked last, then imported.
+    Private Sub ExporteImporteAffaire5(ByVal Montre As String)
         DemarreVelox()
         For Each Sql As String In {"INSERT INTO tbl_Clients (tAbrege, tNom) VALUES ('DUPONT', 'Dupont SA')",
+                                   "INSERT INTO tbl_Clients (tAbrege, tNom) VALUES ('MARTIN', 'Martin SARL')",
                                    "INSERT INTO tbl_Affaires (lNumero, tClient, bATransferer, curPrixBrut) VALUES (5, 'DUPONT', 1, 185)",
                                    "INSERT INTO tbl_Lignes (lAffaire, lOrdreSaisie, iNumero1, iNumeroVar, iNumero2, tReference, sPrix) VALUES (5, 1, 1, 0, 0, 'FEN1', 160)",
                                    "INSERT INTO tbl_Lignes (lAffaire, lOrdreSaisie, iNumero1, iNumeroVar, iNumero2, tReference, sPrix) VALUES (5, 2, 1, 0, 1, 'OPT1', 25)"}
@@ -85,7 +97,7 @@ Public Class TransfertTests
         ' What the main window holds with job 5 on screen when its Export tool is clicked.
         DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(5)
         DataTableLignes = TableAdapterLignes.GetDataBylAffaire(5)
-        DataTableClients = TableAdapterClients.GetDataBytAbrege("DUPONT")
+        DataTableClients = TableAdapterClients.GetDataBytAbrege(Montre)
         Dim Fichier As String = GtCheminTrf & "VeloxTrfAff400.mdb"
         d_cls_IniFiles.WriteIniStation(8, "Divers", "FichierTrfAffaires", Fichier)
         Dim E As FrmImportExportAffaires = Global.Velox4.My.MyProject.Forms.FrmImportExportAffaires
