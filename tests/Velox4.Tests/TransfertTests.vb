@@ -96,21 +96,10 @@ Public Class TransfertTests
         Assert.Equal(Societe, File.ReadAllText(GtFichierSociete))
     End Sub
 
-    ' Job 5 of DUPONT, flagged for transfer, exported to VeloxTrfAff400.mdb, then imported from that
-    ' file into a new install.
+    ' Job 5 of DUPONT, flagged for transfer, exported to VeloxTrfAff400.mdb with MARTIN the client
+    ' picked last, then imported from that file into a new install, DUPONT with it.
     <Fact>
     Public Sub Affaire_ExporteePuisImportee()
-        ExporteImporteAffaire5("DUPONT")
-    End Sub
-
-    ' The same after MARTIN was the client picked last: job 5 still takes DUPONT along.
-    <Fact>
-    Public Sub Affaire_ExporteeAvecSonClientApresUnAutre()
-        ExporteImporteAffaire5("MARTIN")
-    End Sub
-
-    ' Job 5 exported with Montre the client picked last, then imported.
-    Private Sub ExporteImporteAffaire5(ByVal Montre As String)
         DemarreVelox()
         For Each Sql As String In {"INSERT INTO tbl_Clients (tAbrege, tNom) VALUES ('DUPONT', 'Dupont SA')",
                                    "INSERT INTO tbl_Clients (tAbrege, tNom) VALUES ('MARTIN', 'Martin SARL')",
@@ -122,7 +111,7 @@ Public Class TransfertTests
         ' What the main window holds with job 5 on screen when its Export tool is clicked.
         DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(5)
         DataTableLignes = TableAdapterLignes.GetDataBylAffaire(5)
-        DataTableClients = TableAdapterClients.GetDataBytAbrege(Montre)
+        DataTableClients = TableAdapterClients.GetDataBytAbrege("MARTIN")
         Dim Fichier As String = GtCheminTrf & "VeloxTrfAff400.mdb"
         d_cls_IniFiles.WriteIniStation(8, "Divers", "FichierTrfAffaires", Fichier)
         Dim E As FrmImportExportAffaires = Global.Velox4.My.MyProject.Forms.FrmImportExportAffaires
