@@ -109,10 +109,12 @@ Public Class FrmImportExportAffaires
                     If d_Message(d_TraduitTexte("L'Affaire # Existe!"), Format(LiNumAffaire, "00/000000"), Msg_Icons.Question, _
                                  Msg_Buttons.YesNo, Msg_DefaultButtons.Default_Button1, Msg_Style.Application) = MsgBoxResult.Yes Then
                         ' The existing local job is deleted and committed before the imported copy
-                        ' is inserted at 301-304. Answering No skips both the job and its lines.
+                        ' is inserted below, and the screen's own row of that number is dropped.
+                        ' Answering No skips both the job and its lines.
                         LrAffaire.Delete()
                         TableAdapterAffaires.Update(LrAffaire)
-                        If DataTableAffaires.Contains(LrAffaire) Then DataTableAffaires.Removetbl_AffairesRow(LrAffaire)
+                        LrAffaire = DataTableAffaires.FindBylNumero(LiNumAffaire)
+                        If dsiDATA.RecordExist(LrAffaire) Then DataTableAffaires.Removetbl_AffairesRow(LrAffaire)
                     Else
                         LbErr = True
                     End If
@@ -128,6 +130,8 @@ Public Class FrmImportExportAffaires
                     LtArt = LrAffaireImp.tClient.Trim.ToUpper
                     If Not LlListeClients.Contains(LtArt) Then LlListeClients.Add(LtArt)
                     LlLigneImp = (From Ligne In DataTableLignesImp Where Ligne.lAffaire = LiNumAffaire Select Ligne).ToList
+                    ' The job on screen may be another one, so every line is read first.
+                    Call v_mod_DbVelox.v_OpenDtLignes()
                     LlLigneVlx = (From Ligne In DataTableLignes Where Ligne.lAffaire = LiNumAffaire Select Ligne).ToList
                     ' Local lines of this job are deleted first, so the imported lines replace
                     ' them instead of being added alongside.

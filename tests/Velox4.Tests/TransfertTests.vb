@@ -97,9 +97,8 @@ Public Class TransfertTests
     End Sub
 
     ' Job 5 of DUPONT, flagged for transfer, exported to VeloxTrfAff400.mdb with MARTIN the client
-    ' picked last, then imported from that file into a new install, DUPONT with it.
-    <Fact>
-    Public Sub Affaire_ExporteePuisImportee()
+    ' picked last. Returns the file.
+    Private Function ExporteAffaire() As String
         DemarreVelox()
         For Each Sql As String In {"INSERT INTO tbl_Clients (tAbrege, tNom) VALUES ('DUPONT', 'Dupont SA')",
                                    "INSERT INTO tbl_Clients (tAbrege, tNom) VALUES ('MARTIN', 'Martin SARL')",
@@ -131,32 +130,70 @@ Public Class TransfertTests
         E.Dispose()
         Assert.Equal({"Voir fichier '" & Fichier & "'"}, Messages.ToArray)
         Assert.False(TableAdapterAffaires.GetDataBylNumero(5).Single.bATransferer)
+        Return Fichier
+    End Function
 
-        ' The new install: the Import tool, the file picked in the file dialog, all jobs imported.
-        DemarreVelox()
-        DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(0)
-        DataTableLignes = TableAdapterLignes.GetDataBylAffaire(0)
+    ' The Import tool with job Affichee on screen, the file picked in the file dialog, all jobs
+    ' imported, each question answered with Reponse. Returns the messages.
+    Private Function ImporteAffaires(ByVal Fichier As String, ByVal Affichee As Integer, ByVal Reponse As DialogResult) As List(Of String)
+        DataTableAffaires = TableAdapterAffaires.GetDataBylNumero(Affichee)
+        DataTableLignes = TableAdapterLignes.GetDataBylAffaire(Affichee)
         Dim I As FrmImportExportAffaires = Global.Velox4.My.MyProject.Forms.FrmImportExportAffaires
         I.MbImportation = True
         Dim Fd As Type = GetType(FileDialog)
-        Messages = Repondre(Sub() I.ShowDialog(),
-                            Function(Fenetre As Form)
-                                If Fenetre.GetType.Name = "DialogForm" Then
-                                    CType(Fd.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I.Ofd), ComboBox).Text = Fichier
-                                    CType(Fd.GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I.Ofd), Button).PerformClick()
-                                ElseIf TypeOf Fenetre Is FrmImportExportAffaires AndAlso I.LstListe.Items.Count > 0 AndAlso I.LstAtraiter.Items.Count = 0 Then
-                                    I.BtnTous.PerformClick()
-                                    I.BeginInvoke(New Action(AddressOf I.BtnOk.PerformClick))
-                                End If
-                                Return False
-                            End Function)
+        Dim Clique As Boolean = False
+        ImporteAffaires = Repondre(Sub() I.ShowDialog(),
+                                   Function(Fenetre As Form)
+                                       If Fenetre.GetType.Name = "DialogForm" Then
+                                           CType(Fd.GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I.Ofd), ComboBox).Text = Fichier
+                                           CType(Fd.GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I.Ofd), Button).PerformClick()
+                                       ElseIf TypeOf Fenetre Is FrmImportExportAffaires AndAlso I.LstListe.Items.Count > 0 AndAlso I.LstAtraiter.Items.Count = 0 Then
+                                           I.BtnTous.PerformClick()
+                                           I.BeginInvoke(New Action(Sub()
+                                                                        Clique = True
+                                                                        I.BtnOk.PerformClick()
+                                                                    End Sub))
+                                       End If
+                                       ' Still open after Ok with no message over it: the import broke off.
+                                       Return Clique AndAlso Fenetre Is I AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(F) F.GetType.Name = "MessageBoxForm")
+                                   End Function, Reponse, Reponse)
         I.Dispose()
-        Assert.Equal({"Termine!"}, Messages.ToArray)
+    End Function
+
+    ' Job 5 as exported (lines FEN1 and OPT1, client Dupont SA) is in the database.
+    Private Sub VerifieAffaire()
         Dim Affaire = TableAdapterAffaires.GetDataBylNumero(5).Single
         Assert.Equal("DUPONT", Affaire.tClient)
         Assert.Equal(185D, Affaire.curPrixBrut)
         Assert.Equal({"FEN1", "OPT1"}, TableAdapterLignes.GetDataBylAffaire(5).OrderBy(Function(L) L.lOrdreSaisie).Select(Function(L) L.tReference).ToArray)
         Assert.Equal("Dupont SA", TableAdapterClients.GetDataBytAbrege("DUPONT").Single.tNom)
+    End Sub
+
+    ' The exported job imported into a new install, DUPONT with it.
+    <Fact>
+    Public Sub Affaire_ExporteePuisImportee()
+        Dim Fichier As String = ExporteAffaire()
+        DemarreVelox()
+        Assert.Equal({"Termine!"}, ImporteAffaires(Fichier, 0, DialogResult.Yes).ToArray)
+        VerifieAffaire()
+    End Sub
+
+    ' The same file imported again over a changed job 5, client and lines, answering Yes to
+    ' replace them: first with job 0 on screen, then with job 5 itself on screen.
+    <Fact>
+    Public Sub Affaire_ImporteeRemplaceLaLocale()
+        Dim Fichier As String = ExporteAffaire()
+        DemarreVelox()
+        ImporteAffaires(Fichier, 0, DialogResult.Yes)
+        For Each Affichee As Integer In {0, 5}
+            For Each Sql As String In {"UPDATE tbl_Affaires SET curPrixBrut = 1 WHERE lNumero = 5",
+                                       "UPDATE tbl_Lignes SET tReference = 'X' WHERE lAffaire = 5",
+                                       "UPDATE tbl_Clients SET tNom = 'Autre' WHERE tAbrege = 'DUPONT'"}
+                dsiDATA.Execute(GcnVelox, Sql, False)
+            Next
+            Assert.Equal({"L'Affaire 00/000005 Existe!", "Le Client DUPONT existe!", "Termine!"}, ImporteAffaires(Fichier, Affichee, DialogResult.Yes).ToArray)
+            VerifieAffaire()
+        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
