@@ -672,7 +672,7 @@ Public Class FrmMajClients
             Bouton = d_Message(tMess, "", Msg_Icons.Question, d_mod_Messages.Msg_Buttons.YesNoCancel, d_mod_Messages.Msg_DefaultButtons.Default_Button1, d_mod_Messages.Msg_Style.Application)
             Select Case Bouton
                 Case MsgBoxResult.Yes
-                    bRetour = InitSauverClient()
+                    bRetour = Not InitSauverClient()
                 Case MsgBoxResult.No
                     GbAnnule = True
                 Case MsgBoxResult.Cancel

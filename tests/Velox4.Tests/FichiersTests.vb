@@ -41,6 +41,23 @@ Public Class FichiersTests
     End Sub
 
     <Fact>
+    Public Sub Client_OuiASauverPuisNouveau()
+        ' Nouveau after an edit, Yes to "Sauver ?": the typed client is saved and the new record
+        ' starts (AnnulerDeplacement reads InitSauverClient's True as "go on").
+        DemarreVelox()
+        Dim F As New FrmMajClients
+        F.Show()
+        Application.DoEvents()
+        Outil(F, "id_nouveau")
+        F.UpropClient.prop_DisplayValue("tAbrege", 0, "DUPONT", 0, Nothing)
+        Appel(F, "UpropClient_prop_AfterEdit", "tAbrege", 0S, "DUPONT")
+        Repondre(Sub() Outil(F, "id_nouveau"), DialogResult.Yes)
+        Assert.Equal(1, TableAdapterClients.GetData().Count)
+        Assert.Equal("", CStr(F.UpropClient.prop_ReadValue("tAbrege", 0)).Trim)
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub Article_GrilleLargeurHauteur()
         ' An article file with articles in it (the window opens on the first), no key needed here.
         DemarreVeloxArticles()
