@@ -60,6 +60,7 @@ Partial Public Class FrmMajAffaires
         upropAffaire.prop_DisplayValue(Me.Mt_Grid_PrixRemisable, 0, 0, 0, Nothing)
         upropAffaire.prop_DisplayValue(Me.Mt_Grid_Remise, 0, 0, 0, Nothing)
         upropAffaire.prop_DisplayValue(Me.Mt_Grid_TauxRemise, 0, 0, 0, Nothing)
+        sTauxRemise = 0
         upropAffaire.prop_DisplayValue(Me.Mt_Grid_PrixNet, 0, 0, 0, Nothing)
         If Gb_TauxTVA Then
             upropAffaire.prop_DisplayValue(Me.Mt_Grid_TauxTVA, 0, 0, 0, Nothing)
@@ -74,6 +75,7 @@ Partial Public Class FrmMajAffaires
         upropAffaire.prop_DisplayValue(Me.Mt_Grid_PrixAPayer, 0, 0, 0, Nothing)
         ' A non-numeric coefficient setting gives 0 through Val.
         upropAffaire.prop_DisplayValue(Me.Mt_Grid_Coefficient, 0, Val(txtCoefficient), 0, Nothing)
+        prixCoefficientVente = Val(txtCoefficient)
         If Gb_TauxTVA Then upropAffaire.prop_DisplayValue(Gt_Grid_TVA, 0, "", CInt(Val(PremierTVA)), Nothing)
         upropAffaire.prop_DisplayValue(Me.Mt_Grid_TypePrix, 0, "", GoOptTypePrix, Nothing)
         upropAffaire.prop_DisplayValue(Mt_Grid_Etat, 0, "", PremierEtat, Nothing)

@@ -318,6 +318,7 @@ Partial Public Class FrmMajAffaires
                 ' The client's discount rate always overwrites the job's rate. The coefficient
                 ' below is copied only when it is positive, so a zero keeps the current one.
                 upropAffaire.prop_DisplayValue(Mt_Grid_TauxRemise, 0, InfosClient.sRemise)         ' 18/12/07
+                zTauxRemiseModifie()
                 If InfosClient.sCoefficientVente > 0 Then                                      ' 23/05/05
                     upropAffaire.prop_DisplayValue(Mt_Grid_Coefficient, 0, InfosClient.sCoefficientVente)
                     prixCoefficientVente = InfosClient.sCoefficientVente                       ' 09/05/05

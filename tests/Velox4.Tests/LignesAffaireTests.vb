@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ' Lines of a job in the main window (FrmMajAffaires), behind the licence check: a line in a job
-' with a preferred decor, an option added under a line that is not the last, and the deletion of
-' a main line with and without a variant.
+' with a preferred decor, an option added under a line that is not the last, the deletion of
+' a main line with and without a variant, and a new job's line priced as the job shows.
 Public Class LignesAffaireTests
     Implements IDisposable
 
@@ -125,6 +125,20 @@ Public Class LignesAffaireTests
         F.ActiverLigne(1)
         Outil("id_supprimer")
         Assert.Equal(0, DataTableWorkLignes.Count)
+    End Sub
+
+    ' A new job after one for DUPONT (10 %, coefficient 25), then for MARTIN (5 %): its line is priced
+    ' with the coefficient and rate the job shows (0 and 5 %), FEN1 at 160, net 152.
+    <Fact>
+    Public Sub NouvelleAffaire_CoefficientEtRemiseAffiches()
+        DemarreVeloxArticles()
+        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Clients (tAbrege, sRemise, sCoefficientVente) VALUES ('DUPONT', 10, 25), ('MARTIN', 5, 0)", False)
+        FenetrePrincipale().zTraiterClient("DUPONT")
+        NouvelleAffaire(0)
+        F.zTraiterClient("MARTIN")
+        Ligne("id_nouvelleligne", "FEN1")
+        Assert.Equal(160.0, DataTableWorkLignes.Single.sPrix, 2)
+        Assert.Equal(152.0, DataTableWorkLignes.Single.sPrixNet, 2)
     End Sub
 
     ' The next test starts on a new window and without the key.
