@@ -114,7 +114,7 @@ INSERT INTO tbl_FlagDefinition (bFlagStation, tNomFlag, tTypeFlag, tValeurParDef
 (0, 'E_Documents_SigleDevise', 'T', '€'),
 (0, 'E_Lignes_FiltrerOptionsAuto', 'B', '0'),
 (0, 'E_NumLigne_Sur_Tvw', 'B', '0'),
-(0, 'E_Prix_Coefficient', 'S', '1'),
+(0, 'E_Prix_Coefficient', 'S', '0'),
 (0, 'E_Prix_Courseuro', 'S', '1'),
 (0, 'E_Prix_TypeCalcul', 'O', '0'),
 (0, 'E_Prix_TypePrix', 'O', '1'),
