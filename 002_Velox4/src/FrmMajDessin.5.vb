@@ -246,7 +246,6 @@ Partial Public Class FrmMajDessin
         Else
             Call txtH_UltraLostFocus(sender)
         End If
-        sender.Select
     End Sub
 
     Public Sub TxtL_LostFocus(sender As Object, e As EventArgs)
@@ -255,7 +254,6 @@ Partial Public Class FrmMajDessin
         Else
             Call txtH_UltraLostFocus(sender)
         End If
-        sender.Select
     End Sub
 
     Private Sub txtH_UltraLostFocus(ByRef TxtBox As TextBox)
