@@ -9,7 +9,7 @@ Partial Public Class FrmMajAffaires
     Private Sub AfficherLigne()
         'On protège cette procédure aussi
         If bNotRefresh = True Then Exit Sub
-        Dim bEmpecherMakeArticle As Boolean
+        Dim bEmpecherMakeArticle, bDessinFait As Boolean
         bNotRefresh = True
         Dim sNumero As String = String.Empty
         Dim sExposant As String = String.Empty
@@ -237,6 +237,7 @@ Partial Public Class FrmMajAffaires
             If Ligne.iTypeLigne = evralixTypeLigne.DevisVelox And Me.Visible = True Then
                 If Trim(upropLignes.prop_ReadText(Mt_Grid_Description)) = "" And Trim(TxtDessin.Text) = "" Then
                     PicDessin_DblClick()
+                    bDessinFait = Trim(TxtDessin.Text) <> ""
                 End If
             End If
 
@@ -256,7 +257,8 @@ Partial Public Class FrmMajAffaires
                     zModification(True)
                 End If
             Else
-                zModification(False)
+                ' A drawing made above leaves the line changed, so it is saved.
+                zModification(bDessinFait)
             End If
 
             zActiverRemarque()

@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ' Lines of a job in the main window (FrmMajAffaires), behind the licence check: a line in a job
-' with a preferred decor, an option added under a line that is not the last, and the deletion of
-' a main line with and without a variant.
+' with a preferred decor, an option added under a line that is not the last, the deletion of a
+' main line with and without a variant, and a new off-tariff line's drawing kept.
 Public Class LignesAffaireTests
     Implements IDisposable
 
@@ -125,6 +125,34 @@ Public Class LignesAffaireTests
         F.ActiverLigne(1)
         Outil("id_supprimer")
         Assert.Equal(0, DataTableWorkLignes.Count)
+    End Sub
+
+    ' A new off-tariff line drawn in the editor it opens (2 by 1, 1500 x 1300, Enregistrer), then
+    ' left for a new line: the leaving asks to save it, and it is saved with its sizes and drawing.
+    <Fact>
+    Public Sub HorsTarif_DessinNeufSauveEnQuittant()
+        DemarreVeloxArticles()
+        NouvelleAffaire(0)
+        ' The grid dialog once Shown has drawn its highlight (which leaves Redraw off), then the
+        ' editor once the grid dialog is gone; each once.
+        Dim Vus As New HashSet(Of Form)
+        Repondre(Sub() Harness.Outil(F, "id_nouvellehorstarif", "UtbLignes"),
+                 Function(Fenetre)
+                     Dim Grille = TryCast(Fenetre, FrmNombreCases), Editeur = TryCast(Fenetre, FrmMajDessin)
+                     If Grille IsNot Nothing AndAlso Grille.Visible AndAlso Not Grille.FgCases.Redraw AndAlso Vus.Add(Grille) Then
+                         Grille.NumLarg.Value = 2 : Grille.NumHaut.Value = 1 : Grille.BtnOk.PerformClick()
+                     ElseIf Editeur IsNot Nothing AndAlso Editeur.Visible AndAlso Not Application.OpenForms.OfType(Of FrmNombreCases).Any(Function(N) N.Visible) AndAlso Vus.Add(Editeur) Then
+                         Harness.Outil(Editeur, "id_terminer")
+                         Editeur.TxtLargeur.Text = "1500" : Editeur.TxtHauteur.Text = "1300"
+                         Appel(Editeur, "ValideLargeurHauteur")
+                         Harness.Outil(Editeur, "id_sauver")
+                     End If
+                     Return False
+                 End Function)
+        Assert.Equal({d_TraduitTexte("ModificationsNonSauvees!Sauver?")}, Outil("id_nouvelleligne").ToArray)
+        Dim HorsTarif = DataTableWorkLignes.Single(Function(w) w.iTypeLigne = 2)
+        Assert.Equal({1500S, 1300S}, {HorsTarif.iDimension1, HorsTarif.iDimension2})
+        Assert.False(HorsTarif.IsbinVLXNull)
     End Sub
 
     ' The next test starts on a new window and without the key.
