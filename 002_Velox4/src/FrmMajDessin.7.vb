@@ -34,6 +34,7 @@ Partial Public Class FrmMajDessin
                 ' Création depuis une ligne
                 InitialiseEcran()
                 AfficheBarres(False)
+                SauverSupprimerDisabled()
                 FrmNombresCase()
                 If NbCasesTot <> 0 Then
                     CheckMinValue(TxtLargeur, CStr(LitCote(FrmMajAffaires.AffTxtLargeur.Text)))
