@@ -224,7 +224,7 @@ Partial Public Class FrmMajAffaires
         Numero1 = Ligne.iNumero1
         NumeroVar = Ligne.iNumeroVar
         Numero2 = Ligne.iNumero2
-        CollerGamme = Ligne.iGamme
+        CollerGamme = Ligne.iGammePere
         bCollerOption = Numero2 <> 0
 
         DeleteAll(GcnWork, "DELETE * FROM tbl_CopieLignes", False)
@@ -239,6 +239,8 @@ Partial Public Class FrmMajAffaires
             zModification()
             CalculPrixTotalAffaire()
             CalculPrixEcranAffaire()
+            ' With no line current, a main line is pasted at once, an option once a line is picked.
+            UtbLignes.Tools.Item("id_collerligne").SharedProps.Enabled = Not bCollerOption
         Else
             zActiverDesactiverZones()
         End If

@@ -370,13 +370,12 @@ Partial Public Class FrmMajAffaires
                 End If
                 MbRowDim1Enabled = True
             Else
-                ' Disabling a row resets both its primary and secondary values to 0, and resets
-                ' the metric/imperial display.
+                ' Disabling a row resets both its primary and secondary values to 0; the other
+                ' row keeps its value.
                 upropLignes.prop_DisplayValue(Mt_Grid_Dimension1, , 0)
                 upropLignes.prop_Disable(Mt_Grid_Dimension1, 0, True)
                 upropLignes.prop_DisplayValue(Mt_Grid_Dimension1Sec, , 0)
                 upropLignes.prop_Disable(Mt_Grid_Dimension1Sec, 0, True)
-                ShowCoteMetImp(0, 0)
                 MbRowDim1Enabled = False
             End If
         End If
@@ -395,7 +394,6 @@ Partial Public Class FrmMajAffaires
                 upropLignes.prop_DisplayValue(Mt_Grid_Dimension2Sec, , 0)
 
                 upropLignes.prop_Disable(Mt_Grid_Dimension2Sec, 0, True)
-                ShowCoteMetImp(0, 0)
 
                 MbRowDim2Enabled = False
             End If

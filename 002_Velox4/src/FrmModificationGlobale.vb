@@ -64,14 +64,16 @@ Public Class FrmModificationGlobale
                 ' Runs even when no line changed, whenever the lines table exists and has rows.
                 FrmMajAffaires.UpdateWorkLignes(v_mod_DbWork.DataTableWorkLignes, v_mod_DbWork.TableAdapterWorkLignes, DataRowState.Modified)
 
-                ' Totals and the screen figures are recalculated only if at least one line got a
-                ' new colour.
+                ' Totals and the screen figures are recalculated, and the job marked changed, only if
+                ' at least one line got a new colour.
                 If ChangementDecor Then
                     'Recalculer les lignes de prix
                     v_mod_DiversPrix.CalculerPrixLignes(0, 0, True)
                     FrmMajAffaires.CalculPrixTotalAffaire()
                     FrmMajAffaires.CalculPrixEcranAffaire()
                     CtrlProp.prop_RowChanged_Clear()
+                    FrmMajAffaires.bModificationLignes = True
+                    FrmMajAffaires.Modification(True)
                 End If
             End If
         End If

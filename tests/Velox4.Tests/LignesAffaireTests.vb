@@ -2,8 +2,9 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ' Lines of a job in the main window (FrmMajAffaires), behind the licence check: a line in a job
-' with a preferred decor, an option added under a line that is not the last, and the deletion of
-' a main line with and without a variant.
+' with a preferred decor, an option added under a line that is not the last, the deletion of a
+' main line with and without a variant, cut and copy then paste, the global decor replacement and
+' a width-only line shown after a width x height line.
 Public Class LignesAffaireTests
     Implements IDisposable
 
@@ -13,6 +14,12 @@ Public Class LignesAffaireTests
     ' list accepted. Returns the texts of the message boxes shown.
     Private Function Outil(ByVal Cle As String, Optional ByVal Barre As String = "UtbLignes") As List(Of String)
         Return Repondre(Sub() Harness.Outil(F, Cle, Barre), AddressOf Accepter, DialogResult.Yes, DialogResult.Yes)
+    End Function
+
+    ' Whether the tool Cle of the toolbar Barre is enabled, so that its key works.
+    Private Function Offert(ByVal Cle As String, Optional ByVal Barre As String = "UtbLignes") As Boolean
+        Dim Utb As Object = GetType(FrmMajAffaires).GetProperty(Barre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
+        Return Utb.Tools(Cle).SharedProps.Enabled
     End Function
 
     Private Function Accepter(ByVal Fenetre As Form) As Boolean
@@ -125,6 +132,75 @@ Public Class LignesAffaireTests
         F.ActiverLigne(1)
         Outil("id_supprimer")
         Assert.Equal(0, DataTableWorkLignes.Count)
+    End Sub
+
+    ' A line with its option cut: Coller is offered at once, as after a copy, and brings both back.
+    <Fact>
+    Public Sub Couper_LigneAvecOptionCollee()
+        DemarreVeloxArticles()
+        NouvelleAffaire(0)
+        Ligne("id_nouvelleligne", "FEN1")
+        Ligne("id_nouvelleoption", "OPT1")
+        F.ActiverLigne(1)
+        Outil("id_couperligne")
+        Assert.Empty(DataTableWorkLignes)
+        Assert.True(Offert("id_collerligne"))
+        Outil("id_collerligne")
+        Assert.Equal({"1.0 FEN1", "1.1 OPT1"}, DataTableWorkLignes.Select(Function(w) w.iNumero1 & "." & w.iNumero2 & " " & w.tReference).ToArray)
+    End Sub
+
+    ' An option without range copied from line 1 is offered for pasting under line 2 of the
+    ' same range.
+    <Fact>
+    Public Sub CopierOptionSansGamme_ColleeSousUneAutreLigne()
+        DemarreVeloxArticles()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Articles SET iGamme = 0 WHERE tReference = 'OPT1'", False)
+        v_OpenDtArticles()
+        NouvelleAffaire(0)
+        Ligne("id_nouvelleligne", "FEN1")
+        Ligne("id_nouvelleligne", "FEN1")
+        F.ActiverLigne(1)
+        Ligne("id_nouvelleoption", "OPT1")
+        Outil("id_copierligne")
+        F.ActiverLigne(2)
+        Assert.True(Offert("id_collerligne"))
+    End Sub
+
+    ' The global decor replacement (Blanc -> Chene) on a saved job changes the job, so
+    ' Enregistrer is offered and saves the new decor.
+    <Fact>
+    Public Sub ModificationGlobale_DecorEnregistre()
+        DemarreVeloxArticles()
+        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Couleurs VALUES ('Blanc', 7, 0, 0, 10)", False)
+        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Couleurs VALUES ('Chene', 8, 0, 0, 20)", False)
+        v_OpenDtCouleurs()
+        NouvelleAffaire(7)
+        Ligne("id_nouvelleligne", "FEN1")
+        Outil("id_saveaffaire", "UtbAffaire")
+        Dim G As New FrmModificationGlobale
+        G.Show()
+        G.CtrlProp.prop_DisplayValue("D1", 0, "", 7, Nothing)
+        G.CtrlProp.prop_DisplayValue("N1", 0, "", 8, Nothing)
+        Repondre(Sub() Appel(G, "Appliquer"))
+        G.Close()
+        Assert.True(Offert("id_saveaffaire", "UtbAffaire"))
+        Outil("id_saveaffaire", "UtbAffaire")
+        Assert.Equal(8S, TableAdapterLignes.GetDataBylAffaire(Gaffaire.lNumero).Single.iCouleur)
+    End Sub
+
+    ' A width-only line (OPT1 made a width-only article) shown after a width x height line keeps
+    ' its stored width.
+    <Fact>
+    Public Sub LigneLargeurSeule_ApresLargeurHauteur_GardeSaLargeur()
+        DemarreVeloxArticles()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Articles SET iUtilisation = 0, iDimensions = 2 WHERE tReference = 'OPT1'", False)
+        v_OpenDtArticles()
+        NouvelleAffaire(0)
+        Ligne("id_nouvelleligne", "FEN1")
+        Ligne("id_nouvelleligne", "OPT1")
+        F.ActiverLigne(1)
+        F.ActiverLigne(2)
+        Assert.Equal(1200, CInt(F.upropLignes.prop_ReadValue("nDimension1", 0)))
     End Sub
 
     ' The next test starts on a new window and without the key.
