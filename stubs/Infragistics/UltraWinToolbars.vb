@@ -138,7 +138,7 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
             For Each it As ToolStripItem In Items
                 If Not TypeOf it Is ToolStripControlHost Then it.Text = _caption
                 it.Enabled = _enabled
-                it.Available = _visible
+                it.Visible = _visible
                 it.ToolTipText = _tip
                 Dim mi As ToolStripMenuItem = TryCast(it, ToolStripMenuItem)
                 If mi IsNot Nothing AndAlso _shortcut <> Shortcut.None Then
@@ -553,8 +553,9 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
             Dim mtb As New MaskedTextBox(mask.ToString)
             mtb.PromptChar = r.PromptChar
             mtb.TextMaskFormat = MaskFormat.IncludeLiterals
+            mtb.InsertKeyMode = InsertKeyMode.Overwrite
             Dim h As New ToolStripControlHost(mtb)
-            If InstanceProps.Width > 0 Then h.Width = InstanceProps.Width
+            mtb.MinimumSize = New Size(If(InstanceProps.Width > 0, InstanceProps.Width, TextRenderer.MeasureText(If(r.MaskInput, ""), SystemFonts.MenuFont).Width + 8), 0)
             Return h
         End Function
 
@@ -1026,7 +1027,7 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
                 ElseIf TextBoxTool.Box(it) IsNot Nothing Then
                     Dim tx As TextBoxBase = TextBoxTool.Box(it)
                     AddHandler tx.TextChanged, Sub(s, e) TextChanged(t, tx)
-                    AddHandler tx.Enter, Sub(s, e) RaiseEvent BeforeToolEnterEditMode(Me, New BeforeToolEnterEditModeEventArgs(t))
+                    AddHandler tx.Enter, Sub(s, e) tx.BeginInvoke(Sub() RaiseEvent BeforeToolEnterEditMode(Me, New BeforeToolEnterEditModeEventArgs(t)))
                     AddHandler tx.KeyDown, Sub(s, e) RaiseEvent ToolKeyDown(Me, New ToolKeyEventArgs(t, e.KeyData))
                 Else
                     AddHandler it.Click, Sub(s, e) Click(t)
