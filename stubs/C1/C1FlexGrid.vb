@@ -182,15 +182,17 @@ Namespace Global.C1.Win.C1FlexGrid
         If IsBound(r, col) Then
           Dim p As PropertyDescriptor = mCols(col).Prop
           value = ConvertTo(value, If(Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType))
-          p.SetValue(r.DataItem, If(value, DBNull.Value))
+          If value IsNot Refused Then p.SetValue(r.DataItem, If(value, DBNull.Value))
         Else
-          r.C(col).Value = ConvertTo(value, t)
+          value = ConvertTo(value, t)
+          If value IsNot Refused Then r.C(col).Value = value
         End If
         Invalidate()
       End Set
     End Property
 
-    ''' <summary>Values take the column's data type when they convert; "" becomes Nothing for a typed column.</summary>
+    Private Shared ReadOnly Refused As New Object
+    ''' <summary>Values take the column's data type; "" becomes Nothing for a typed column; one that does not convert is Refused, and the cell keeps its value.</summary>
     Private Shared Function ConvertTo(ByVal v As Object, ByVal t As Type) As Object
       If t Is Nothing OrElse v Is Nothing OrElse TypeOf v Is DBNull OrElse t Is GetType(Object) OrElse t.IsInstanceOfType(v) Then Return v
       If TypeOf v Is String AndAlso CStr(v).Trim = "" AndAlso t IsNot GetType(String) Then Return Nothing
@@ -198,7 +200,7 @@ Namespace Global.C1.Win.C1FlexGrid
         If t Is GetType(Boolean) Then Return CBool(v)
         Return Convert.ChangeType(v, t, Globalization.CultureInfo.CurrentCulture)
       Catch ex As Exception
-        Return v
+        Return Refused
       End Try
     End Function
 

@@ -507,7 +507,9 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
             Dim tb As New ToolStripTextBox
             Dim r As TextBoxTool = DirectCast(Root, TextBoxTool)
             If r.MaxLength > 0 Then tb.MaxLength = r.MaxLength
-            If InstanceProps.Width > 0 Then tb.Width = InstanceProps.Width
+            ' Mono sizes a tool strip's text box to its text: the box keeps the tool's width.
+            If InstanceProps.Width > 0 Then tb.TextBox.MinimumSize = New Size(InstanceProps.Width, 0)
+            tb.TextBox.MaximumSize = tb.TextBox.MinimumSize
             Return tb
         End Function
 
