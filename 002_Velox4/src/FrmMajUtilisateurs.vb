@@ -48,7 +48,6 @@ Public Class FrmMajUtilisateurs
     End Sub
 
     Private Sub Annuler()
-        Dim ItemSel As String = Liste.SelectedItems.First.Key
         Liste.SelectedItems.Clear()
         Liste.SelectedItems.Add(Liste.Items.Item(0))
     End Sub

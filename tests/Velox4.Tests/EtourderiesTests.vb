@@ -114,7 +114,8 @@ Public Class EtourderiesTests
     End Sub
 
     ' Users window, opened on the administrator: Nouveau, initials, name and password, Sauver with
-    ' "Administrateur" unticked; that user then logs in without administrator rights.
+    ' "Administrateur" unticked (then Nouveau and Annuler); that user then logs in without
+    ' administrator rights.
     <Fact>
     Public Sub Utilisateur_NouveauSansDroitsAdministrateur()
         DemarreVelox()
@@ -128,6 +129,10 @@ Public Class EtourderiesTests
         F.TxtPassword.Text = "secret"
         Assert.Empty(Repondre(Sub() Outil(F, "id_sauver")))
         Assert.False(F.ChkAdmin.Checked)
+        ' Nouveau then Annuler after the save: back on the first user.
+        Outil(F, "id_nouveau")
+        Outil(F, "id_annuler")
+        Assert.Equal("ADMIN", F.TxtInitiales.Text.Trim)
         F.Close()
         Dim U As New FrmUtilisateur
         U.txtInitiales.Text = "JD"
