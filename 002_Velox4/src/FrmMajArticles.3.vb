@@ -120,6 +120,7 @@ Partial Public Class FrmMajArticles
         If dsiDATA.RecordExist(ListArticles) = True Then
             IndiceArt = 0
             MbNewArt = False
+            bAjout = False
             If ListArticles.Count > 0 Then
                 v_mod_DbVelox.Garticle = ListArticles.Item(IndiceArt)
             End If
@@ -139,6 +140,7 @@ Partial Public Class FrmMajArticles
         If AnnulerDeplacement() = True Then Exit Sub
 
         MbNewArt = False
+        bAjout = False
         ' On an empty list IndiceArt becomes -1, and the buttons are still set as if the last
         ' article were shown.
         IndiceArt = ListArticles.Count - 1
@@ -431,6 +433,7 @@ Partial Public Class FrmMajArticles
 
         IndiceArt -= 1
         MbNewArt = False
+        bAjout = False
 
         ' The index is clamped at 0, so Precedent on the first article shows it again.
         If IndiceArt < 0 Then IndiceArt = 0

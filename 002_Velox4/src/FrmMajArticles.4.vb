@@ -24,6 +24,7 @@ Partial Public Class FrmMajArticles
         iFin = ListArticles.Count - 1
         IndiceArt += 1    'déplacement dans la liste
         MbNewArt = False
+        bAjout = False
         ' The index is clamped to the last item. On an empty list iFin is -1, so IndiceArt ends at
         ' -1 and the Count check below keeps Item from being called.
         If IndiceArt > iFin Then IndiceArt = iFin

@@ -87,11 +87,13 @@ Public Class ChoixEtSaisiesTests
         Appel(A, "txtLargeurMaximum_LostFocus", A.txtLargeurMaximum, EventArgs.Empty)
         Assert.Empty(Repondre(Sub() Outil(A, "id_sauver")))
         Assert.Equal(1600S, TableAdapterArticles.GetData().FindBytReference("FEN1").iLargeurMaximum)
-        ' Reopened: the next article, then back.
-        Outil(A, "id_suivant")
+        ' Reopened after Nouveau: the next article, then back, saved again as itself.
+        Outil(A, "id_nouveau")
+        Assert.Empty(Repondre(Sub() Outil(A, "id_suivant")))
         Outil(A, "id_precedent")
         Assert.Equal("FEN1", A.TxtReference.Text)
         Assert.Equal(1600, CInt(A.txtLargeurMaximum.Value))
+        Assert.Empty(Repondre(Sub() Outil(A, "id_sauver")))
         A.Close()
     End Sub
 
