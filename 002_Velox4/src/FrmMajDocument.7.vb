@@ -77,6 +77,7 @@ Partial Public Class FrmMajDocument
             UpropDoc.prop_DisplayValue(Mt_Grid_TitreSignataire, 0, MDoc.tTitreSignataire)
             UpropDoc.prop_DisplayValue(Mt_Grid_NomSignataire, 0, MDoc.tNomSignataire)
             UpropDoc.prop_DisplayValue(Mt_Grid_UseRespDossier, 0, MDoc.bUtiliserRespDossier)
+            MbUseRespDossier = MDoc.bUtiliserRespDossier
 
             ' Called after the company fields and before the section lookups below, with 0 for a
             ' standard layout and -1 for a custom one.
