@@ -297,11 +297,14 @@ Public Class FrmImpDoc
 
         ' Mise à jour de la date de devis
         If dsiDATA.RecordExist(Gaffaire) Then
-            ' The date is saved only for an existing case, then shown on the case form with the
-            ' "G" format (short date and long time in the current culture).
+            ' The date is saved only for an existing case. It is shown on the case form with the
+            ' "G" format (short date and long time in the current culture) first, since
+            ' SauverAffaire reads it back from there; the job's row is then written as the quick
+            ' print writes it.
             Gaffaire.dDevis = Date_DateDevis
-            Call FrmMajAffaires.SauverAffaire()
             Call FrmMajAffaires.upropAffaire.prop_DisplayValue("tDateDevis", 0, Date_DateDevis.ToString("G"), 0, Nothing)
+            Call FrmMajAffaires.SauverAffaire()
+            TableAdapterAffaires.Update(CType(Gaffaire, DataRow))
         End If
 
         Call d_FinAttente()

@@ -95,6 +95,48 @@ Public Class ImpressionTests
         Assert.Equal(Apercu, File.ReadAllText(Fichier))
     End Sub
 
+    ' "Utiliser resp dossier" ticked on the document "Devis" stays ticked when the documents window
+    ' saves another change to it, and a print from the print window stores on the job
+    ' (tbl_Affaires.dDevis) the quote date it shows in the job's header.
+    <Fact>
+    Public Sub Document_RespDossierGardeEtDateDevisDeImpressionSauvee()
+        Dim Dir As String = DemarreVeloxArticles()
+        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Clients VALUES ('DUPONT', 'Jean Dupont', '', '', '', '', '', '', '', '', '', 0, 0, '', '', '', '', '', '', '', '', '', '')", False)
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Affaires SET tClient = 'DUPONT', tDocument = 'Devis'", False)
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Documents SET bUtiliserRespDossier = 1 WHERE tNomDocument = 'Devis'", False)
+        GDataTableDocuments = GTableAdapterDocuments.GetData
+        F = FenetrePrincipale()
+        Outil("UtbAffaire", "id_fin")
+        Dim Doc As New FrmMajDocument
+        Doc.Show()
+        Repondre(Sub() Harness.Outil(Doc, "id_ouvrir"),
+                 Function(Fen As Form)
+                     If TypeOf Fen Is FrmListe AndAlso Fen.Visible Then CType(Fen, FrmListe).BtnOk.PerformClick()
+                     Return False
+                 End Function)
+        Doc.UpropDoc.prop_DisplayValue("socTelephone", 0, "02 123 45 67")
+        Harness.Outil(Doc, "id_sauvegarder")
+        Doc.Close()
+        Assert.True(CBool(dsiDATA.ExecuteScalar(GcnVelox, "SELECT bUtiliserRespDossier FROM tbl_Documents WHERE tTelephone = '02 123 45 67'", False)))
+
+        ' The job printed from the print window, to a file in Tmp.
+        Dim Courant As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Path.Combine(Dir, "Tmp")
+        Try
+            Repondre(Sub() Outil("UtbAffaire", "id_imprimer"),
+                Function(Fen As Form)
+                    Dim I As FrmImpDoc = TryCast(Fen, FrmImpDoc)
+                    If I Is Nothing OrElse Not CBool(GetType(FrmImpDoc).GetField("MbLoadOK", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I)) Then Return False
+                    If I.Enabled Then I.BtnPrint.PerformClick()
+                    Return True
+                End Function)
+        Finally
+            Environment.CurrentDirectory = Courant
+        End Try
+        Dim Stockee As Date = CDate(dsiDATA.ExecuteScalar(GcnVelox, "SELECT dDevis FROM tbl_Affaires WHERE lNumero = 5", False))
+        Assert.Equal(F.upropAffaire.prop_ReadText(FrmMajAffaires.Gt_Grid_DateDevis, 0), Stockee.ToString("G"))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Termine()
     End Sub
