@@ -312,6 +312,7 @@ Partial Public Class FrmMajAffaires
     Private Sub ShowMenu()
         FrmMenu.ShowDialog(Me)
         FrmMenu.Dispose()
+        upropAffaire.prop_Combo_ChangeList(Gt_Grid_Document, 0, zListeDocuments)
     End Sub
 #End Region
 
