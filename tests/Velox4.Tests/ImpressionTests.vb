@@ -18,6 +18,31 @@ Public Class ImpressionTests
         Harness.Outil(F, Cle, Barre)
     End Sub
 
+    ' A list (of numbers or documents) answered with Ok.
+    Private Shared Function Accepter(ByVal Fen As Form) As Boolean
+        If TypeOf Fen Is FrmListe AndAlso Fen.Visible Then CType(Fen, FrmListe).BtnOk.PerformClick()
+        Return False
+    End Function
+
+    ' The print tool: FrmImpDoc, acted on by Action once shown (its MbLoadOK, its preview built
+    ' during Load), then closed. The print file is named after the job, in the current folder: the
+    ' install's Tmp here. Returns the messages shown.
+    Private Function Imprimer(ByVal Dir As String, ByVal Action As Action(Of FrmImpDoc)) As List(Of String)
+        Dim Courant As String = Environment.CurrentDirectory, Fait As Boolean
+        Environment.CurrentDirectory = Path.Combine(Dir, "Tmp")
+        Try
+            Return Repondre(Sub() Outil("UtbAffaire", "id_imprimer"),
+                Function(Fen As Form)
+                    Dim I As FrmImpDoc = TryCast(Fen, FrmImpDoc)
+                    If I Is Nothing OrElse Not CBool(GetType(FrmImpDoc).GetField("MbLoadOK", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I)) Then Return False
+                    If Not Fait Then Fait = True : Action(I)
+                    Return True
+                End Function)
+        Finally
+            Environment.CurrentDirectory = Courant
+        End Try
+    End Function
+
     <Fact>
     Public Sub Devis_DeuxLignes_ApercuEtImpression()
         Dim Dir As String = DemarreVeloxArticles()
@@ -42,33 +67,16 @@ Public Class ImpressionTests
         Next
         ' Saved under the number proposed in the number list.
         Repondre(Sub() Outil("UtbAffaire", "id_saveaffaire"),
-                 Function(Fen As Form)
-                     If TypeOf Fen Is FrmListe AndAlso Fen.Visible Then CType(Fen, FrmListe).BtnOk.PerformClick()
-                     Return False
-                 End Function)
+                 AddressOf Accepter)
         Assert.Equal(360.0, Gaffaire.curPrixBrut, 2)
 
         ' The print tool opens FrmImpDoc on the job's document; its preview is read, then printed.
-        ' The print file is named after the job, in the current folder: the install's Tmp here.
-        ' FrmImpDoc is acted on once shown (its MbLoadOK), its preview built during Load.
-        Dim Courant As String = Environment.CurrentDirectory, Apercu As String = Nothing, Document As String = Nothing
-        Environment.CurrentDirectory = Path.Combine(Dir, "Tmp")
-        Dim Messages As List(Of String)
-        Try
-            Messages = Repondre(Sub() Outil("UtbAffaire", "id_imprimer"),
-                Function(Fen As Form)
-                    Dim I As FrmImpDoc = TryCast(Fen, FrmImpDoc)
-                    If I Is Nothing OrElse Not CBool(GetType(FrmImpDoc).GetField("MbLoadOK", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I)) Then Return False
-                    If Document Is Nothing Then
-                        Document = I.CboDocument.Text
-                        If I.StiRapport.RenderedPages IsNot Nothing Then Apercu = StiRenderer.PagesText(I.StiRapport.RenderedPages)
-                        I.BtnPrint.PerformClick()
-                    End If
-                    Return True
-                End Function)
-        Finally
-            Environment.CurrentDirectory = Courant
-        End Try
+        Dim Apercu As String = Nothing, Document As String = Nothing
+        Dim Messages As List(Of String) = Imprimer(Dir, Sub(I)
+                                                            Document = I.CboDocument.Text
+                                                            If I.StiRapport.RenderedPages IsNot Nothing Then Apercu = StiRenderer.PagesText(I.StiRapport.RenderedPages)
+                                                            I.BtnPrint.PerformClick()
+                                                        End Sub)
         Assert.True(Messages.Count = 0, String.Join(" | ", Messages))
         Assert.Equal("Devis", Document)
         Assert.NotNull(Apercu)
@@ -110,29 +118,14 @@ Public Class ImpressionTests
         Dim Doc As New FrmMajDocument
         Doc.Show()
         Repondre(Sub() Harness.Outil(Doc, "id_ouvrir"),
-                 Function(Fen As Form)
-                     If TypeOf Fen Is FrmListe AndAlso Fen.Visible Then CType(Fen, FrmListe).BtnOk.PerformClick()
-                     Return False
-                 End Function)
+                 AddressOf Accepter)
         Doc.UpropDoc.prop_DisplayValue("socTelephone", 0, "02 123 45 67")
         Harness.Outil(Doc, "id_sauvegarder")
         Doc.Close()
         Assert.True(CBool(dsiDATA.ExecuteScalar(GcnVelox, "SELECT bUtiliserRespDossier FROM tbl_Documents WHERE tTelephone = '02 123 45 67'", False)))
 
-        ' The job printed from the print window, to a file in Tmp.
-        Dim Courant As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = Path.Combine(Dir, "Tmp")
-        Try
-            Repondre(Sub() Outil("UtbAffaire", "id_imprimer"),
-                Function(Fen As Form)
-                    Dim I As FrmImpDoc = TryCast(Fen, FrmImpDoc)
-                    If I Is Nothing OrElse Not CBool(GetType(FrmImpDoc).GetField("MbLoadOK", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(I)) Then Return False
-                    If I.Enabled Then I.BtnPrint.PerformClick()
-                    Return True
-                End Function)
-        Finally
-            Environment.CurrentDirectory = Courant
-        End Try
+        ' The job printed from the print window.
+        Imprimer(Dir, Sub(I) I.BtnPrint.PerformClick())
         Dim Stockee As Date = CDate(dsiDATA.ExecuteScalar(GcnVelox, "SELECT dDevis FROM tbl_Affaires WHERE lNumero = 5", False))
         Assert.Equal(F.upropAffaire.prop_ReadText(FrmMajAffaires.Gt_Grid_DateDevis, 0), Stockee.ToString("G"))
     End Sub
