@@ -102,6 +102,7 @@ Partial Public Class FrmMajAffaires
             upropAffaire.prop_DisplayValue(Mt_Grid_Affaire, 0, NumeroAffaire)
             upropAffaire.prop_Disable(Mt_Grid_Affaire)
             upropAffaire.prop_DisplayValue(Mt_Grid_Responsable, 0, Gaffaire.tResponsable)
+            Responsable = Gaffaire.tResponsable
             upropAffaire.prop_DisplayValue(Mt_Grid_Reference, 0, Gaffaire.tReference)
             upropAffaire.prop_DisplayValue(Mt_Grid_Reference2, 0, Gaffaire.tReference2)    ' 21/03/10
             upropAffaire.prop_DisplayValue(Gt_Grid_Client, 0, Gaffaire.tClient.Trim)

@@ -4,8 +4,9 @@ Imports System.Windows.Forms
 Imports C1.Win.C1FlexGrid
 
 ' What a user picks, types and reads in the job window and the articles file, behind the licence
-' check: drop-down picks in the job's property grids saved and read back, a line's description
-' typed after a pick, an article's widths of 1,000 and more, and the job window's toolbar buttons.
+' check: drop-down picks in the job's property grids saved and read back, another user's job taken
+' over after the question, a line's description typed after a pick, an article's widths of 1,000
+' and more, and the job window's toolbar buttons.
 Public Class ChoixEtSaisiesTests
     Implements IDisposable
 
@@ -54,6 +55,25 @@ Public Class ChoixEtSaisiesTests
         Outil(F, "id_fin", "UtbAffaire")
         Assert.Equal(5, Gaffaire.lNumero)
         Assert.Equal({"Taux essai", "Commande", "Gamme 1", "Chene dore"}, {FrmMajAffaires.Gt_Grid_TVA, "cboEtat", "cboGamme", "cboDecorLP"}.Select(Function(Cle) F.upropAffaire.prop_ReadText(Cle, 0)).ToArray)
+    End Sub
+
+    ' Another user's job: a reference typed asks whether to take the job over. Cancel leaves it
+    ' unmarked; OK lets it be saved with the user as responsible.
+    <Fact>
+    Public Sub Affaire_DUnAutreResponsable_ReprisApresLaQuestion()
+        DemarreVeloxArticles()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Affaires SET tResponsable = 'Luc Moreau' WHERE lNumero = 5", False)
+        F = FenetrePrincipale()
+        Dim Taper As Func(Of String, Action) = Function(Texte) Sub()
+                                                                   F.upropAffaire.prop_StartEdit("tReference")
+                                                                   Grille(F.upropAffaire).Editor.Text = Texte
+                                                                   Grille(F.upropAffaire).FinishEditing()
+                                                               End Sub
+        Assert.Equal({"Affaire_Proprio_1 'LUC MOREAU'. Affaire_Proprio_2"}, Repondre(Taper("Chantier"), DialogResult.Cancel))
+        Assert.False(F.GbModificationAffaire)
+        Assert.Single(Repondre(Taper("Chantier Moreau"), DialogResult.OK))
+        Outil(F, "id_saveaffaire", "UtbAffaire")
+        Assert.Equal(GtNomUtilisateur, TableAdapterAffaires.GetDataBylNumero(5).Single.tResponsable)
     End Sub
 
     <Fact>
