@@ -6,7 +6,8 @@ Public Class ClassificationTests
     Implements IDisposable
 
     ' Two materials, each with a range holding a family and a decor, every entry picked after it
-    ' is added; a range and a material added and deleted; then the window opened again.
+    ' is added; the install's material 0 and its range 0 shown, neither offered for deletion; a
+    ' range and a material added and deleted; then the window opened again, ranges numbered from 1.
     <Fact>
     Public Sub Classification_ConstruiteEnUneSession()
         DemarreVelox()
@@ -21,6 +22,12 @@ Public Class ClassificationTests
             Nouveau("id_newfam", C(2))
             Nouveau("id_newdec", C(3))
         Next
+        Choisir(F.FgMatieres, "Aucune")
+        Assert.Equal({"Aucune"}, Vue(F))
+        Assert.Equal({True, False}, Etat(F, "id_delmat"))
+        ' A click on the range grid, whose row 1 (range 0) is already current.
+        F.FgGammes.Focus()
+        Assert.Equal({True, False}, Etat(F, "id_delgam"))
         Choisir(F.FgMatieres, "PVC")
         Assert.Equal({"Confort", "Oscillo", "Blanc"}, Vue(F))
         Nouveau("id_newgam", "Eco")
@@ -32,17 +39,23 @@ Public Class ClassificationTests
         F.Close()
         F = New FrmMajArticlesUtilisation3
         F.Show()
-        Assert.Equal({"BOIS", "PVC"}, Noms(F.FgMatieres))
+        Assert.Equal({"Aucune", "BOIS", "PVC"}, Noms(F.FgMatieres))
         Choisir(F.FgMatieres, "PVC")
         Assert.Equal({"Confort", "Oscillo", "Blanc"}, Vue(F))
         Choisir(F.FgMatieres, "BOIS")
         Assert.Equal({"Prestige", "Fixe", "Chene"}, Vue(F))
         F.Close()
+        Assert.Equal({"0 Aucune", "1 Confort", "2 Prestige"}, DataTableGammes.OrderBy(Function(G) G.iGamme).Select(Function(G) G.iGamme & " " & G.tGamme).ToArray)
     End Sub
 
     ' The ranges, families and decors shown.
     Private Shared Function Vue(ByVal F As FrmMajArticlesUtilisation3) As List(Of String)
         Return Noms(F.FgGammes).Concat(Noms(F.FgFamilles)).Concat(Noms(F.FgDecors)).ToList
+    End Function
+
+    ' Whether the tool Cle is shown, and whether it is enabled.
+    Private Shared Function Etat(ByVal F As FrmMajArticlesUtilisation3, ByVal Cle As String) As Boolean()
+        Return {F.Utb.Tools(Cle).SharedProps.Visible, F.Utb.Tools(Cle).SharedProps.Enabled}
     End Function
 
     ' The name typed in the naming dialog, then OK.

@@ -169,7 +169,7 @@ Public Class DocumentsTraductionsTests
         Assert.Equal("Raam", DataTableArticles.Single(Function(A) A.tReference = "FEN1").mDescription)
         Assert.Equal("Option", DataTableArticles.Single(Function(A) A.tReference = "OPT1").mDescription)
         Assert.Equal({"Aucune", "Reeks 1"}, DataTableGammes.OrderBy(Function(G) G.iGamme).Select(Function(G) G.tGamme).ToArray)
-        Assert.Equal({"Hout", "Alu"}, DataTableMatieres.OrderBy(Function(M) M.iMatiere).Select(Function(M) M.tMatiere).ToArray)
+        Assert.Equal({"Aucune", "Hout", "Alu"}, DataTableMatieres.OrderBy(Function(M) M.iMatiere).Select(Function(M) M.tMatiere).ToArray)
         ' The labels match their translations' keys again.
         Dim Cn = dsiDATA.OpenConnection(GtFichierTrad, 1)
         Assert.Equal(1, CInt(dsiDATA.ExecuteScalar(Cn, "SELECT COUNT(*) FROM tbl_Traductions WHERE tOrigine = 'D' AND tCle = 'Hout'", False)))

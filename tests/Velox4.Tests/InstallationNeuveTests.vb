@@ -1,9 +1,10 @@
 Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinToolbars
 
-' A new install as install.sh lays it out, behind the licence check: the first job saved, lines
-' recovered at start kept by the save, the articles file's first article, the groupings, an import
-' format edited and a grid imported with it, and the help file handed to the desktop.
+' A new install as install.sh lays it out, behind the licence check: the first job saved, a new
+' off-tariff line without message, lines recovered at start kept by the save, the articles file's
+' first article, the groupings, an import format edited and a grid imported with it, and the help
+' file handed to the desktop.
 Public Class InstallationNeuveTests
     Implements IDisposable
 
@@ -41,6 +42,19 @@ Public Class InstallationNeuveTests
         Sauver(F)
         Assert.Equal("DUPONT", TableAdapterAffaires.GetDataBylNumero(2).Single.tClient)
         Assert.Equal(3, CInt(ReadFlag("E_Affaires_ProchainNumero")))
+    End Sub
+
+    ' A new off-tariff line (range 0) on the install's job: no message. The grid of panes it
+    ' opens is closed once drawn, then the drawing editor.
+    <Fact>
+    Public Sub HorsTarif_SansMessage()
+        DemarreVelox()
+        Cle_Presente = True
+        Dim F As FrmMajAffaires = Affaires()
+        F.Utc.SelectedTab = F.Utc.Tabs(1)
+        Dim Fermer = Function(N As Form) N.Visible AndAlso If(TypeOf N Is FrmNombreCases, Not CType(N, FrmNombreCases).FgCases.Redraw,
+                                                              TypeOf N Is FrmMajDessin AndAlso Not Application.OpenForms.OfType(Of FrmNombreCases).Any)
+        Assert.Empty(Repondre(Sub() Outil(F, "id_nouvellehorstarif", "UtbLignes"), Fermer))
     End Sub
 
     <Fact>
