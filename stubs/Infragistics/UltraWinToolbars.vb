@@ -472,8 +472,11 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
             End Get
             Set(ByVal value As String)
                 Dim r As TextBoxTool = DirectCast(Root, TextBoxTool)
+                Dim changed As Boolean = r._text <> If(value, "")
                 r._text = If(value, "")
                 r.SharedProps.Apply()
+                ' A change of the text, typed or set in code, raises the manager's ToolValueChanged.
+                If changed AndAlso Manager IsNot Nothing Then Manager.RaiseToolValueChanged(Me)
             End Set
         End Property
 
@@ -1081,7 +1084,6 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
             Dim b As TextBoxTool = DirectCast(t, TextBoxTool)
             If _building OrElse ToolBase.Showing > 0 OrElse b.Text = tx.Text Then Return
             b.Text = tx.Text
-            RaiseEvent ToolValueChanged(Me, New ToolEventArgs(t))
         End Sub
 
         ' A click on a tool: state buttons switch, colour pickers ask for a colour.
@@ -1111,6 +1113,10 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
 
         Friend Sub RaiseToolClick(ByVal t As ToolBase)
             RaiseEvent ToolClick(Me, New ToolClickEventArgs(t))
+        End Sub
+
+        Friend Sub RaiseToolValueChanged(ByVal t As ToolBase)
+            RaiseEvent ToolValueChanged(Me, New ToolEventArgs(t))
         End Sub
 
         ' A shortcut key pressed in the form of this manager clicks its enabled tool.
