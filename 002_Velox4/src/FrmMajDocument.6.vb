@@ -223,6 +223,7 @@ Partial Public Class FrmMajDocument
                 'Signataire Dossier
                 UpropDoc.prop_DisplayValue(Mt_Grid_NomSignataire, 0, String.Empty, 0, Nothing)
                 UpropDoc.prop_DisplayValue(Mt_Grid_UseRespDossier, 0, False, 0, Nothing)
+                MbUseRespDossier = False
 
                 'Code TypeEntetePg1
                 UpropDoc.prop_DisplayValue(Mt_Grid_TypeEntetePg1, 0, String.Empty, 0, Nothing)

@@ -121,8 +121,14 @@ Public Class ImpressionTests
                  AddressOf Accepter)
         Doc.UpropDoc.prop_DisplayValue("socTelephone", 0, "02 123 45 67")
         Harness.Outil(Doc, "id_sauvegarder")
-        Doc.Close()
         Assert.True(CBool(dsiDATA.ExecuteScalar(GcnVelox, "SELECT bUtiliserRespDossier FROM tbl_Documents WHERE tTelephone = '02 123 45 67'", False)))
+        ' New twice: the second resets the unnamed document, and it is saved with the flag as shown.
+        Harness.Outil(Doc, "id_nouveau")
+        Harness.Outil(Doc, "id_nouveau")
+        Doc.UpropDoc.prop_DisplayValue("NomDoc", 0, "Neuf")
+        Harness.Outil(Doc, "id_sauvegarder")
+        Doc.Close()
+        Assert.False(CBool(dsiDATA.ExecuteScalar(GcnVelox, "SELECT bUtiliserRespDossier FROM tbl_Documents WHERE tNomDocument = 'NEUF'", False)))
 
         ' The job printed from the print window.
         Imprimer(Dir, Sub(I) I.BtnPrint.PerformClick())
