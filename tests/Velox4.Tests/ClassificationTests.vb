@@ -7,7 +7,8 @@ Public Class ClassificationTests
 
     ' Two materials, each with a range holding a family and a decor, every entry picked after it
     ' is added; the install's material 0 and its range 0 shown, neither offered for deletion; a
-    ' range and a material added and deleted; then the window opened again, ranges numbered from 1.
+    ' range and a material added and deleted; then the window opened again, "*" first, and Voir;
+    ' ranges numbered from 1.
     <Fact>
     Public Sub Classification_ConstruiteEnUneSession()
         DemarreVelox()
@@ -22,8 +23,8 @@ Public Class ClassificationTests
             Nouveau("id_newfam", C(2))
             Nouveau("id_newdec", C(3))
         Next
-        Choisir(F.FgMatieres, "Aucune")
-        Assert.Equal({"Aucune"}, Vue(F))
+        Choisir(F.FgMatieres, "*")
+        Assert.Equal({"*"}, Vue(F))
         Assert.Equal({True, False}, Etat(F, "id_delmat"))
         ' A click on the range grid, whose row 1 (range 0) is already current.
         F.FgGammes.Focus()
@@ -39,13 +40,21 @@ Public Class ClassificationTests
         F.Close()
         F = New FrmMajArticlesUtilisation3
         F.Show()
-        Assert.Equal({"Aucune", "BOIS", "PVC"}, Noms(F.FgMatieres))
+        Assert.Equal({"*", "BOIS", "PVC"}, Noms(F.FgMatieres))
         Choisir(F.FgMatieres, "PVC")
         Assert.Equal({"Confort", "Oscillo", "Blanc"}, Vue(F))
         Choisir(F.FgMatieres, "BOIS")
         Assert.Equal({"Prestige", "Fixe", "Chene"}, Vue(F))
+        ' Voir: the materials under its first node, the install's "*" left out.
+        Dim Materiaux As List(Of String) = Nothing
+        Repondre(Sub() Outil(F, "id_voir"), Function(D)
+                                                 If Not (TypeOf D Is FrmVueClassification AndAlso D.Visible) Then Return False
+                                                 Materiaux = CType(D, FrmVueClassification).TvwMGF.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(N) N.Text).ToList
+                                                 Return True
+                                             End Function)
+        Assert.Equal({"BOIS", "PVC"}, Materiaux)
         F.Close()
-        Assert.Equal({"0 Aucune", "1 Confort", "2 Prestige"}, DataTableGammes.OrderBy(Function(G) G.iGamme).Select(Function(G) G.iGamme & " " & G.tGamme).ToArray)
+        Assert.Equal({"0 *", "1 Confort", "2 Prestige"}, DataTableGammes.OrderBy(Function(G) G.iGamme).Select(Function(G) G.iGamme & " " & G.tGamme).ToArray)
     End Sub
 
     ' The ranges, families and decors shown.

@@ -168,8 +168,8 @@ Public Class DocumentsTraductionsTests
         OuvreDBVelox()
         Assert.Equal("Raam", DataTableArticles.Single(Function(A) A.tReference = "FEN1").mDescription)
         Assert.Equal("Option", DataTableArticles.Single(Function(A) A.tReference = "OPT1").mDescription)
-        Assert.Equal({"Aucune", "Reeks 1"}, DataTableGammes.OrderBy(Function(G) G.iGamme).Select(Function(G) G.tGamme).ToArray)
-        Assert.Equal({"Aucune", "Hout", "Alu"}, DataTableMatieres.OrderBy(Function(M) M.iMatiere).Select(Function(M) M.tMatiere).ToArray)
+        Assert.Equal({"*", "Reeks 1"}, DataTableGammes.OrderBy(Function(G) G.iGamme).Select(Function(G) G.tGamme).ToArray)
+        Assert.Equal({"*", "Hout", "Alu"}, DataTableMatieres.OrderBy(Function(M) M.iMatiere).Select(Function(M) M.tMatiere).ToArray)
         ' The labels match their translations' keys again.
         Dim Cn = dsiDATA.OpenConnection(GtFichierTrad, 1)
         Assert.Equal(1, CInt(dsiDATA.ExecuteScalar(Cn, "SELECT COUNT(*) FROM tbl_Traductions WHERE tOrigine = 'D' AND tCle = 'Hout'", False)))
@@ -186,6 +186,8 @@ Public Class DocumentsTraductionsTests
         Assert.True(Messages.Count = 1, String.Join(" | ", Messages))
         Dim Cn = dsiDATA.OpenConnection(GtFichierTrad, 1)
         Assert.Equal("Bois", CStr(dsiDATA.ExecuteScalar(Cn, "SELECT tLangue1 FROM tbl_Traductions WHERE tOrigine = 'D' AND tCle = 'Bois'", False)))
+        ' Beside the install's groupings, Bois alone: its material 0 and range 0, named "*", get none.
+        Assert.Equal(1, CInt(dsiDATA.ExecuteScalar(Cn, "SELECT COUNT(*) FROM tbl_Traductions WHERE tOrigine = 'D' AND tCle NOT LIKE 'Regroupement %'", False)))
         dsiDATA.CloseConnection(Cn)
     End Sub
 

@@ -39,7 +39,7 @@ Public Class TransfertTests
     Private Sub VerifieDonnees()
         Assert.Equal(7, TableAdapterArticles.GetData.Single.PtrIdGrp)
         Assert.Equal("Fenetres", GTableAdapterGrp.GetData.Single.tNomGrp)
-        Assert.Equal({"Aucune", "Gamme 1"}, TableAdapterGammes.GetData.OrderBy(Function(G) G.iGamme).Select(Function(G) G.tGamme).ToArray)
+        Assert.Equal({"*", "Gamme 1"}, TableAdapterGammes.GetData.OrderBy(Function(G) G.iGamme).Select(Function(G) G.tGamme).ToArray)
         Assert.Equal("D3", TableAdapterDessins.GetData.Single.tNom)
         Assert.Equal({"Devis", "Offre"}, GTableAdapterDocuments.GetData.OrderBy(Function(D) D.Id).Select(Function(D) D.tNomDocument).ToArray)
     End Sub

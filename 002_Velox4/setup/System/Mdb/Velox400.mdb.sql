@@ -348,6 +348,6 @@ INSERT INTO tbl_Affaires VALUES (1, 0, '', '2026-01-01 00:00:00', '2026-01-01 00
 INSERT INTO tbl_Regroupements VALUES (1, 'Regroupement 1', 'Regroupement 1'), (2, 'Regroupement 2', 'Regroupement 2'), (3, 'Regroupement 3', 'Regroupement 3');
 -- The grid import formats FrmFormatGrille offers, which it only updates: the price grid alone from the file's first cell, ';' between values, lines ended by CR LF, values not enclosed.
 INSERT INTO tbl_FormatGrilles VALUES ('CHACAL', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1), ('EXCEL', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1), ('1', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1), ('2', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1), ('3', 0, 0, 0, 0, 1, 1, 0, 0, 0, 0, 2, 1, 1);
--- Material 0 and its range 0, the range of lines without one (off-tariff lines, articles and options without a range): no surcharge, no supplier discount, exchange rate 0 as a new range gets it (priced as 1).
-INSERT INTO tbl_Matieres VALUES ('Aucune', 0);
-INSERT INTO tbl_Gammes VALUES ('Aucune', 0, 0, 0, 0, 0);
+-- Material 0 and its range 0, the range of lines without one (off-tariff lines, articles and options without a range): no surcharge, no supplier discount, exchange rate 0 as a new range gets it (priced as 1). Both are named "*", the name the code gives its entries with id 0.
+INSERT INTO tbl_Matieres VALUES ('*', 0);
+INSERT INTO tbl_Gammes VALUES ('*', 0, 0, 0, 0, 0);
