@@ -126,11 +126,7 @@ Public Class DocumentsTraductionsTests
         dsiDATA.Execute(GcnVelox, "UPDATE tbl_Documents SET oLangue = 2 WHERE Id = 1", False)
         GDataTableDocuments = GTableAdapterDocuments.GetData
         Dim Doc As FrmMajDocument = Documents()
-        Repondre(Sub() Outil(Doc, "id_ouvrir"),
-                 Function(Fen As Form)
-                     If TypeOf Fen Is FrmListe AndAlso Fen.Visible Then CType(Fen, FrmListe).BtnOk.PerformClick()
-                     Return False
-                 End Function)
+        Repondre(Sub() Outil(Doc, "id_ouvrir"), AddressOf Accepter)
         Assert.Equal("2", Doc.UpropDoc.prop_ReadText("LangueDoc", 0))
         ' Only the signatory changes, then Sauvegarder.
         Doc.UpropDoc.prop_DisplayValue("socNomSignataire", 0, "J. Dupont", 0, Nothing)

@@ -18,12 +18,6 @@ Public Class ImpressionTests
         Harness.Outil(F, Cle, Barre)
     End Sub
 
-    ' A list (of numbers or documents) answered with Ok.
-    Private Shared Function Accepter(ByVal Fen As Form) As Boolean
-        If TypeOf Fen Is FrmListe AndAlso Fen.Visible Then CType(Fen, FrmListe).BtnOk.PerformClick()
-        Return False
-    End Function
-
     ' The print tool: FrmImpDoc, acted on by Action once shown (its MbLoadOK, its preview built
     ' during Load), then closed. The print file is named after the job, in the current folder: the
     ' install's Tmp here. Returns the messages shown.

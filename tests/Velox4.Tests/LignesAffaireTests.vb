@@ -23,11 +23,6 @@ Public Class LignesAffaireTests
         Return Utb.Tools(Cle).SharedProps.Enabled
     End Function
 
-    Private Function Accepter(ByVal Fenetre As Form) As Boolean
-        If TypeOf Fenetre Is FrmListe AndAlso Fenetre.Visible Then CType(Fenetre, FrmListe).BtnOk.PerformClick()
-        Return False
-    End Function
-
     Private Function Etape(ByVal Nom As String, ParamArray Args() As Object) As Object
         Return Appel(F, Nom, Args)
     End Function
