@@ -80,6 +80,7 @@ Public Class FrmTools
 
         ' CompactDatabase refuses an existing target, so a temp file left from an earlier run is
         ' removed first.
+        Try
         If IO.File.Exists(ToDB) Then
             IO.File.Delete(ToDB)
         End If
@@ -87,6 +88,11 @@ Public Class FrmTools
         If IO.File.Exists(BackDB) Then
             IO.File.Delete(BackDB)
         End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            d_FinAttente()
+            Exit Sub
+        End Try
 
         If String.IsNullOrEmpty(ToDB) = False Then
             ' compact and repair the Data Bases
@@ -99,6 +105,7 @@ Public Class FrmTools
             End Try
 
             If IO.File.Exists(ToDB) Then ' Si DB reparee existe
+                Try
                 ' Save FromDb to BackDB
                 If FromDB.Substring(0).ToUpper.Equals(ToDB.Substring(0).ToUpper) = True Then
                     IO.File.Move(FromDB, BackDB)
@@ -118,8 +125,15 @@ Public Class FrmTools
                 ' Reached only when both copies succeed; an exception above leaves the .BAK in
                 ' place.
                 IO.File.Delete(BackDB)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    d_FinAttente()
+                    Exit Sub
+                End Try
             Else
                 MessageBox.Show("Problem with " & FromDB, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                d_FinAttente()
+                Exit Sub
             End If
         End If
 
