@@ -67,7 +67,7 @@ Public Class d_frm_TransferFTP
         Dim sFileNameSrv As String
         ' The name is "FTP-", the computer name, then day, month, two-digit year, a dash, then
         ' hour and minute, with ".ZIP" at the end.
-        sFileNameSrv = "FTP-" & My.Computer.Name & "-" & Format(Now, "ddMMyy-hhmm") & ".ZIP"
+        sFileNameSrv = "FTP-" & My.Computer.Name & "-" & Format(Now, "ddMMyy-HHmm") & ".ZIP"
         Me.txtFileName.Text = sFileNameSrv
         ' The text box shows the name before it is adapted. The server receives the adapted name.
         sFileNameSrv = zAdapterNom(sFileNameSrv)
@@ -98,6 +98,7 @@ Public Class d_frm_TransferFTP
             Me.AddInfo("FTP : Login", 6, True)
         Catch ex As Exception
             Me.AddInfo("FTP : Login", 6, False)
+            zDeconnecter()
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Me.GbAuMoinsUneErreur = True
             Exit Sub
@@ -109,6 +110,7 @@ Public Class d_frm_TransferFTP
             Me.AddInfo("FTP : Change Folder", 8, True)
         Catch ex As Exception
             Me.AddInfo("FTP : Change Folder", 8, False)
+            zDeconnecter()
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Me.GbAuMoinsUneErreur = True
             Exit Sub
@@ -120,6 +122,7 @@ Public Class d_frm_TransferFTP
             Me.AddInfo("FTP : Copy File", 10, True)
         Catch ex As Exception
             Me.AddInfo("FTP : Copy File", 10, False)
+            zDeconnecter()
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Me.GbAuMoinsUneErreur = True
             Exit Sub
@@ -139,6 +142,13 @@ Public Class d_frm_TransferFTP
         Me.txtVitesse.Text = ""
 
         d_DoEvents()
+    End Sub
+
+    Private Sub zDeconnecter()
+        Try
+            Me.FtpClient.Disconnect()
+        Catch
+        End Try
     End Sub
 
     ''' <summary>
