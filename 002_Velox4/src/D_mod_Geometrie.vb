@@ -1,13 +1,15 @@
 Module d_mod_Geometrie
 
   ''' <summary>
-  ''' Arc cosine through acos x = π/2 − atan(x/√(1−x²)). Any x with x² ≥ 1 returns 0, which also
+  ''' Arc cosine through acos x = π/2 − atan(x/√(1−x²)). Any x ≥ 1 returns 0 and x ≤ −1 returns π, which also
   ''' avoids dividing by zero at ±1. Example: x = 0.5 gives 1.5708 − 0.5236 = 1.0472.
   ''' </summary>
   Function ACos(x As Single) As Single
 
     If System.Math.Pow(x, 2) < 1 Then
       ACos = CSng(1.5707963267948966 - Math.Atan(x / Math.Sqrt(1 - Math.Pow(x, 2))))
+    ElseIf x <= -1 Then
+      ACos = 3.1415927F
     Else
       ACos = 0
     End If
@@ -44,7 +46,7 @@ Module d_mod_Geometrie
 
     Dim a, b, m, XI, YI As Single
 
-    If Math.Abs(Angle) = 1.5707963267948966 Then
+    If Math.Abs(Angle) = 1.5707964F Then
       Distance = Math.Abs(X1 - X0)
       Exit Function
     End If
@@ -130,7 +132,7 @@ Module d_mod_Geometrie
           Else
             Inter = -1
           End If
-        ElseIf System.Math.Abs(Angle) = 1.5707963267948966 Then
+        ElseIf System.Math.Abs(Angle) = 1.5707964F Then
           XICalcul = Xt1
           YICalcul = -System.Math.Tan(AngleSegment) * (XICalcul - XtCal0) + YtCal0
           TesterSiIntersectionEstDansLeSegment(XICalcul, XtCal0, Xt2, YICalcul, YtCal0, Yt2, Inter)
@@ -214,13 +216,18 @@ Module d_mod_Geometrie
           Inter = -1 'Pas d'intersection
       End Select
     Else         'AngleSegment=infini
-      ' Vertical line: only the root with the smaller Y is returned, even when the line cuts the
-      ' circle twice.
+      ' Vertical line: the root with the smaller Y is point 1; when the line cuts the circle
+      ' twice, the root with the larger Y is point 2.
       Inter = 1 'Une intersection
       XI1Calcul = X0
       ResultVal = CSng(System.Math.Pow(r, 2) - System.Math.Pow(XI1Calcul - Xc, 2))
       If (ResultVal >= 0) Then
         YI1Calcul = CSng(Yc - System.Math.Sqrt(CDbl(ResultVal)))
+        If (ResultVal > 0) Then
+          Inter = 2
+          XI2Calcul = X0
+          YI2Calcul = CSng(Yc + System.Math.Sqrt(CDbl(ResultVal)))
+        End If
       Else
         Inter = -1
       End If
@@ -240,9 +247,9 @@ Module d_mod_Geometrie
 
   ''' <summary>
   ''' A point is kept when it lies, inclusively, between the arc's end points (Xc + r·cos θ, Yc −
-  ''' r·sin θ) in both X and Y. When the angles straddle π/2, the second Y bound is the top of the
-  ''' circle, Yc − r. Example: r = 5, D = 0.2, G = 1.0 bound X to 2.70..4.90 and Y to −4.21..−0.99,
-  ''' so (4, −3) is kept.
+  ''' r·sin θ) in both X and Y. When the angles straddle π/2, the Y bounds are the end point nearer
+  ''' the bottom and the top of the circle, Yc − r. Example: r = 5, D = 0.2, G = 1.0 bound X to
+  ''' 2.70..4.90 and Y to −4.21..−0.99, so (4, −3) is kept.
   ''' </summary>
   Private Sub TesterSiIntersectionEstDansLArc(ByVal Xc As Single, _
                                               ByVal Yc As Single, _
@@ -264,7 +271,7 @@ Module d_mod_Geometrie
       Else
         '    /** On exclue les quadrants 4 et 1 **/
         If ((System.Math.Sign(XI2Calcul - (Xc + (System.Math.Cos(AngleArcG) * r))) * System.Math.Sign(XI2Calcul - (Xc + System.Math.Cos(AngleArcD) * r))) > 0 Or _
-           (System.Math.Sign(YI2Calcul - (Yc - (System.Math.Sin(AngleArcG) * r))) * System.Math.Sign(YI2Calcul - (Yc - r)) > 0)) Then
+           (System.Math.Sign(YI2Calcul - (Yc - (System.Math.Min(System.Math.Sin(AngleArcG), System.Math.Sin(AngleArcD)) * r))) * System.Math.Sign(YI2Calcul - (Yc - r)) > 0)) Then
           Inter = Inter - 1
         End If
       End If
@@ -282,7 +289,7 @@ Module d_mod_Geometrie
     Else
       '    /** On exclue les quadrants 4 et 1 **/
       If ((Math.Sign(XI1Calcul - (Xc + (System.Math.Cos(AngleArcG) * r))) * System.Math.Sign(XI1Calcul - (Xc + (System.Math.Cos(AngleArcD) * r))) > 0) Or _
-         (Math.Sign(YI1Calcul - (Yc - (System.Math.Sin(AngleArcG) * r))) * System.Math.Sign(YI1Calcul - (Yc - r)) > 0)) Then
+         (Math.Sign(YI1Calcul - (Yc - (System.Math.Min(System.Math.Sin(AngleArcG), System.Math.Sin(AngleArcD)) * r))) * System.Math.Sign(YI1Calcul - (Yc - r)) > 0)) Then
         Inter = Inter - 1
         XI1Calcul = XI2Calcul
         YI1Calcul = YI2Calcul
