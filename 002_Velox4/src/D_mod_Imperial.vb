@@ -39,12 +39,11 @@ Module d_mod_Imperial
     ' collected.
     ValeurImperiale = ValeurImperiale + " "
     Do
-      ' And binds tighter than Or. Convert.ToByte throws OverflowException for any character above
-      ' 255.
-      While j < Len(ValeurImperiale) And Convert.ToByte(CChar(Mid(ValeurImperiale, j, 1))) < 48 Or Convert.ToByte(CChar(Mid(ValeurImperiale, j, 1))) > 57
+      ' And binds tighter than Or. AscW accepts any character, including those above 255.
+      While j < Len(ValeurImperiale) And AscW(CChar(Mid(ValeurImperiale, j, 1))) < 48 Or AscW(CChar(Mid(ValeurImperiale, j, 1))) > 57
         j = j + 1
       End While
-      While j < Len(ValeurImperiale) And Convert.ToByte(CChar(Mid(ValeurImperiale, j, 1))) >= 48 And Convert.ToByte(CChar(Mid(ValeurImperiale, j, 1))) <= 57
+      While j < Len(ValeurImperiale) And AscW(CChar(Mid(ValeurImperiale, j, 1))) >= 48 And AscW(CChar(Mid(ValeurImperiale, j, 1))) <= 57
         TabImperialC(i) = TabImperialC(i) + Mid(ValeurImperiale, j, 1)
         j = j + 1
       End While
@@ -159,7 +158,7 @@ Module d_mod_Imperial
     '   Commentaires: Les touches Ctrl+C, Ctrl+V sont autorisées
     '_____________________________________________________________________________
 
-    Select Case Convert.ToByte(tKeyAscii)
+    Select Case AscW(tKeyAscii)
       ' Codes 3 and 22 are Ctrl+C and Ctrl+V, and 178 is '²'. Every other key, Ctrl+X included,
       ' becomes ChrW(0).
       Case 8, 45, 48 To 57 '"0".."9" et backSpace et "-"
