@@ -235,8 +235,8 @@ Public Class FrmFormatGrille
 	End Sub
 
     Private Sub FgCel_BeforeEdit(sender As System.Object, e As C1.Win.C1FlexGrid.RowColEventArgs) Handles FgCel.BeforeEdit
-         ' The grid price row has no stored direction, so its direction cell cannot be edited.
-         If e.Row = 3 And e.Col = 4 Then e.Cancel = True
+         ' The grid price row has no stored direction, so its direction cells cannot be edited.
+         If e.Row = 3 And (e.Col = 3 Or e.Col = 4) Then e.Cancel = True
 	End Sub
 
 
