@@ -239,9 +239,10 @@ Public Class FrmImpDoc
                 BringToFront()
                 BtnPrint.Enabled = True
             Catch ex As Exception
-                ' Any exception while building the report is reported as a missing block. BtnPrint
-                ' keeps its previous state.
-                MessageBox.Show(d_TraduitTexte("UnOuPlusieursBlocManquant"), Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ' Any exception while building the report is reported as a missing block, followed
+                ' by the exception text. BtnPrint is disabled until a report builds completely.
+                BtnPrint.Enabled = False
+                MessageBox.Show(d_TraduitTexte("UnOuPlusieursBlocManquant") & Environment.NewLine & ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 d_FinAttente()
                 ' The form was disabled before the build, so it must be re-enabled here or it
                 ' stays locked.
