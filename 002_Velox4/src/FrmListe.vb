@@ -127,7 +127,7 @@ Public Class FrmListe
         End Select
 
         ' Row 0 is the header, so OK needs at least one data row.
-        BtnOk.Enabled = (FgListe.Rows.Count > 1)
+        If Not (MoTypeListe = dsiTypeListe.dsiTypeListe_Articles AndAlso MbSaisirValeur) Then BtnOk.Enabled = (FgListe.Rows.Count > 1)
 
         ' The Init methods set an untranslated title key; it is translated and prefixed here.
         Me.Text = d_TraduitTexte("Liste des") & " " & d_TraduitTexte(Me.Text)
@@ -394,6 +394,7 @@ Public Class FrmListe
 
         x = New OleDbCommand(Sql, GcnVelox)
         r = x.ExecuteReader
+        Try
 
         While r.Read
 
@@ -402,7 +403,7 @@ Public Class FrmListe
             For Index As Byte = 0 To r.VisibleFieldCount - 1
                 If r.GetFieldType(Index) Is GetType(DateTime) Then
                     ' Dates not later than daMinDate are left blank.
-                    If r.GetDateTime(Index) > daMinDate Then
+                    If Not r.IsDBNull(Index) AndAlso r.GetDateTime(Index) > daMinDate Then
                         row(Index) = r.GetDateTime(Index)
                     End If
                 Else
@@ -445,7 +446,10 @@ Public Class FrmListe
                 End If
             End If
         End While
-        r.Close()
+        Finally
+            r.Close()
+            x.Dispose()
+        End Try
 
     End Sub
     Private Sub InitListeForAffaires()
@@ -553,7 +557,7 @@ Public Class FrmListe
         Dim TextboxTool As Infragistics.Win.UltraWinToolbars.TextBoxTool = Utb.Tools("id_reference")
         If Not TextboxTool Is Nothing AndAlso TextboxTool.SharedProps.Caption.Trim.Length > 0 Then
 
-            If MoTypeListe = dsiTypeListe.dsiTypeListe_ArticlesLignes Then
+            If MoTypeListe = dsiTypeListe.dsiTypeListe_Articles Then
                 arh = TextboxTool.Text.Trim.ToUpper
 
                 ' Picks, in reference order, the first row whose reference contains the typed
