@@ -135,6 +135,7 @@ Public Class FrmListeDessins
             If GImgListeDessin.Count > 0 Then
 
                 ' On recupere l'indice pour retrouver le dessin
+                If FgList.GetUserData(Ligne, Colonne) Is Nothing Then Exit Sub
                 GIndex = CType(FgList.GetUserData(Ligne, Colonne), Integer)
 
                 ' On converti en fichier
@@ -213,9 +214,9 @@ Public Class FrmListeDessins
             If e.Row = .MouseRow Then
                 If e.Col = .MouseCol Then
 
-                    ' Cells without a drawing hold no user data, so Val gives 0 and they get no
+                    ' Cells without a drawing hold no user data, so they get no
                     ' highlight.
-                    If Val(.GetUserData(e.Row, e.Col)) <> 0 Then
+                    If .GetUserData(e.Row, e.Col) IsNot Nothing Then
 
                         'Bordure autour totoal
                         r = e.Bounds
@@ -242,6 +243,8 @@ Public Class FrmListeDessins
                         ' Handled stops the grid painting over all three.
                         e.DrawCell(DrawCellFlags.Content)
                         e.Graphics.DrawRectangle(p, r)
+                        p.Dispose()
+                        monDegrade.Dispose()
                         e.Handled = True
 
                     End If
