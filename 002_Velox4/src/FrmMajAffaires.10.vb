@@ -259,8 +259,8 @@ Partial Public Class FrmMajAffaires
                             Case ObjDimConfig.Article
                                 Select Case Ge_Saisie_Imperiale
                                     Case dsiMesures.Imperiale, dsiMesures.ImperialeEtCnv
-                                        upropLignes.prop_DisplayValue(Mt_Grid_Dimension1, 0, Ligne.iDim1Pere + MiLargArticle, 0, Nothing)
-                                        upropLignes.prop_DisplayValue(Mt_Grid_Dimension2, 0, 0, 0, Nothing)
+                                        upropLignes.prop_DisplayValue(Mt_Grid_Dimension1Sec, 0, Ligne.iDim1Pere + MiLargArticle, 0, Nothing)
+                                        upropLignes.prop_DisplayValue(Mt_Grid_Dimension2Sec, 0, 0, 0, Nothing)
                                     Case Else
                                         upropLignes.prop_DisplayValue(Mt_Grid_Dimension1, 0, Ligne.iDim1Pere + MiLargArticle, 0, Nothing)
                                         upropLignes.prop_DisplayValue(Mt_Grid_Dimension2, 0, 0, 0, Nothing)
