@@ -112,11 +112,11 @@ Partial Public Class FrmMajAffaires
 
 				Case dsiMesures.MetriqueEtCnv
 					If bHauteurLargeur Then
-						.prop_AddNumeric("Largeur", Mt_Grid_Dimension1, , 0, "0", , 32000)
 						.prop_AddNumeric("Hauteur", Mt_Grid_Dimension2, , 0, "0", , 32000)
+						.prop_AddNumeric("Largeur", Mt_Grid_Dimension1, , 0, "0", , 32000)
 
-						.prop_AddAlphanumeric("Largeur Imp", Mt_Grid_Dimension1Sec)
 						.prop_AddAlphanumeric("Hauteur Imp", Mt_Grid_Dimension2Sec)
+						.prop_AddAlphanumeric("Largeur Imp", Mt_Grid_Dimension1Sec)
 
 						MbDimSecExist = True
 					Else
@@ -266,7 +266,7 @@ Partial Public Class FrmMajAffaires
 			Dim lNumero1 As Integer
 			Dim shNumeroVarAvant As Short
 			Dim shNumeroVarApres As Short
-			Dim shOrdreSaisie As Short
+			Dim shOrdreSaisie As Integer
 
 			' With no current line nothing is copied, but the Regroupement row is still disabled
 			' below.
