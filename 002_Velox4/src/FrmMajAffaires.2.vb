@@ -155,6 +155,8 @@ Partial Public Class FrmMajAffaires
                                 WorkLigneToLignePrint(Wl, DevisLigne, SurDevis.TexteEtPrix)
                             Case SurDevis.TexteSansPrix
                                 WorkLigneToLignePrint(Wl, DevisLigne, SurDevis.TexteSansPrix)
+                            Case Else
+                                Continue For
                         End Select
                     End If
                     Gdevis.Lignes.Add(DevisLigne)
