@@ -223,6 +223,8 @@ Partial Public Class FrmMajAffaires
                 VLX_SHOW()
                 upropAffaire.prop_RowChanged_Clear()
 
+                upropAffaire.prop_Update_End(False)
+
                 Me.Cursor = Cursors.Default
 
                 Exit Sub
