@@ -379,14 +379,14 @@ Partial Public Class FrmMajAffaires
             SplitImg.Dock = DockStyle.Fill
             ' Setting SplitterDistance outside the panel limits throws. A saved value is therefore
             ' applied only within these bounds, and otherwise the current distance stays.
-            If (ImgSplitDist \ 2 >= SplitImg.Panel1MinSize) And
-                   (ImgSplitDist \ 2 <= upropAffaire.Height - SplitImg.Panel1MinSize - SplitImg.Panel2MinSize) Then
-                ' The height is saved as SplitterDistance plus Panel2MinSize and halved here. With
-                ' a splitter at 100 and Panel2MinSize 50, the saved value is 150 and the restored
-                ' distance is 75.
-                SplitImg.SplitterDistance = ImgSplitDist \ 2
+            If (ImgSplitDist - SplitImg.Panel2MinSize >= SplitImg.Panel1MinSize) And
+                   (ImgSplitDist - SplitImg.Panel2MinSize <= upropAffaire.Height - SplitImg.Panel1MinSize - SplitImg.Panel2MinSize) Then
+                ' The height is saved as SplitterDistance plus Panel2MinSize, which is subtracted
+                ' here. With a splitter at 100 and Panel2MinSize 50, the saved value is 150 and the
+                ' restored distance is 100.
+                SplitImg.SplitterDistance = ImgSplitDist - SplitImg.Panel2MinSize
             End If
-            If (TvwSplitDist >= SplitCtner.Panel1MinSize) And (TvwSplitDist <= SplitCtner.Panel2MinSize) Then
+            If (TvwSplitDist >= SplitCtner.Panel1MinSize) And (TvwSplitDist <= SplitCtner.ClientSize.Width - SplitCtner.Panel2MinSize - SplitCtner.SplitterWidth) Then
                 SplitCtner.SplitterDistance = TvwSplitDist                  ' 04/07/11
             End If
         End If
