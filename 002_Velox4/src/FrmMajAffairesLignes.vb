@@ -363,7 +363,7 @@ Partial Public Class FrmMajAffaires
 
     End Sub
     '----------------------------------------------------------------------------------
-    Private Sub NouvelleLigne(ByVal Numero1 As Short, ByVal NumeroVar As Short, ByVal Numero2 As Short, ByVal OrdreSaisie As Short)
+    Private Sub NouvelleLigne(ByVal Numero1 As Short, ByVal NumeroVar As Short, ByVal Numero2 As Short, ByVal OrdreSaisie As Integer)
         '----------------------------------------------------------------------------------
 
         Ligne.lOrdreSaisie = OrdreSaisie
