@@ -224,7 +224,7 @@ SortieBoucle:
                         ' Val reads the leading number only; a cell that is not numeric becomes 0.
                         fValeur = Val(SsCh)
                         fValeur = d_Round(fValeur * (1 + MsAugmentation), 2)
-                        sCh = sCh & fValeur & ";"
+                        sCh = sCh & fValeur.ToString(System.Globalization.CultureInfo.InvariantCulture) & ";"
                         iCmptAbs = InStr(iCmptAbs, sGrille, Virg) + 1
                     End If
                 Next
@@ -234,7 +234,7 @@ SortieBoucle:
                     SsCh = Mid(sGrille, iCmptAbs, InStr(iCmptAbs, sGrille, vbCr) - iCmptAbs)
                     fValeur = Val(SsCh)
                     fValeur = d_Round(fValeur * (1 + MsAugmentation), 2)
-                    sCh = sCh & fValeur & vbCr
+                    sCh = sCh & fValeur.ToString(System.Globalization.CultureInfo.InvariantCulture) & vbCr
                     iCmptAbs = InStr(iCmptAbs, sGrille, vbCr) + 1
                 End If
             Next
