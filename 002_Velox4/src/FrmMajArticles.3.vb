@@ -262,6 +262,8 @@ Partial Public Class FrmMajArticles
             Catch Erreur As OleDb.OleDbException
                 If GbVisualBasic Then
                     MessageBox.Show(Erreur.Message)
+                Else
+                    MessageBox.Show(Erreur.Message, "Velox4", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             End Try
 
