@@ -139,6 +139,10 @@ Partial Public Class FrmMajArticles
             Dim NewItem As New UltraListViewItem
             Dim n As Integer
             n = ItemNewKey(LstOrigine.SelectedItems(0).Value)
+            Do While (From Item As UltraListViewItem In LstDestination.Items
+                      Where String.Equals(Item.Key, CStr(LstOrigine.SelectedItems(0).Key & n), StringComparison.OrdinalIgnoreCase)).Any
+                n += 1
+            Loop
             NewItem.Key = CStr(LstOrigine.SelectedItems(0).Key & n)
             NewItem.Value = LstOrigine.SelectedItems(0).Value
             LstDestination.Items.Add(NewItem)
@@ -461,6 +465,8 @@ Partial Public Class FrmMajArticles
                     If GbVisualBasic = True Then
                         MessageBox.Show(Ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
+                    Ofd.Dispose()
+                    Exit Sub
                 End Try
             End If
 
