@@ -282,7 +282,7 @@ Partial Public Class FrmMajArticlesUtilisation3
         ' A décor that is still used in DataTableWorkLignes is refused with the same "ArtExiste"
         ' message as one used by an article.
         Dim bDec As Boolean = iNbrLigneHT(MiDecor)
-        FgFamilles.FinishEditing()
+        FgDecors.FinishEditing()
         tSel = "SELECT COUNT(*) FROM tbl_Articles" & " WHERE iCouleur=" & Me.MiDecor
         If RecordCount(GcnVelox, tSel) = 0 Then
             If bDec Then
