@@ -126,15 +126,14 @@ Partial Public Class FrmMajArticlesUtilisation3
     End Sub
 
     ''' <summary>
-    ''' Same rules as the ranges grid. Only families matching the current material, range and family
+    ''' Same rules as the ranges grid. Only families matching the current material and range
     ''' are compared, with 0 matching any of them.
     ''' </summary>
     Private Sub FgFamilles_ValidateEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.ValidateEditEventArgs) Handles FgFamilles.ValidateEdit
         If Not MbFamOK Then Exit Sub
         'Recupere la liste des familles de la gamme de la matière
         Dim tFamilles = From Fam In DataTableFamilles Where (Fam.iMatiereValeur = MiMatiere Or Fam.iMatiereValeur = 0) And _
-                                                       (Fam.iGammeValeur = MiGamme Or Fam.iGammeValeur = 0) And _
-                                                       (Fam.iFamille = MiFamille Or Fam.iFamille = 0) Select Fam.tFamille
+                                                       (Fam.iGammeValeur = MiGamme Or Fam.iGammeValeur = 0) Select Fam.tFamille
         Dim lsListeFamilles As List(Of String) = tFamilles.ToList
         'recupere le libelle 
         Dim lsLibelle As String
@@ -209,15 +208,14 @@ Partial Public Class FrmMajArticlesUtilisation3
     End Sub
 
     ''' <summary>
-    ''' Same rules again for decors, read from DataTableCouleurs and filtered on material, range and
-    ''' MiDecor, with 0 matching any of them.
+    ''' Same rules again for decors, read from DataTableCouleurs and filtered on material and
+    ''' range, with 0 matching any of them.
     ''' </summary>
     Private Sub FgDecors_ValidateEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.ValidateEditEventArgs) Handles FgDecors.ValidateEdit
         If Not MbDecOK Then Exit Sub
         'Recupere la liste des décors de la famille de la gamme de la matière
         Dim tDecors = From Dec In DataTableCouleurs Where (Dec.iMatiereValeur = MiMatiere Or Dec.iMatiereValeur = 0) And _
-                                                       (Dec.iGammeValeur = MiGamme Or Dec.iGammeValeur = 0) And _
-                                                       (Dec.iCouleur = MiDecor Or Dec.iCouleur = 0) Select Dec.tCouleur
+                                                       (Dec.iGammeValeur = MiGamme Or Dec.iGammeValeur = 0) Select Dec.tCouleur
         Dim lsListeDecors As List(Of String) = tDecors.ToList
         'recupere le libelle 
         Dim lsLibelle As String
