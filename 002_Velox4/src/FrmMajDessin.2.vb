@@ -245,7 +245,7 @@ Partial Public Class FrmMajDessin
         ' Each span's length is the difference between the marks at its two end indices, so it
         ' needs the marks computed just above.
         Borne(M, C, 2) = CShort(Mesure(M, Borne(M, C, 1)) - Mesure(M, Borne(M, C, 0)))
-        Borne(0, C, 3) = 0
+        Borne(M, C, 3) = 0
       Next
     Next
     AfficheMesures(PicElement, False)
