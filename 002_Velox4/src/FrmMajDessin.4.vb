@@ -224,6 +224,7 @@ Partial Public Class FrmMajDessin
                         If Ofd.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                             ' Loading from a copy of the bytes leaves the file unlocked, so it can
                             ' still be copied or overwritten below.
+                            If Not ImgDesPerso.Image Is Nothing Then ImgDesPerso.Image.Dispose()
                             ImgDesPerso.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(Ofd.FileName)))
                             v_mod_Dessin.GenreOuvrant(v_mod_Dessin.PremierActif) = 0
                             ' Keeps only the last 12 characters of the name. Example:
@@ -239,9 +240,10 @@ Partial Public Class FrmMajDessin
                                 Try
                                     File.Copy(Ofd.FileName, GtCheminImages + CheminNomFichier, True)
                                 Catch EX
-                                    ' A copy failure is reported only when GbVisualBasic is set;
-                                    ' otherwise it passes silently.
-                                    If GbVisualBasic Then d_MessageOk(EX.Message, String.Empty, Msg_Icons.Critical)
+                                    ' A copy failure is reported and the zone keeps no picture
+                                    ' name.
+                                    d_MessageOk(EX.Message, String.Empty, Msg_Icons.Critical)
+                                    v_mod_Dessin.DessinPerso(v_mod_Dessin.PremierActif) = ""
                                 End Try
                             End If
                         Else
@@ -267,7 +269,7 @@ Partial Public Class FrmMajDessin
                 Call v_mod_Dessin.Retrace(True, False, PicElement, True, -1, False, Nothing, Nothing, True, False)
             Case 1
                 'CLIC SUR -
-                If v_mod_Dessin.PremierActif = v_mod_Dessin.DernierActif Then
+                If v_mod_Dessin.PremierActif = v_mod_Dessin.DernierActif And v_mod_Dessin.PremierActif >= 0 Then
                     If v_mod_Dessin.CasSpeciaux(v_mod_Dessin.PremierActif) < 10 Then
                         If Not String.IsNullOrEmpty(v_mod_Dessin.DessinPerso(v_mod_Dessin.PremierActif).Trim) Then
                             PicElement.Enabled = False
