@@ -263,7 +263,7 @@ Public Class FrmMajDivers
 
     Private Sub FgDivers_ValidateEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.ValidateEditEventArgs) Handles FgDivers.ValidateEdit
         Dim Valeur As String = FgDivers.Editor.Text.Trim
-        If MtType.Equals("TVA") Then
+        If MtType = "TVA" Then
             Select Case e.Col
                 Case 2 'Libelle
                     ' When the rate is empty or zero, it is taken from the label by keeping only
@@ -298,8 +298,8 @@ Public Class FrmMajDivers
     End Sub
 
     Private Sub FgDivers_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles FgDivers.KeyPressEdit
-        ' A typed '.' becomes GftSepDecimal, so decimal input always uses that separator.
-        If Asc(e.KeyChar) = Asc(".") Then
+        ' In the TVA list, a typed '.' becomes GftSepDecimal, so decimal input always uses that separator.
+        If MtType = "TVA" AndAlso Asc(e.KeyChar) = Asc(".") Then
             e.KeyChar = GftSepDecimal
         End If
     End Sub
@@ -504,7 +504,7 @@ Public Class FrmMajDivers
         For Each element As KeyValuePair(Of String, String) In dict
             Try
                 NewLigne = v_mod_DbVelox.DataTableRegroupements.Newtbl_RegroupementsRow
-                tOrigine = element.Key.Split(";"c)
+                tOrigine = element.Key.Split(New Char() {";"c}, 2)
                 ' Part 0 of the key is the code, stored as a Byte. Part 1 is the label.
                 NewLigne.oCode = CByte(tOrigine(0))
                 NewLigne.tRegroupement = tOrigine(1)
