@@ -80,8 +80,9 @@ Partial Public Class FrmMajDocument : Inherits System.Windows.Forms.Form
                     tNomRpt = GtCheminDataReports & tNameTypeMiseEnPage.Substring(TextFunctions.GtPerso.Length + 1) & ".mrt"
                     InitReport(StiRapport, StiViewerCtrl, MDoc, tNomRpt, oLangue, oHDeco, oHLMaxi, oHHMaxi, oEchel, CType(9, StiGlobalGuiStyle), False)
                 Catch ex As Exception
-                    ' Unlike the system branch, a failure here returns without any message and
-                    ' before the property grid is switched.
+                    ' As in the system branch, a failure here is reported and returns before the
+                    ' property grid is switched.
+                    MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Stop)
                     Exit Sub
                 End Try
 
