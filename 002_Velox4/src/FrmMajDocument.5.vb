@@ -95,9 +95,8 @@ Partial Public Class FrmMajDocument
 
                 InitReport(LSti, Nothing, MDoc, LtCheminRpt, MDoc.oLangue, MDoc.bCoteDessin, MDoc.sLargeurMax, MDoc.sHauteurMax, MDoc.iEchelleDessin, Stimulsoft.Report.StiGlobalGuiStyle.VistaMetro, True)
             Catch Ex As Exception
-                ' Any failure while preparing or opening the designer is reported only when
-                ' GbVisualBasic is set; otherwise it is swallowed silently.
-                If GbVisualBasic Then MessageBox.Show(Ex.Message, "FrmMiseEnPage.Editer", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ' Any failure while preparing or opening the designer is reported to the user.
+                MessageBox.Show(Ex.Message, "FrmMiseEnPage.Editer", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         End If
