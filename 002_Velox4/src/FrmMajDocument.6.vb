@@ -18,7 +18,7 @@ Partial Public Class FrmMajDocument
     Private Sub Preview()
         Dim bDessCote As Boolean, dLargMaxi As Single, dHautMaxi As Single, nEchelle As Int16
         Dim MaLangue As Byte
-        Dim sTypeMiseEnPage As String
+        Dim sTypeMiseEnPage As String, bPerso As Boolean
         Dim sCodeEntetePg1 As String, sCodeEntetePgNext As String
         Dim sCodeIntro As String, sCodeResumeDebut As String, sCodeCorps As String, sCodeCloture As String, sCodeDessinAnx As String, sCodeAttestation As String
         Dim sCodeBasPg1 As String, sCodeBasPgNext As String
@@ -47,6 +47,7 @@ Partial Public Class FrmMajDocument
         ' to 255.
         MaLangue = UpropDoc.prop_ReadText(Mt_Grid_LangueDoc, 0)
         sTypeMiseEnPage = UpropDoc.prop_ReadText(Mt_Grid_TypeMiseEnPage, 0)
+        bPerso = sTypeMiseEnPage.StartsWith(GtPerso)
         Try
             If Not sTypeMiseEnPage.StartsWith(GtPerso) Then
                 sTypeMiseEnPage = GtCheminSystemReports & sTypeMiseEnPage & ".mrt"
@@ -57,12 +58,13 @@ Partial Public Class FrmMajDocument
                 sTypeMiseEnPage = sTypeMiseEnPage.Remove(0, GtPerso.Length + 1)
                 sTypeMiseEnPage = GtCheminDataReports & sTypeMiseEnPage & ".mrt"
             End If
-            ' If the template cannot be loaded, the method returns here. The error is shown only
-            ' when GbVisualBasic is set.
+            ' If the template cannot be loaded, the error is shown, the wait state ends and the
+            ' method returns here.
             InitReport(StiRapport, StiViewerCtrl, MDoc, sTypeMiseEnPage, MaLangue, bDessCote, dLargMaxi, dHautMaxi, nEchelle, CType(9, StiGlobalGuiStyle), False)
 
         Catch ex As Exception
-            If GbVisualBasic Then MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            d_FinAttente()
             Exit Sub
         End Try
         ' A disabled Preview button means the document is empty, so the viewer is cleared instead
@@ -84,7 +86,7 @@ Partial Public Class FrmMajDocument
                 'Création des différend's paragraphes du document
                 CheckFont()
                 Marges()
-                If Not sTypeMiseEnPage.StartsWith(GtPerso) Then 'Modele existant
+                If Not bPerso Then 'Modele existant
                     v_mod_Report.EntetePg1(StiRapport, 0, "EntetePg1", sCodeEntetePg1, MtFontDoc, UpropDoc.prop_ReadText(Mt_Grid_NomSociete, 0), UpropDoc.prop_ReadText(Mt_Grid_AdresseSociete, 0), UpropDoc.prop_ReadText(Mt_Grid_CodePostalSociete, 0), UpropDoc.prop_ReadText(Mt_Grid_LocaliteSociete, 0), UpropDoc.prop_ReadText(Mt_Grid_TelSociete, 0), UpropDoc.prop_ReadText(Mt_Grid_FaxSociete, 0), UpropDoc.prop_ReadText(Mt_Grid_EmailSociete, 0), UpropDoc.prop_ReadText(Mt_Grid_SiteWebSociete, 0), UpropDoc.prop_ReadText(Mt_Grid_LogoSociete, 0), UpropDoc.prop_ReadValue(Mt_Grid_BordEntetePg1, 0), True)
                     v_mod_Report.EntetePgNext(StiRapport, 0, "EntetePgNext", sCodeEntetePgNext, MtEntetePgNextRTF, UpropDoc.prop_ReadValue(Mt_Grid_BordEntetePgNext, 0), True)
                     v_mod_Report.Intro(StiRapport, 0, "IntroPg1", sCodeIntro, MtIntroRTF, MtFontDoc, UpropDoc.prop_ReadValue(Mt_Grid_BordIntro, 0), MbIntroSautPgApres, UpropDoc.prop_ReadText(Mt_Grid_LocaliteSociete, 0), True)
