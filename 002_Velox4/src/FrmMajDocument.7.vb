@@ -295,7 +295,7 @@ Partial Public Class FrmMajDocument
                 Try
                     System.IO.File.Copy(Ofd.FileName, GtCheminImages & Document.tLogo, True)
                 Catch ex As Exception
-                    If d_mod_VarSub.GbVisualBasic Then MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 End Try
             End If
             Document.tTitreSignataire = UpropDoc.prop_ReadText(Mt_Grid_TitreSignataire, 0)
