@@ -193,8 +193,8 @@ Public Class FrmMajGrille
         tFormat = Usb.Panels.Item("id_format").Text
         tFichier = Usb.Panels.Item("id_fichier").Text
 
-        ' With the file panel empty, zImporter opens the file dialog first, and zOk saves an empty
-        ' file name.
+        ' Until the second corner is picked the file panel is empty, so zImporter opens the file
+        ' dialog first, and zOk saves an empty file name.
         Usb.Panels.Item("id_fichier").Text = String.Empty
         Usb.Panels.Item("id_format").Text = d_TraduitTexte("Etape 1:") & " " & d_TraduitTexte("SelectionnerCoinSuperieurGauche")
 
@@ -358,7 +358,8 @@ Public Class FrmMajGrille
             Beep()
             InterpolationFinCol = CInt(FgGrille.Col)
             InterpolationFinRow = CInt(FgGrille.Row)
-            Usb.Panels.Item("id_format").Text = ""
+            Usb.Panels.Item("id_format").Text = tFormat
+            Usb.Panels.Item("id_fichier").Text = tFichier
             ' The state is reset before interpolating, so cell changes made during the fill start
             ' no new selection.
             Interpolation = 0
