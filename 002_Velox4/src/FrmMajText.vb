@@ -175,6 +175,10 @@ Public Class FrmMajText
                 If GbVisualBasic Then
                     MessageBox.Show(Ex.Message, "FrmMajText.SelectFileRTF()", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
+            Catch Ex As System.ArgumentException
+                If GbVisualBasic Then
+                    MessageBox.Show(Ex.Message, "FrmMajText.SelectFileRTF()", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
             End Try
         End If
 
@@ -252,7 +256,7 @@ Public Class FrmMajText
                 Me.MtoolFontSize.Text = Size
             Else
                 'Taille de Police non Standard
-                Me.MtoolFontSize.Text = Me.MtoolPolice.ValueList.ValueListItems(Me.MtoolPolice.ValueList.ValueListItems.Count - 1).DataValue
+                Me.MtoolFontSize.Text = Me.MtoolFontSize.ValueList.ValueListItems(Me.MtoolFontSize.ValueList.ValueListItems.Count - 1).DataValue
             End If
         End If
     End Sub
