@@ -234,8 +234,8 @@ Public Class FrmMiseEnPage
                 File.Move(tDirectory & tOldName & ".mrt", tDirectory & tNewName & ".mrt")
 
                 ' The grid changes only after the move succeeds. Only IOException is caught, and
-                ' other exceptions from File.Move reach the caller. The message appears only when
-                ' GbVisualBasic is set.
+                ' other exceptions from File.Move reach the caller. On an IOException the message is
+                ' shown and an in-grid edit is cancelled.
                 If bUtbRename Then
                     Rowx.Item(MoColShortName) = tNewName
                 Else
@@ -243,7 +243,8 @@ Public Class FrmMiseEnPage
                 End If
             Catch ex As IO.IOException
                 '--- AFFICHE UN MESSAGE SUIVANT LA CAUSE DE l'IOException
-                If GbVisualBasic Then MessageBox.Show(ex.Message, "FrmMiseEnPage.Renommer", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ex.Message, "FrmMiseEnPage.Renommer", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                If Not bUtbRename Then FgListe.FinishEditing(True)
             End Try
         End If
     End Sub
@@ -306,7 +307,7 @@ Public Class FrmMiseEnPage
                     v_mod_Report.InitReport(Rpt, Nothing, rTbl_Documents, tFichier, 1S, True, 9, 9, 50, CType(9, StiGlobalGuiStyle), True)
                 End If
             Catch ex As Exception
-                If GbVisualBasic Then MessageBox.Show(ex.Message, "FrmMiseEnPage.Editer", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ex.Message, "FrmMiseEnPage.Editer", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
@@ -492,6 +493,7 @@ Public Class FrmMiseEnPage
                     Catch ex As IO.IOException
                         '--- AFFICHE UN MESSAGE SUIVANT LA CAUSE DE l'IOException
                         If GbVisualBasic Then MessageBox.Show(ex.Message, "FrmMiseEnPage.Nouveau", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        FgListe.Rows.Remove(NewRowx)
                     End Try
                 End If
             End If
