@@ -29,6 +29,11 @@ Public Class FrmSelectArticle
 
     Private MbCheckEvent As Boolean
 
+    ''' <summary>
+    ''' Set by SelectArticle so that FormClosing keeps the chosen reference.
+    ''' </summary>
+    Private MbSelection As Boolean
+
     Private ListArt As List(Of DataRow)
 
     Private MBtnClear As Infragistics.Win.UltraWinToolbars.ButtonTool
@@ -129,6 +134,11 @@ Public Class FrmSelectArticle
 
         ' Cleared on close so that reopening the same instance does not repeat the search.
         GtRecherche = String.Empty
+        If Not MbSelection Then
+            GtReference = String.Empty
+            GbAnnule = True
+        End If
+        MbSelection = False
         d_FrmModalUnLoad(Me)
 
     End Sub
@@ -478,6 +488,7 @@ Public Class FrmSelectArticle
         If FgArticle.Row > 0 And FgArticle.Row <= FgArticle.Rows.Count - 1 Then
             GtReference = CStr(FgArticle(FgArticle.Row, MoColRef))
             GbAnnule = False
+            MbSelection = True
             Me.Close()
         End If
 
@@ -542,6 +553,7 @@ Public Class FrmSelectArticle
                     If Not d_FileExists(tDessin) Then
                         objImgTooltip.Save(tDessin)
                     End If
+                    objImgTooltip.Dispose()
                     MCtrlPopupImg.Tooltip_Show(PtTooltip, New Size(0, 0), -1, tDessin, tRef, True)
                 Else
                     MCtrlPopupImg.Tooltip_Hide()
