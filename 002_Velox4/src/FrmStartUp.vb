@@ -45,8 +45,8 @@ Public Class FrmStartUp
         v_mod_DiversPrix.GoTypeCoefficientVente = g_mod_DbSystem.ReadFlag("E_Prix_TypeCalcul")
         v_mod_DiversPrix.TauxEuro = g_mod_DbSystem.ReadFlag("E_Prix_Courseuro")
         ' Any rate that rounds to zero hundredths, such as 0.004 giving 0.4 and then 0, is
-        ' replaced by 1. A rate above 327.67 does not fit in a Short and raises an overflow.
-        If CShort(v_mod_DiversPrix.TauxEuro * 100) = 0 Then
+        ' replaced by 1.
+        If CLng(v_mod_DiversPrix.TauxEuro * 100) = 0 Then
             v_mod_DiversPrix.TauxEuro = 1
         End If
 
