@@ -189,11 +189,13 @@ Public Class FrmTraiterGamme
         ' restored.
         Me.EcrirePrixAffaire()
         Me.FinTraitementGamme(True)
+        Annuler = False
         Me.Close()
     End Sub
 
     Private Sub BtnGarder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnGarder.Click
         Me.FinTraitementGamme(False)
+        Annuler = False
 
         FrmMajAffaires.bModificationLignes = True
 
@@ -234,10 +236,12 @@ Public Class FrmTraiterGamme
             Sw.WriteLine(d_TraduitTexte("ChangementCouleur") & " " & CboCouleurOrigine.ValueList.ValueListItems(CboCouleurOrigine.SelectedIndex).DisplayText & " -> " & CboCouleurDestination.ValueList.ValueListItems(CboCouleurDestination.SelectedIndex).DisplayText & ".")
 
             'traitement des lignes
-            TraiterFichierLignes()
-
-            'Fermeture du fichier 
-            Sw.Close()
+            Try
+                TraiterFichierLignes()
+            Finally
+                'Fermeture du fichier 
+                Sw.Close()
+            End Try
 
             ' The log is shown automatically only when at least one line was changed, refused or
             ' needed a price.
@@ -473,7 +477,7 @@ Public Class FrmTraiterGamme
 
     Private Sub PrixImpose(ByRef Wl As DF_Travail.tbl_WorkLignesRow, ByVal tradImpose As String, ByVal ReferenceOrigine As String, ByVal DescriptionOrigine As String)
         'Verification si il y avait un prixImpose , si oui , Appel de FrmTraiterGammePrixImpose
-        If CInt(Wl.sPrixImpose) <> 0 Then
+        If Wl.sPrixImpose <> 0 Then
             LogFile = True
             ' Written without a line break; the resulting price is appended to the same log line
             ' below.
@@ -492,7 +496,7 @@ Public Class FrmTraiterGamme
                 Wl.sPrixImpose = FrmTraiterGammePrixImpose.MsNouveauPrix
                 Wl.sPrixImposeNet = FrmTraiterGammePrixImpose.MsNouveauPrix
             End If
-            Sw.Write(" " & CStr(Wl.sPrixImpose))
+            Sw.WriteLine(" " & CStr(Wl.sPrixImpose))
             FrmTraiterGammePrixImpose.Dispose()
 
         End If 'Prix imposé
@@ -615,6 +619,12 @@ Public Class FrmTraiterGamme
     Private Sub FrmTraiterGamme_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The log is removed whenever the form closes, whether the changes were kept or cancelled.
         If File.Exists(GtCheminTmp & "Velox.LOG") Then File.Delete(GtCheminTmp & "Velox.LOG")
+
+        If Annuler Then
+            Me.EcrirePrixAffaire()
+            Me.FinTraitementGamme(True)
+            Annuler = False
+        End If
 
         d_FrmModalUnLoad(Me)
     End Sub
