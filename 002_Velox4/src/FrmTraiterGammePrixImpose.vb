@@ -69,9 +69,8 @@ Public Class FrmTraiterGammePrixImpose
 #Region "Changement de prix"
 
     Private Sub TxtNouveau_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNouveau.ValueChanged
-        ' CInt rounds half to even, so 0.4 and 0.5 keep Changer disabled while 0.6 enables it;
-        ' only a price rounding to at least 1 can be applied.
-        BtnChanger.Enabled = (CInt(TxtNouveau.Value) > 0)
+        ' Any positive price, including one below 1, enables Changer.
+        BtnChanger.Enabled = (CDbl(TxtNouveau.Value) > 0)
     End Sub
 
 #End Region
