@@ -252,7 +252,7 @@ Partial Module v_mod_Dessin
                 XActif = XActifAjout
                 Yactif = YActifAjout
             End If
-        Loop Until Minimum(0) = 0 And Minimum(1) = 0
+        Loop Until (Minimum(0) = 0 And Minimum(1) = 0) Or NTot = 0
         NombreElementsActifs = 0
         PremierActif = -1
         DernierActif = 0
@@ -437,6 +437,7 @@ Partial Module v_mod_Dessin
                 End If
             End If
         End If
+        FontCote.Dispose()
     End Sub
 
     Public Function CalculHauteurPoignee(ByVal HauteurOuvrant As Short) As Short
@@ -542,7 +543,7 @@ Partial Module v_mod_Dessin
         Else
             ' Non-numeric input is range-checked through its decimal conversion, while the typed
             ' imperial text is what is kept.
-            If (CInt(BackReport) >= GMinCote) And (CInt(BackReport) <= GMaxCote) Then
+            If IsNumeric(BackReport) AndAlso (CInt(BackReport) >= GMinCote) AndAlso (CInt(BackReport) <= GMaxCote) Then
                 If Ge_Saisie_Imperiale = dsiMesures.Imperiale Or Ge_Saisie_Imperiale = dsiMesures.ImperialeEtCnv Then
                     CtrlTxt.Text = (tValue)
                 Else
