@@ -15,10 +15,11 @@ Module TextFunctions
         ' Drops the two-character prefix. tNomDocument must have at least two characters.
         Dim s As String = tNomDocument.Substring(2)
         If s.Trim.ToUpper.StartsWith(GtPerso.Trim.ToUpper) Then
-            ' The test trims, but Remove counts from the untrimmed start and also takes the
-            ' character after the label. Example with "MRT Perso :" (11 characters): "*DMRT Perso
-            ' : Ventes" gives "Ventes".
-            Return s.Remove(0, iLg + 1)
+            ' The test trims, so Remove counts from the start without leading spaces and also takes
+            ' the character after the label, when there is one. Example with "MRT Perso :" (11
+            ' characters): "*DMRT Perso : Ventes" gives "Ventes".
+            Dim t As String = s.TrimStart
+            Return t.Remove(0, Math.Min(iLg + 1, t.Length))
         Else
             Return s
         End If
