@@ -185,7 +185,7 @@ Module tvw_Subs
                 If tvw.SelectedNode Is Nothing Then
                     tvw.SelectedNode = tviX.Node
                 Else
-                    If tvw.SelectedNode.Equals(tviX) = False Then
+                    If tvw.SelectedNode.Equals(tviX.Node) = False Then
                         tvw.SelectedNode = tviX.Node
                     End If
                 End If
@@ -223,6 +223,7 @@ Module tvw_Subs
                 Else
                     tvw.Nodes.Insert(0, Key, Texte, IconName, IconName)
                 End If
+                bSuccess = True
             End If
         Else
         End If
@@ -302,6 +303,10 @@ Module tvw_Subs
             iWidth = 5 + (nodIN.Level + 2) * Indentation
         Else
             iWidth = 5 + (nodIN.Level + 1) * Indentation
+        End If
+
+        If CheckBoxes Then
+            iWidth += 16
         End If
 
         'Get maxwidth from current node
