@@ -54,7 +54,7 @@ Partial Public Class d_ctrl_Properties
         End If
         ' Bounds are kept as "Min;Max", for example 0 and 100 give "0;100".
         MuVecProp(MiVec_NB).InfoB = Min & ";" & Max
-        MuVecProp(MiVec_NB).Value = Format(Valeur, NumFormat)
+        MuVecProp(MiVec_NB).Value = Format(Valeur, MuVecProp(MiVec_NB).InfoA)
         Return MiVec_NB
     End Function
 
@@ -274,7 +274,7 @@ Partial Public Class d_ctrl_Properties
             'Rien a changer dans la grille'
         Else
             If MbUpdatingIsFalse = True Then
-                If MuVecProp(Row).RowHeight < RowHeight Then fgProp.Rows(Row).Height = RowHeight
+                If fgProp.Rows(MuVecProp(Row).fgRow).Height < RowHeight Then fgProp.Rows(MuVecProp(Row).fgRow).Height = RowHeight
             End If
         End If
     End Sub
@@ -319,7 +319,7 @@ Partial Public Class d_ctrl_Properties
         Row = prop_FindRow(Key)
         ' The ByRef outputs are set only when a row is found. Otherwise they keep the caller's
         ' values.
-        If Row <> -1 Then
+        If Row <> -1 And Row <= MiVec_NB Then
             fgPropGrid = fgProp
             PopupRow = MuVecProp(Row).fgRow
             PopupCol = MuVecProp(Row).fgCol
