@@ -67,7 +67,7 @@ Partial Public Class d_ctrl_Properties
         MuVecProp(MiVec_NB).LabelForeColor = Nothing
         MuVecProp(MiVec_NB).ValueForeColor = Nothing
 
-        MuVecProp(MiVec_NB).LabelImage = Nothing
+        MuVecProp(MiVec_NB).LabelImage = imaLabel
         MuVecProp(MiVec_NB).ValueImage = Nothing
     End Sub
 
@@ -156,20 +156,23 @@ Partial Public Class d_ctrl_Properties
                             End If
                             MaxText_Label(i_MaxFound) = TextRenderer.MeasureText(MuVecProp(i).Label, fg.Font).Width
                             MaxText_Val(i_MaxFound) = TextRenderer.MeasureText(MuVecProp(i).Value, fg.Font).Width
+                            i_MaxFound += 1
                         End If
                     Next i
 
-                    Array.Sort(MaxText_Label)
-                    Array.Sort(MaxText_Val)
-                    iCell = (i_MaxFound - 1) / 2
-                    If i_MaxFound Mod 2 = 1 Then
-                        ' "/" yields a Double, and storing it in an integer rounds half to even.
-                        ' For example, (101 + 104) / 2 = 102.5 is stored as 102.
-                        MaxLbl = (MaxText_Label(iCell) + MaxText_Label(iCell - 1)) / 2 'Get the mediane if odd
-                        j = (MaxText_Val(iCell) + MaxText_Val(iCell - 1)) / 2 'Get the mediane if odd
-                    Else
-                        MaxLbl = (MaxText_Label(iCell))
-                        j = (MaxText_Val(iCell))
+                    If i_MaxFound > 0 Then
+                        Array.Sort(MaxText_Label)
+                        Array.Sort(MaxText_Val)
+                        iCell = i_MaxFound \ 2
+                        If i_MaxFound Mod 2 = 0 Then
+                            ' "/" yields a Double, and storing it in an integer rounds half to even.
+                            ' For example, (101 + 104) / 2 = 102.5 is stored as 102.
+                            MaxLbl = (MaxText_Label(iCell) + MaxText_Label(iCell - 1)) / 2 'Get the mediane if even
+                            j = (MaxText_Val(iCell) + MaxText_Val(iCell - 1)) / 2 'Get the mediane if even
+                        Else
+                            MaxLbl = (MaxText_Label(iCell))
+                            j = (MaxText_Val(iCell))
+                        End If
                     End If
 
                     ' Pads both widths by 30, then floors each at 150, so one pair is never
@@ -322,6 +325,7 @@ Partial Public Class d_ctrl_Properties
                 Case Enum_TypeRow.RowType_Props
                     fg.Rows(iii).Height = Mi_RowHeight_Props
                     For jjj = 2 To fg.Cols.Count - 1 Step 3 'Show all the value and label of each prop
+                        If fg.GetUserData(iii, jjj) Is Nothing Then Continue For
                         i = fg.GetUserData(iii, jjj)
 
                         If MuVecProp(i).TypeProp = Enum_TypeProp.Prop_Num Then
@@ -552,7 +556,7 @@ Partial Public Class d_ctrl_Properties
             Dim iCurProp As Short = -1
 
             iCurProp = fgProp.GetUserData(e.NewRange.r1, e.NewRange.c1)
-            If iCurProp <> -1 Then
+            If iCurProp > 0 Then
                 fgProp.Invalidate(e.NewRange.r1, e.NewRange.c1 - 1)
 
                 Dim i As Short
