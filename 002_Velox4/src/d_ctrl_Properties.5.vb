@@ -256,6 +256,7 @@ Partial Public Class d_ctrl_Properties
                             re.Height = re.Height - 1
                             re.Width = re.Width - 1
                             e.Graphics.FillRectangle(lgb, re)
+                            lgb.Dispose()
                             e.DrawCell(C1.Win.C1FlexGrid.DrawCellFlags.Border Or C1.Win.C1FlexGrid.DrawCellFlags.Content)
                             e.Handled = True
                         End If
@@ -285,6 +286,8 @@ Partial Public Class d_ctrl_Properties
                                 If MuVecProp(VecRow).LabelImage IsNot Nothing Then re.X = re.X + MuVecProp(VecRow).LabelImage.Width + 3
                                 e.Graphics.FillRectangle(lgbSel, re)
                                 e.Graphics.DrawRectangle(Bpen, re)
+                                Bpen.Dispose()
+                                lgbSel.Dispose()
                                 e.DrawCell(C1.Win.C1FlexGrid.DrawCellFlags.Content)
                                 e.Handled = True
                             End If
@@ -328,6 +331,7 @@ Partial Public Class d_ctrl_Properties
                             If rc.Width > 0 Then
                                 Bpen = New Pen(Infragistics.Win.Office2007ColorTable.Colors.EditorBorder)
                                 e.Graphics.DrawRectangle(Bpen, rc)
+                                Bpen.Dispose()
                                 e.DrawCell(C1.Win.C1FlexGrid.DrawCellFlags.Content)
 
                                 ' rc.Width is the bounds minus 4. The button is drawn only when
@@ -350,6 +354,7 @@ Partial Public Class d_ctrl_Properties
                                                     Dim myFont As New Font(fgProp.Font, FontStyle.Bold)
                                                     Dim textSize As SizeF = e.Graphics.MeasureString("...", myFont)
                                                     e.Graphics.DrawString("...", myFont, SystemBrushes.WindowText, rc.X + rc.Width - textSize.Width - 2, rc.Y + rc.Height - textSize.Height - 2)
+                                                    myFont.Dispose()
                                                 End If
                                             Case Else
                                                 ControlPaint.DrawComboButton(e.Graphics, rc, ButtonState.Flat)
@@ -391,6 +396,7 @@ Partial Public Class d_ctrl_Properties
                         Bpen = New Pen(Infragistics.Win.Office2007ColorTable.Colors.AddRemoveHighlight)
                         Bpen.Width = 2
                         e.Graphics.DrawRectangle(Bpen, rc)
+                        Bpen.Dispose()
                         e.DrawCell(C1.Win.C1FlexGrid.DrawCellFlags.Content)
                         e.Handled = True
                     End If
@@ -409,6 +415,7 @@ Partial Public Class d_ctrl_Properties
                         DrawPen = New Pen(Infragistics.Win.Office2007ColorTable.Colors.RibbonGroupBorderColor2)
                         e.DrawCell(C1.Win.C1FlexGrid.DrawCellFlags.Background)
                         e.Graphics.DrawLine(DrawPen, lstPt, lastPt)
+                        DrawPen.Dispose()
                         e.Handled = True
                 End Select
         End Select
