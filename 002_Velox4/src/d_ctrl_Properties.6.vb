@@ -245,6 +245,8 @@ Partial Public Class d_ctrl_Properties
                 e.DrawCell(C1.Win.C1FlexGrid.DrawCellFlags.Content)
                 '-- Dessine le cadre
                 e.Graphics.DrawRectangle(oPen, oRect)
+                oPen.Dispose()
+                oBrush.Dispose()
                 e.Handled = True
 
             End If
