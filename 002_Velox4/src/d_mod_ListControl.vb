@@ -199,6 +199,7 @@ Module d_mod_ListControl
             TmpListStructure = ListControl.Items(Index)
             If TmpListStructure.ItemText.ToUpper = tAComparer Then
                 itmdFound = TmpListStructure.ItemData
+                Exit While
             Else
                 Index = Index + 1
             End If
@@ -223,6 +224,7 @@ Module d_mod_ListControl
             TmpListStructure = ListControl.Items(Index)
             If TmpListStructure.ItemData = FindItemData Then
                 tTextRapp = TmpListStructure.ItemText
+                Exit While
             Else
                 Index = Index + 1
             End If
