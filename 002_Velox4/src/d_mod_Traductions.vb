@@ -666,11 +666,13 @@ Module d_mod_Traductions
 						NewRowTrad.Item("daIntroduction") = Now()
 						MtbTradBase.Rows.Add(NewRowTrad)
 						Mcn_Captions.Open()
-
-						'command builder write la clé identifiante
-						Dim TCBuilder As New System.Data.OleDb.OleDbCommandBuilder(MDATrad)
-						MDATrad.Update(MtbTradBase.DataSet, MtbTradBase.TableName)
-						Mcn_Captions.Close()
+						Try
+							'command builder write la clé identifiante
+							Dim TCBuilder As New System.Data.OleDb.OleDbCommandBuilder(MDATrad)
+							MDATrad.Update(MtbTradBase.DataSet, MtbTradBase.TableName)
+						Finally
+							Mcn_Captions.Close()
+						End Try
 					End If
 
 					' Runs even when Captions_VLX.MDB is read-only, so new keys are still
@@ -685,7 +687,7 @@ Module d_mod_Traductions
 			' secondary table, base table, then the reference text.
 			Select Case GoLangueEcran
 				Case Go_Langue.FRA_BEL
-					TexteTraduit = RefTraduction
+					TexteTraduit = TexteSansSuffixe(RefTraduction)
 				Case Else
 					' Langue secondaire -> Table de traduction 
 					If GoLangueEcranSec > 0 Then
@@ -701,13 +703,20 @@ Module d_mod_Traductions
 						If Not dtr_rowTrad Is Nothing Then
 							TexteTraduit = dtr_rowTrad.Item("tTraduction").ToString & ""
 						Else
-							TexteTraduit = RefTraduction
+							TexteTraduit = TexteSansSuffixe(RefTraduction)
 						End If
 					End If
 
 			End Select
 		End If
 	End Sub
+
+	Private Function TexteSansSuffixe(ByVal RefTraduction As String) As String
+		Dim TTexte As String = RefTraduction
+		If TTexte.EndsWith("...") Then TTexte = TTexte.Substring(0, TTexte.Length - 3)
+		If TTexte.EndsWith(":") Then TTexte = TTexte.Substring(0, TTexte.Length - 1)
+		Return TTexte.TrimEnd
+	End Function
 
 	Private Sub TexteFRA(ByVal RefTraduction As String, ByRef TexteTraduit As String)
 		' mot clés (...ou:)
