@@ -248,6 +248,7 @@ Module d_mod_TrtForms
     Public Sub d_FrmResize(ByVal frm As Form)
         Dim InstrRet As Integer
         Dim iX As Integer = zpriv_FindMdiIndex()
+        If iX < 0 Then Exit Sub
         With frm
             Dim sFormName As String = My.Application.OpenForms(iX).Text & " - " & GtVersion & " - ["
             If frm.WindowState = FormWindowState.Normal Then
@@ -332,10 +333,12 @@ Module d_mod_TrtForms
 
             ' Reading all bytes first means the file itself is not held open while the bitmap
             ' exists.
-            Dim memstr As New System.IO.MemoryStream(System.IO.File.ReadAllBytes(GtAppPath & "\Icone.ico"))
-            Dim bmpImage As Bitmap = Bitmap.FromStream(memstr)
-            Dim iconHandle As IntPtr = bmpImage.GetHicon()
-            frmIn.Icon = Icon.FromHandle(iconHandle)
+            Using memstr As New System.IO.MemoryStream(System.IO.File.ReadAllBytes(GtAppPath & "\Icone.ico"))
+                Using bmpImage As Bitmap = Bitmap.FromStream(memstr)
+                    Dim iconHandle As IntPtr = bmpImage.GetHicon()
+                    frmIn.Icon = Icon.FromHandle(iconHandle)
+                End Using
+            End Using
 
 
         End If
