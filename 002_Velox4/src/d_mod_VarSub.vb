@@ -35,13 +35,12 @@ Module d_mod_VarSub
         Dim StrNum As String = ""
         Dim StrText As String
         StrText = Text
-        Dim CntChar As Byte
-        Dim LgrChar As Byte
+        Dim CntChar As Integer
+        Dim LgrChar As Integer
         If StrText.Length > 0 Then
             Dim StrChar As String
-            LgrChar = CByte(StrText.Length)
-            ' Text longer than 255 characters makes CByte throw an OverflowException. Empty text
-            ' skips the loop and Val("") gives 0.
+            LgrChar = StrText.Length
+            ' Empty text skips the loop and Val("") gives 0.
             For CntChar = 1 To LgrChar
                 ' B5029@
                 ' PASX-830, 10/01/2019, VELOX-4- oubli de séparateur décimal et milliers lors de l’installation windows en anglais.
