@@ -121,15 +121,16 @@ Module d_mod_divers
 
     End Function
 
+    Private ReadOnly d_Generator As New System.Random()
+
     ''' <summary>
     ''' Bounds may be given in either order. Random.Next excludes the upper bound, so the result
-    ''' runs from MinNumber to MaxNumber - 1, or is MinNumber when both are equal. Calls within the
-    ''' same millisecond reuse the same seed and return the same number.
+    ''' runs from MinNumber to MaxNumber - 1, or is MinNumber when both are equal. All calls share
+    ''' one generator, so successive calls continue the same sequence.
     ''' </summary>
     Public Function d_RandomNumber(ByVal MaxNumber As Integer, ByVal MinNumber As Integer) As Integer
-        ' seed the generator with the current milliseconds
-        Dim iSeed As Integer = Now.Millisecond
-        Dim Generator As System.Random = New System.Random(iSeed)
+        ' use the shared generator, seeded once
+        Dim Generator As System.Random = d_Generator
 
         ' if maxnumber is less than minnumber swap values
         If MinNumber > MaxNumber Then
