@@ -48,12 +48,12 @@ Module d_mod_fg
 
 
   ''' <summary>
-  ''' This adds an empty last entry to the text list only, so the text list then holds one entry
-  ''' more than the ID list.
+  ''' This adds an empty last entry to both the text list and the ID list, so they stay parallel.
   ''' </summary>
   Sub fg_ComboList_BeforeEditAddEditing()
     'Permet d'ajouter une ligne vide à la fin de la combolist en cours d'utilisation  ( Ouverture Combo;
     MtComboList_Text = MtComboList_Text & "|"
+    MtComboList_ID = MtComboList_ID & "|"
   End Sub
 
 
@@ -197,7 +197,8 @@ Module d_mod_fg
                 Loop
 
             End Select
-            ' Select is called from inside the event, and the result stays False in this branch.
+            ' Select is called from inside the event. The result stays False when a free cell is
+            ' found, and is True when none is found.
             If trouv Then
               .Select(R, i)
             Else
@@ -235,13 +236,13 @@ Module d_mod_fg
                   Loop
                 Case 2, 3
                   R = OldR : i = OldC
-                  Do While (R > .Rows.Fixed) And (Not trouv)
+                  Do While (R >= .Rows.Fixed) And (Not trouv)
                     If fg_RowHidden(vsfg, R) Then
                       R = R - 1
 
                     Else
                       i = i - 1
-                      Do While (i > .Cols.Fixed) And (Not trouv)
+                      Do While (i >= .Cols.Fixed) And (Not trouv)
                         If Not .Cols(i).Visible Then
                           i = i - 1
 
@@ -263,6 +264,8 @@ Module d_mod_fg
 
               If trouv Then
                 .Select(R, i)
+              Else
+                Results = True
               End If
 
             End If
@@ -337,12 +340,12 @@ Module d_mod_fg
           ' -
           If fl.IndexOf("+") < 0 Then
             ' le + n'est pas autorisé
-            If fg.Editor.Text.IndexOf("-") > 0 Then
+            If fg.Editor.Text.IndexOf("-") >= 0 Then
               ' Il y a deja un -
               e.Handled = True
             Else
-              ' A minus reaches here only when the format has no '+' and the text has no '-' after
-              ' its first character. It is kept only with the caret at the start.
+              ' A minus reaches here only when the format has no '+' and the text has no '-'. It
+              ' is kept only with the caret at the start.
               Dim txt As TextBox
               txt = TryCast(fg.Editor, TextBox)
               If txt.SelectionStart <> 0 Then e.Handled = True
@@ -417,9 +420,9 @@ Module d_mod_fg
       If CombolistComplete.EndsWith("|") Then CombolistComplete = Left$(CombolistComplete, CombolistComplete.Length - 1)
       fg_ComboList_BeforeEditClear()
       aDim1 = CombolistComplete.Split("|")
-      ' With a single entry (UBound 0) nothing is added, so the grid gets an empty list. Entries
-      ' not starting with '#' are skipped, and each kept entry must contain ';' or Dim2(1) throws.
-      If UBound(aDim1) > 0 Then
+      ' Entries not starting with '#' are skipped, and each kept entry must contain ';' or
+      ' Dim2(1) throws.
+      If UBound(aDim1) >= 0 Then
         For i = 0 To CShort(aDim1.Count - 1)
           If Left$(aDim1(i), 1) = "#" Then
             Dim2 = aDim1(i).Split(";")
