@@ -9,10 +9,10 @@ Module d_mod_internet
         Dim URL As String = ""
         Dim StrTmp As String = ""
         If Len(MainAddress) <> 0 Then URL = MainAddress
-        If Len(CC) <> 0 Then StrTmp += "&CC=" & CC
-        If Len(BCC) <> 0 Then StrTmp += "&BCC=" & BCC
-        If Len(Subject) <> 0 Then StrTmp += "&Subject=" & Subject
-        If Len(Body) <> 0 Then StrTmp += "&Body=" & Body
+        If Len(CC) <> 0 Then StrTmp += "&CC=" & System.Uri.EscapeDataString(CC)
+        If Len(BCC) <> 0 Then StrTmp += "&BCC=" & System.Uri.EscapeDataString(BCC)
+        If Len(Subject) <> 0 Then StrTmp += "&Subject=" & System.Uri.EscapeDataString(Subject)
+        If Len(Body) <> 0 Then StrTmp += "&Body=" & System.Uri.EscapeDataString(Body)
         ' Attachments are not added; only a warning is shown.
         If Len(Attachment) <> 0 Then MsgBox("&Attach / &Attachment pas supportés !")
         URL = "mailto:" & URL
