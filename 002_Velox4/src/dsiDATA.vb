@@ -124,6 +124,7 @@ Public Class dsiDATA
 
         Catch ex As Exception
             If GbVisualBasic Then
+                MessageBox.Show(ex.Message, "ExecuteScalar", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Finally
 
