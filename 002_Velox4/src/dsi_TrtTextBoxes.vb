@@ -44,7 +44,7 @@ Module dsi_TrtTextBoxes
     Public Sub d_txtDosKeyPress(ByRef tKeyAscii As Char)
         ' Backspace passes through untouched. Every other key is uppercased, kept as typed, or
         ' cleared to Chr(0).
-        Select Case Convert.ToByte(tKeyAscii)
+        Select Case Convert.ToInt32(tKeyAscii)
             Case System.Windows.Forms.Keys.Back 'Allow 'retour arrière'
             Case Else
 
@@ -149,7 +149,7 @@ Module dsi_TrtTextBoxes
                 Else
                     ' With DoNotShowZero, a zero value gets no unit, so the box stays empty
                     ' instead of showing a lone unit.
-                    If Valeur <> 0 Then
+                    If Trim(CStr(Valeur)) <> "" AndAlso Valeur <> 0 Then
                         .Text = .Text & " " & Trim(Mid(Tag, 4, 8))
                     End If
 
@@ -198,7 +198,7 @@ Module dsi_TrtTextBoxes
                 If DoNotShowZero = False Then
                     .Text = .Text & " " & Trim(Mid(Tag, 4, 8))
                 Else
-                    If Valeur <> 0 Then
+                    If Trim(CStr(Valeur)) <> "" AndAlso Valeur <> 0 Then
                         .Text = .Text & " " & Trim(Mid(Tag, 4, 8))
                     End If
 
@@ -247,7 +247,7 @@ Module dsi_TrtTextBoxes
                 If DoNotShowZero = False Then
                     .Text = .Text & " " & Trim(Mid(Tag, 4, 8))
                 Else
-                    If Valeur <> 0 Then
+                    If Trim(CStr(Valeur)) <> "" AndAlso Valeur <> 0 Then
                         .Text = .Text & " " & Trim(Mid(Tag, 4, 8))
                     End If
 
@@ -265,10 +265,11 @@ Module dsi_TrtTextBoxes
     Public Sub d_txtNumKeyPress(ByRef txtBox As TextBox, ByRef tKeyAscii As Char)
 
         ' Filters one key for a numeric box. Digits, "-", Backspace, Ctrl+C (3) and Ctrl+V (22)
-        ' are left as typed. The handling of "." depends on the type letter. Any other key comes
-        ' back as Chr(0).
-        Dim KeyCode As Byte
-        KeyCode = Convert.ToByte(tKeyAscii) 'Convert char to byte value. Il est important de ne pas utiliser AscW sinon ça clash avec les value CharCode inferieur à 128
+        ' are left as typed, except a "-" under the tag's "+" flag and a digit or "-" once the box
+        ' holds more than 12 characters. The handling of "." depends on the type letter. Any other
+        ' key comes back as Chr(0).
+        Dim KeyCode As Integer
+        KeyCode = Convert.ToInt32(tKeyAscii) 'Convert char to code value. Il est important de ne pas utiliser AscW sinon ça clash avec les value CharCode inferieur à 128
         'traiter l'unité
         Dim Tag As String = CStr(txtBox.Tag)
         ' On first use this also writes the normalized Tag back into txtBox.Tag.
@@ -286,6 +287,7 @@ Module dsi_TrtTextBoxes
 
             '---  the tag requires "+" c'est pour donner un ajout du signe -
             KeyCode = 0
+            tKeyAscii = Convert.ToChar(0)
 
         Else
 
@@ -294,9 +296,10 @@ Module dsi_TrtTextBoxes
                 Case 45, 48 To 57
                     'test pour ne pas sortir des limites.
                     If txtBox.Text.Length > 12 Then
-                        ' Beeps once the box already holds more than 12 characters.
+                        ' Beeps and drops the key once the box already holds more than 12 characters.
                         Beep()
                         KeyCode = 0
+                        tKeyAscii = Convert.ToChar(0)
                     End If
                 Case 3, 22
                 Case 46
@@ -632,7 +635,7 @@ Module dsi_TrtTextBoxes
         ' Strips the unit and then every character other than digits, GftSepDecimal and "-", so
         ' the user edits bare digits. Example: "-1,234.5 kg" with unit "kg" and "." as separator
         ' becomes "-1234.5". Group separators are dropped.
-        Dim i As Byte
+        Dim i As Integer
         Dim Char_Renamed As Char
         Dim sText As String
         Dim lTmp As String
@@ -655,7 +658,7 @@ Module dsi_TrtTextBoxes
 
             ' Blank text is left untouched.
             If Trim(sText) <> "" Then
-                For i = 1 To CByte(sText.Length)
+                For i = 1 To sText.Length
                     Char_Renamed = CChar(Mid(sText, i, 1))
                     Select Case Char_Renamed
 
