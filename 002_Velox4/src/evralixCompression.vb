@@ -338,16 +338,16 @@ Friend Module evralixCompression
     Public Function ReadBinary(Champ As MemoryStream, Optional Compression As Boolean = True) As Byte()
         If Not (Champ Is Nothing) Then
             If Compression Then
-                ' The clone only gives Decompress a value for the clear below.
+                ' The copy only gives Decompress a value for the clear below.
                 ' zip_MemoryUnCompress replaces it, so if decompression fails the result is
                 ' Nothing.
-                Dim Decompress As Byte() = CType(Champ.GetBuffer().Clone(), Byte())
-                Array.Clear(Decompress, 0, Decompress.Length - 1)
-                zip_MemoryUnCompress(Champ.GetBuffer, Decompress)
+                Dim Decompress As Byte() = Champ.ToArray()
+                Array.Clear(Decompress, 0, Decompress.Length)
+                zip_MemoryUnCompress(Champ.ToArray(), Decompress)
                 ReadBinary = Decompress
             Else
-                ' Without compression the stream's own internal buffer is returned, not a copy.
-                ReadBinary = Champ.GetBuffer
+                ' Without compression a copy of the stream's data, up to its length, is returned.
+                ReadBinary = Champ.ToArray()
             End If
         Else
             ReadBinary = Nothing
@@ -357,7 +357,7 @@ Friend Module evralixCompression
 
     ''' <summary>
     ''' Champ is ByRef: with compression it is replaced by a new stream over the compressed bytes,
-    ''' and otherwise it is left as is.
+    ''' and otherwise, or when compression fails and False is returned, it is left as is.
     ''' </summary>
     Public Function WriteBinary(ByRef Champ As MemoryStream, Optional ByVal Compression As Boolean = True) As Boolean
 
@@ -365,9 +365,9 @@ Friend Module evralixCompression
 
             Try
                 If Compression Then
-                    Dim Compress As Byte() = CType(Champ.GetBuffer().Clone(), Byte())
+                    Dim Compress As Byte() = Champ.ToArray()
                     Array.Clear(Compress, 0, Compress.Length - 1)
-                    zip_MemoryCompress(Champ.GetBuffer, Compress)
+                    If Not zip_MemoryCompress(Champ.ToArray(), Compress) Then Return False
                     Champ = New MemoryStream(Compress)
                 End If
 
