@@ -47,7 +47,7 @@ Partial Public Class frmEvralixMSG
 
         ' Seconds become milliseconds, e.g. 2.5 gives 2500. The timer starts only above 0.5 s; at
         ' or below that the box stays until a button closes it.
-        tmrMessage.Interval = MiMaxSeconds * 1000
+        If MiMaxSeconds > 0.5 Then tmrMessage.Interval = MiMaxSeconds * 1000
         lblMessage.BorderStyle = BorderStyle.None
         lblMessage.AutoSize = True
         lblMessage.Text = MtMessage
@@ -89,7 +89,7 @@ Partial Public Class frmEvralixMSG
             Case Msg_Icons.Message
                 picMessage.Image = SystemIcons.Information.ToBitmap
             Case Else
-                lblMessage.Image = SystemIcons.Application.ToBitmap
+                picMessage.Image = SystemIcons.Application.ToBitmap
         End Select
         ' Ajuste la taille de la fenetre
         If MbHideOk Then
