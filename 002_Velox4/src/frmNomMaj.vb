@@ -82,7 +82,7 @@ Public Class frmNomMaj
 
     Private Sub frmNomMaj_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Covers an empty starting name, where the assignment in Load raised no TextChanged.
-        cmdOK.Enabled = (TxtNom.Text.Length > 0)
+        cmdOK.Enabled = (Trim(TxtNom.Text) <> "")
     End Sub
 
     Private Sub SetupFrmNom()
