@@ -52,7 +52,8 @@ Public Class FrmUtilisateur
             Loop While zKey.Length < 20
 
             sKey = NewPassword.ToUpper.Trim
-            zKey = zKey.Substring(0, sKey.Length)
+            ' As v_LireUtilisateur decodes: only the first 20 characters are shifted.
+            zKey = zKey.Substring(0, Math.Min(sKey.Length, 20))
             For iIndex = 1 To Len(zKey)
                 iCode = Val(Mid(zKey, iIndex, 1))
                 Mid(sKey, iIndex, 1) = Chr(Asc(Mid(sKey, iIndex, 1)) + iCode)
