@@ -57,7 +57,9 @@ Public Class g_ctrl_ImageToolTip
         ' Hidden first so the move and resize are not seen on screen.
         Me.Visible = False
 
+        Dim oldImage As Image = pic.BackgroundImage
         pic.BackgroundImage = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         lbl.Visible = False
         lblFileNotFound.Visible = False
 
@@ -70,6 +72,7 @@ Public Class g_ctrl_ImageToolTip
                 Dim bmp As New Bitmap(mvStr_ImageName)
                 mvB_Image_IsFound = True
                 CurrentImageSize = bmp.Size
+                bmp.Dispose()
 
                 ' Example: a 1200x800 image on a 1920x1040 working area is capped to width 640 and
                 ' height 427, then to height 347 and width about 520. Integer assignment rounds
@@ -108,8 +111,13 @@ Public Class g_ctrl_ImageToolTip
                         mvRec_PicrtureBox.Height = mvFSng_Asp_H_W * mvRec_AreaIni.Width
                         mvRec_PicrtureBox.Width = mvRec_AreaIni.Width
                     Else
-                        mvRec_PicrtureBox.Width = mvRec_AreaIni.Height / mvFSng_Asp_H_W
-                        mvRec_PicrtureBox.Height = mvFSng_Asp_H_W * mvRec_AreaIni.Width
+                        If mvFSng_Asp_H_W * mvRec_AreaIni.Width <= mvRec_AreaIni.Height Then
+                            mvRec_PicrtureBox.Width = mvRec_AreaIni.Width
+                            mvRec_PicrtureBox.Height = mvFSng_Asp_H_W * mvRec_AreaIni.Width
+                        Else
+                            mvRec_PicrtureBox.Width = mvRec_AreaIni.Height / mvFSng_Asp_H_W
+                            mvRec_PicrtureBox.Height = mvRec_AreaIni.Height
+                        End If
                     End If
                 End If
             End If
