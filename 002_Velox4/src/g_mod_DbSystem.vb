@@ -59,7 +59,7 @@ Module g_mod_DbSystem
     '++
     Public Sub WriteFlag(ByVal Key As String, ByVal Value As String)
 
-        ' Unlike ReadFlag, an unknown key here always shows the message and stops.
+        ' Unlike ReadFlag, an unknown key here always shows the message; it stops only when GbVisualBasic is set.
         Dim Flag As List(Of System_VLX.tbl_FlagDefinitionRow) = (From NomDuFlag In DataTableFlagDef Where NomDuFlag.tNomFlag.Equals(Key) Select NomDuFlag).ToList
         If (Flag.Count > 0) Then
             If (Flag(0).bFlagStation) Then
@@ -77,7 +77,9 @@ Module g_mod_DbSystem
             End If
         Else
             MessageBox.Show("System_VLX.mdb : Flag '" & Key & "' n'existe pas !")
-            Stop
+            If GbVisualBasic Then
+                Stop
+            End If
         End If
     End Sub
 
