@@ -309,9 +309,9 @@ Module g_mod_VLX_VarSubs
          Case Office2007ColorScheme.Black
             Infragistics.Win.Office2007ColorTable.ColorScheme = Office2007ColorScheme.Black
          Case Office2007ColorScheme.Silver
-            Infragistics.Win.Office2007ColorTable.ColorScheme = Office2007ColorScheme.Blue
-         Case Office2007ColorScheme.Blue
             Infragistics.Win.Office2007ColorTable.ColorScheme = Office2007ColorScheme.Silver
+         Case Office2007ColorScheme.Blue
+            Infragistics.Win.Office2007ColorTable.ColorScheme = Office2007ColorScheme.Blue
          Case Else 'Agrafe dans la table devient défaut black !
             Infragistics.Win.Office2007ColorTable.ColorScheme = Office2007ColorScheme.Black
       End Select
@@ -429,7 +429,7 @@ Module g_mod_VLX_VarSubs
          PrintLine(n_NumLogFic, GtAppPath)
          PrintLine(n_NumLogFic, Application.ProductVersion)
          PrintLine(n_NumLogFic, Thread.CurrentThread.ManagedThreadId)
-         Print(n_NumLogFic, New String("-"c, 20))
+         PrintLine(n_NumLogFic, New String("-"c, 20))
          FileClose(n_NumLogFic)
          b_FirstLog = True
       End If
