@@ -106,7 +106,11 @@ Friend Module i_mod_Document
         ' formatting below runs on every call.
         If Not DejaOuvert Then
 
-            MAffaires = v_mod_DbVelox.TableAdapterAffaires.GetDataBylNumero(GlNumeroAffaire)(0)
+            If v_mod_DbVelox.TableAdapterAffaires.GetDataBylNumero(GlNumeroAffaire).Rows.Count > 0 Then
+                MAffaires = v_mod_DbVelox.TableAdapterAffaires.GetDataBylNumero(GlNumeroAffaire)(0)
+            Else
+                MAffaires = Nothing
+            End If
 
             ' A missing job stops here, before any line is formatted, and Lignes is returned
             ' unchanged.
@@ -295,7 +299,7 @@ Friend Module i_mod_Document
     '------------------------------------------------------------------------------
 
     Private Sub Traite_Dim(ByRef CpyFormatMesure As String, ByVal ParX As String, ByVal Valeur1 As Integer, Optional ByRef FormatMesureImp As String = "")
-        ' FormatMesureImp restarts from the current CpyFormatMesure on every call, and both
+        ' FormatMesureImp starts from CpyFormatMesure when it is empty, and both
         ' strings change only at the first bracket pair still present, so repeated calls fill
         ' brackets from left to right.
         Dim RetourTraiteDimTra As String
@@ -306,7 +310,7 @@ Friend Module i_mod_Document
         Dim ListFinCrochet As New List(Of Short)
 
         'Copy le format de mesure Traduit
-        FormatMesureImp = CpyFormatMesure
+        If [String].IsNullOrEmpty(FormatMesureImp) Then FormatMesureImp = CpyFormatMesure
         ' Recherche les posistions des crochets dans les variables de format
         GetPosCrochet(CpyFormatMesure, ListDebutCrochet, ListFinCrochet)
 
@@ -317,8 +321,9 @@ Friend Module i_mod_Document
             ' Replace swaps every occurrence of the first bracket's text, so in "<1,4,0> x
             ' <1,4,0>" both brackets receive the first value. In "<1,4,0> x <2,4,0>" the first
             ' bracket runs from 0 to 6, a length of 7.
-            CpyFormatMesure = CpyFormatMesure.Replace(CpyFormatMesure.Substring(ListDebutCrochet(0), CShort(ListFinCrochet(0) - ListDebutCrochet(0)) + 1), RetourTraiteDimTra)
-            FormatMesureImp = FormatMesureImp.Replace(FormatMesureImp.Substring(ListDebutCrochet(0), CShort(ListFinCrochet(0) - ListDebutCrochet(0)) + 1), vDimensionsSec)
+            Dim TexteCrochet As String = CpyFormatMesure.Substring(ListDebutCrochet(0), CShort(ListFinCrochet(0) - ListDebutCrochet(0)) + 1)
+            CpyFormatMesure = CpyFormatMesure.Replace(TexteCrochet, RetourTraiteDimTra)
+            FormatMesureImp = FormatMesureImp.Replace(TexteCrochet, vDimensionsSec)
         End If
 
     End Sub
@@ -467,6 +472,7 @@ Friend Module i_mod_Document
                 End If
             Next
 
+            I = CShort(MLignes.Count)
             For IndexLigne As Short = 0 To CShort(MLignes.Count - 1)
                 If MLignes(IndexLigne).iTypeLigne <> 1 Then
                     I = IndexLigne
@@ -476,6 +482,7 @@ Friend Module i_mod_Document
 
             MPremiereGamme = 0
             MPremiereCouleur = 0
+            MtReference = [String].Empty
 
             If I < MLignes.Count Then
                 'Gamme et couleur
@@ -671,7 +678,7 @@ Friend Module i_mod_Document
     End Sub
 
 
-    Public Sub Traite_Dim(ByVal Form As String, ByVal Deb As String, ByVal Mes1 As String, ByVal Max1 As String, ByVal Suite As String, ByVal Mes2 As String, ByVal Max2 As String, ByRef Fin As String, ByVal Val1 As Double, ByVal Val2 As Double)
+    Public Sub Traite_Dim(ByVal Form As String, ByRef Deb As String, ByRef Mes1 As String, ByRef Max1 As String, ByRef Suite As String, ByRef Mes2 As String, ByRef Max2 As String, ByRef Fin As String, ByVal Val1 As Double, ByVal Val2 As Double)
         'Retourne un format de mesure Trim et formaté
         'en fonction des variables d'entré
         'Form = Format de la mesure ex: "<3,0> , <3,2>"
@@ -767,7 +774,7 @@ Friend Module i_mod_Document
     '|      Max     = Format de mesure. Sera formaté en sortie
     '|      Dim     = Format de mesure à formater
     '-------------------------------------------------------------------------------
-    Private Sub TraiterDim(ByVal [Dim] As String, ByRef Max As String, ByVal Val1 As Double, ByVal Val2 As Double)
+    Private Sub TraiterDim(ByRef [Dim] As String, ByRef Max As String, ByVal Val1 As Double, ByVal Val2 As Double)
         Dim Temp As Double
         Dim RetDim As String
         Dim Decimale As Integer
