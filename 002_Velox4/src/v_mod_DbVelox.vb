@@ -466,7 +466,11 @@ Module v_mod_DbVelox
             Do
                 Pos = Pos + 1
             Loop Until (Pos = (iMax - 1)) Or (Combo.ValueList.ValueListItems(Pos).DataValue = Valeur)
-            Combo.SelectedIndex = Pos
+            If (Combo.ValueList.ValueListItems(Pos).DataValue = Valeur) Then
+                Combo.SelectedIndex = Pos
+            Else
+                Combo.SelectedIndex = -1
+            End If
         End If
     End Sub
 
@@ -532,6 +536,8 @@ Module v_mod_DbVelox
         Catch ex As OleDb.OleDbException
             If GbVisualBasic Then
                 MessageBox.Show(ex.Message, "v_SupprimerAffaire", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                MessageBox.Show(ex.Message, GtFichierData, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             DataTableLignes.RejectChanges()
             DataTableAffaires.RejectChanges()
