@@ -27,7 +27,7 @@ Module v_mod_DbWork
 				' read-only flag and the working file can be written.
 				System.IO.File.SetAttributes(GtFichierWork, System.IO.FileAttributes.Normal)
 			End If
-		Catch e As OleDbException
+		Catch e As System.IO.IOException
 			' Errors are shown only when GbVisualBasic is set; otherwise they are ignored.
 			If GbVisualBasic Then
 				MessageBox.Show(e.Message, "OuvreDBWork", MessageBoxButtons.OK, MessageBoxIcon.Hand)
