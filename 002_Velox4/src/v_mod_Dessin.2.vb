@@ -208,7 +208,7 @@ Partial Module v_mod_Dessin
         ' Each record below fills an index only within that array's limit, so any index not
         ' reached keeps whatever these reset calls leave in it. The arrays must already be
         ' dimensioned; this method never resizes them.
-        System.Array.Clear(Present, 0, Present.GetUpperBound(0))
+        System.Array.Clear(Present, 0, Present.Length)
         ToEmptyIntTab(Haut, 0)
         ToEmptyIntTab(Hauteur, 0)
         ToEmptyIntTab(Gauche, 0)
@@ -221,8 +221,8 @@ Partial Module v_mod_Dessin
         ToEmptyIntTab(CasSpeciaux, 0)
         ToEmptyIntTab(CroisNombreH, 0)
         ToEmptyIntTab(CroisNombreV, 0)
-        System.Array.Clear(CroisFilH, 0, CroisFilH.Length - 1)
-        System.Array.Clear(CroisFilV, 0, CroisFilV.Length - 1)
+        System.Array.Clear(CroisFilH, 0, CroisFilH.Length)
+        System.Array.Clear(CroisFilV, 0, CroisFilV.Length)
         ToEmptyIntTab(CroisAutorises, 0)
         ToEmptyIntTab(PlanchAngle, 0)
         ToEmptyIntTab(PlanchTaux, 0)
@@ -240,6 +240,7 @@ Partial Module v_mod_Dessin
         ' other.
         TailleEnreg = 96
         FileOpen(NumFich, GtRepertoire & NomFichier, OpenMode.Random, , , TailleEnreg)
+        Try
 
         ' Charge l'enregistrement 1 ====> infos diverses de dessin
         FileGet(NumFich, DessinEnreg1, 1)
@@ -346,7 +347,9 @@ Partial Module v_mod_Dessin
             End If
         Next i
 
-        FileClose(NumFich)
+        Finally
+            FileClose(NumFich)
+        End Try
 
         ' Both calls depend on the counts and bornes just loaded, so they must stay after the
         ' loop.
