@@ -76,10 +76,11 @@ Partial Module v_mod_Dessin
         If HauteurOld = Hauteur Then HermetiqueNew = 0 Else HermetiqueNew = 1
 
         For HermetiqueActif = HermetiqueOld To HermetiqueNew
-            Array.Clear(CoteTmp, 0, CoteTmp.Length - 1)
-            Array.Clear(CoteTmp1, 0, CoteTmp1.Length - 1)
+            Array.Clear(CoteTmp, 0, CoteTmp.Length)
+            Array.Clear(CoteTmp1, 0, CoteTmp1.Length)
 
             Parite = 0
+            HoraireActif = 0
             Cpt4 = 0
             PlusPetiteValeur = 32767
             If NombreCotes(HermetiqueActif) >= 0 Then
