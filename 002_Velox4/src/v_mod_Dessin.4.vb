@@ -103,7 +103,9 @@ Partial Module v_mod_Dessin
 
                     If Actif(ii) Then
                         If Not Imprime Then
-                            G.FillRectangle(New SolidBrush(CouleurActif), New Rectangle(XGD, YHD, XDD - XGD, YBD - YHD))
+                            Using PinceauActif As New SolidBrush(CouleurActif)
+                                G.FillRectangle(PinceauActif, New Rectangle(XGD, YHD, XDD - XGD, YBD - YHD))
+                            End Using
 
                             If CasSpeciaux(ii) < 0 Then
                                 bBord = True
@@ -115,7 +117,9 @@ Partial Module v_mod_Dessin
                         ' Elements that come earlier are still filled.
                         If Not (bBord And CasSpeciaux(ii) >= 10) Then
                             If Not Imprime Then
-                                G.FillRectangle(New SolidBrush(CouleurInactif), New Rectangle(XGD, YHD, XDD - XGD, YBD - YHD))
+                                Using PinceauInactif As New SolidBrush(CouleurInactif)
+                                    G.FillRectangle(PinceauInactif, New Rectangle(XGD, YHD, XDD - XGD, YBD - YHD))
+                                End Using
                             End If
                         End If
                     End If
@@ -433,7 +437,7 @@ Partial Module v_mod_Dessin
                             YHV = YHS + DecalVitI
                             YJV = YJS + DecalVitJ
                             YIV = YIS + DecalVitI
-                            XGF = XGS + TotVitGauche
+                            XGF = XGS + TotOuvGauche
                             XDF = XDS - TotOuvDroite
                             YBF = YBS - TotOuvInf
                             YHF = YHS + DecalFeuI
@@ -1437,7 +1441,9 @@ Partial Module v_mod_Dessin
 
                                     ChaineImages = GtCheminImages + Trim(DessinPerso(iLoop))
                                     If (File.Exists(ChaineImages)) Then
+                                        Dim AncienneImage As System.Drawing.Image = FrmMajDessin.ImgDesPerso.Image
                                         FrmMajDessin.ImgDesPerso.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(ChaineImages)))
+                                        If AncienneImage IsNot Nothing Then AncienneImage.Dispose()
                                         G.DrawImage(FrmMajDessin.ImgDesPerso.Image, New Rectangle(XO(1), YO(1), XO(2) - XO(1), YO(4) - YO(1)))
                                     Else
                                         FrmMajDessin.ImgDesPerso.Image = Nothing
