@@ -128,7 +128,7 @@ Partial Module v_mod_Dessin
                 End Select
             End If
         Else
-            Stop
+            ' pas de voisin a droite : rien a comparer
         End If
 
 
@@ -469,7 +469,9 @@ Partial Module v_mod_Dessin
         Y = Y0 - LPoignee / 2
         XX = X0 - LPoignee / 2 + LPoignee
         YY = Y0 - LPoignee / 2 + HPoignee
-        g.FillRectangle(New SolidBrush(Stylo.Color), X, Y, XX - X, YY - Y)
+        Using Pinceau As New SolidBrush(Stylo.Color)
+            g.FillRectangle(Pinceau, X, Y, XX - X, YY - Y)
+        End Using
 
         Stylo.Color = Couleurchassis
 
