@@ -263,7 +263,7 @@ Partial Module v_mod_Dessin
             If YLigne2 = Y0 Then YLigne1 = YLigne2 - CroisementCotes Else YLigne1 = YLigne2
             YLigne3 = Y0 + Echelle * Mesure(1, Borne(1, QuelleBorne(1, Cote), 1))
             If Borne(1, QuelleBorne(1, Cote), 1) <> Maximum(1) And Borne(1, QuelleBorne(1, Cote), 1) = Borne(1, QuelleBorne(1, Cote + 1), 0) Then YLigne4 = YLigne3 Else YLigne4 = YLigne3 + CroisementCotes
-            XLigne2 = XCoteSupImp(1, Cote) + LargeurCoteObj / 2
+            XLigne2 = XCoteSupImp(1, Cote) + LU4char / 2
             If XLigne2 < X0 Then
                XLigne1 = XLigne2 - CroisementCotes
                XLigne4 = X0 + Echelle * Mesure(0, Maximum(0))
@@ -363,6 +363,9 @@ Partial Module v_mod_Dessin
             End If
          End If
       End If
+      MyPen.Dispose()
+      MyPen1pt.Dispose()
+      MyFont.Dispose()
    End Sub
 
 End Module
