@@ -45,7 +45,8 @@ Partial Module v_mod_Dessin
         Dim N As Short, CoteDebutHor As Short, CoteDebutVer As Short
         Dim CoteFinHor As Short, BasMaxHor As Short, BasMaxVer As Short
         Dim XLargeurSol As Short, XHauteurSol As Short, YLargeurSol As Short, Xpos As Short, LargeurAr As Short
-        Dim TxtCote As New TextBox, TheFont As Font = New Font("Arial", 9)
+        Dim TxtCote As New TextBox
+        Static TheFont As Font = New Font("Arial", 9)
         ' These are Static, so the translation is fetched once for the life of the process, not on
         ' every redraw.
         Static TraductionHauteurSol As String, FirstTime As Boolean
@@ -189,6 +190,7 @@ Partial Module v_mod_Dessin
                 End If
             End If
             If Imprime And DessinAvecCotes Then
+                TxtCote = GTxtCoteY(N)
                 ReDimAuto(TxtCote)
                 DrawTextBox(G, New System.Drawing.Rectangle(TxtCote.Left,
                                                             TxtCote.Top,
