@@ -112,7 +112,7 @@ Module v_mod_DiversPrix
 
     ''' <summary>
     ''' Reads one price from a grid text made of rows separated by vbCr and cells separated by ";".
-    ''' Returns 0 when found, 1 when the height is out of the grid, 2 when the width is out. Step
+    ''' Returns 0 when found, 1 when the height is out of the grid or the cell cannot be read, 2 when the width is out. Step
     ''' values must be non-zero.
     ''' </summary>
     Public Function LireCellule(ByVal Largeur As Short, ByVal Hauteur As Short, ByVal LargeurMin As Short, ByVal HauteurMin As Short, ByVal LPas As Short, ByVal HPas As Short, ByVal NColonnes As Short, ByVal NLignes As Short, ByVal Contenu As String, ByRef PrixGrille As Single) As Byte
@@ -171,6 +171,8 @@ Module v_mod_DiversPrix
 
             End If
         Catch ex As Exception
+            PrixGrille = 0
+            LireCellule = 1
             If GbVisualBasic Then MessageBox.Show(ex.Message, "LireCellule", MessageBoxButtons.OK,
              MessageBoxIcon.Error)
         End Try
@@ -291,6 +293,7 @@ Module v_mod_DiversPrix
             Else
                 On Error Resume Next
                 FrmTraiterGamme.Sw.Write(d_TraduitTexte("ErreurGrille!") & LValue)
+                On Error GoTo 0
                 LValue = 0 '//] Calcul du prix en rapport du prix à l'endoit le plus proche
             End If
         End If
