@@ -302,9 +302,9 @@ Module v_mod_Grilles
             Else
                 ' ** Importation des Largeurs/Hauteurs/longueurs/surfaces/perimetres(LIGNES) **
                 I = IDIM
-                If I < LBound(IGRILLE, 1) Or I > UBound(IGRILLE, 1) Then Erreur = 4 : Exit Sub
+                If I < (LBound(IGRILLE, 1) + 1) Or I > UBound(IGRILLE, 1) Then Erreur = 4 : Exit Sub
                 JC = JDIM
-                If JC < LBound(IGRILLE, 2) Or JC + 5 > UBound(IGRILLE, 2) Then Erreur = 4 : Exit Sub
+                If JC < (LBound(IGRILLE, 2) + 1) Or JC + 5 > UBound(IGRILLE, 2) Then Erreur = 4 : Exit Sub
                 For IC = 0 To 5
                     If IGRILLE(I, JC + IC) = -1 Then Erreur = 5 : Exit Sub
                 Next
@@ -382,8 +382,8 @@ Module v_mod_Grilles
 
         If NColCalc > NMaxColGrille Or NLigCalc > NMaxLigGrille Then
             Erreur = 6 : Exit Sub
-        ElseIf (ISEG < (LBound(IGRILLE, 1) + 1)) Or (ISEG + GiNbrLig - 1 > UBound(IGRILLE, 1)) Or _
-            (JSEG < (LBound(IGRILLE, 2) + 1)) Or (JSEG + GiNbrCol - 1 > UBound(IGRILLE, 2)) Then
+        ElseIf (ISEG < (LBound(IGRILLE, 1) + 1)) Or (ISEG + NLigCalc - 1 > UBound(IGRILLE, 1)) Or _
+            (JSEG < (LBound(IGRILLE, 2) + 1)) Or (JSEG + NColCalc - 1 > UBound(IGRILLE, 2)) Then
             Erreur = 3 : Exit Sub
 
         Else
@@ -460,6 +460,7 @@ Module v_mod_Grilles
         ' turn.
         FrmMajArticles.Enabled = False
         With FrmMajArticles
+            Try
             .RemplirListArticle()
             For ii = 0 To .ListArticles.Count - 1
                 d_DebutAttente(False)
@@ -518,7 +519,12 @@ Module v_mod_Grilles
                 End If
                 d_FinAttente()
             Next ' For ...
-            FileClose(FLogIN)
+            Catch
+                FrmMajArticles.Enabled = True
+                Throw
+            Finally
+                FileClose(FLogIN)
+            End Try
 
             Letxt = d_TraduitTexte("ImporterGrillesFin") & vbCr & FicInImport
             RepMsgBox = d_Message(Letxt, "", Msg_Icons.Information, Msg_Buttons.OkOnly, Msg_DefaultButtons.Default_Button1, Msg_Style.Application)
