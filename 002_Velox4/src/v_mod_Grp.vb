@@ -54,7 +54,7 @@ Friend Module v_mod_Grp
         Dim IdParent As Integer
         Dim dt As Velox300.tbl_GrpDataTable = GDataTableGrp
         Dim Rws As System.Collections.Generic.List(Of Velox300.tbl_GrpRow) = (From Grp In dt _
-                                                            Where Grp.IdGrpParent = 0 _
+                                                            Where Grp.IdGrpParent = 0 OrElse Not dt.Any(Function(P) P.IdGrp = Grp.IdGrpParent) _
                                                             Order By Grp.oOrdre _
                                                             Select Grp).ToList
         Tvw.BeginUpdate()
