@@ -89,9 +89,16 @@ Module v_mod_Lignes
 
         If dsiDATA.RecordExist(iwt) Then
             If Not iwt.IslOrdreSaisieNull Then
+                If iwt.lOrdreSaisie - OrdreSaisieActuel < 2 Then
+                    For Each Wl As DF_Travail.tbl_WorkLignesRow In DataTableWorkLignes
+                        If Not Wl.IslOrdreSaisieNull AndAlso Wl.lOrdreSaisie > OrdreSaisieActuel Then
+                            Wl.lOrdreSaisie += 100
+                        End If
+                    Next
+                End If
                 NouvelOrdre = iwt.lOrdreSaisie
                 ' Takes the midpoint with the next higher order. Current 200 and next 300 give
-                ' 250. Next 201 gives 200, the same as the current order, so no gap is left.
+                ' 250. Next 201 first moves the higher orders up by 100, so 301 gives 250.
                 NouvelOrdre = OrdreSaisieActuel + (NouvelOrdre - OrdreSaisieActuel) \ 2
             End If
         End If
