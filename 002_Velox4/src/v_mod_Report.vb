@@ -118,6 +118,7 @@ Module v_mod_Report
         sql = sql & " AND (" & col & " < " & maxi & "))"
         cmd = New OleDbCommand(sql, GcnVelox)
         obj = cmd.ExecuteScalar
+        cmd.Dispose()
         ' MAX over a range with no rows gives DBNull, which leaves res at 0.
         If Not IsDBNull(obj) Then res = obj + 1
         ' A user's first document gets start + 1, e.g. 3145729 for user 3, because the range test
@@ -199,12 +200,11 @@ Module v_mod_Report
                 ' comparing. A file already in the images folder is never copied onto itself.
                 If Not (FilInf.DirectoryName & "\").ToUpper.Equals(GtCheminImages.ToUpper) Then
                     Try
-                        ' A same-named image is overwritten. A failed copy still returns the name.
+                        ' A same-named image is overwritten. A failed copy is reported and still returns the
+                        ' name.
                         System.IO.File.Copy(Ofd.FileName, GtCheminImages & FilInf.Name, True)
                     Catch ex As Exception
-                        If GbVisualBasic Then
-                            MessageBox.Show(ex.Message, "SelectLogo", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        End If
+                        MessageBox.Show(ex.Message, "SelectLogo", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
                 tName = FilInf.Name
@@ -243,6 +243,7 @@ Module v_mod_Report
             bmp.SetResolution(360, 360)
             Dim g As Graphics = Graphics.FromImage(bmp)
             g.DrawImage(v_mod_Dessin.Img, 0, 0)
+            g.Dispose()
             v_mod_Dessin.Img = bmp
         End If
         v_mod_Dessin.GtEcranDOrigine = tEcran
@@ -259,6 +260,7 @@ Module v_mod_Report
             bmp.SetResolution(360, 360)
             Dim g As Graphics = Graphics.FromImage(bmp)
             g.DrawImage(v_mod_Dessin.Img, 0, 0)
+            g.Dispose()
             v_mod_Dessin.Img = bmp
             If GbVisualBasic Then v_mod_Dessin.Img.Save(GtCheminTmp & "NewImg" & Row.iNumero1 & ".png", System.Drawing.Imaging.ImageFormat.Png)
         End If
