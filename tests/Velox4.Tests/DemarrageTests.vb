@@ -26,4 +26,16 @@ Public Class DemarrageTests
         Assert.Single(Messages)
     End Sub
 
+    <Fact>
+    Public Sub Login_MotDePasseDePlusDe20Caracteres_Change()
+        DemarreVelox()
+        ' The change cmdOK_Click makes after "Changer", then a login with the new password.
+        Appel(New FrmUtilisateur, "zUpdatePWD", "ADMIN", "ABCDEFGHIJKLMNOPQRSTUVWXYZ1234")
+        Dim U As New FrmUtilisateur
+        U.txtInitiales.Text = "ADMIN"
+        U.txtMotDePasse.Text = "ABCDEFGHIJKLMNOPQRSTUVWXYZ1234"
+        Dim Messages As List(Of String) = Repondre(Sub() Appel(U, "cmdOK_Click", U.cmdOK, EventArgs.Empty))
+        Assert.True(U.bOK, String.Join(" | ", Messages))
+    End Sub
+
 End Class
