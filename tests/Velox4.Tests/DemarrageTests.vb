@@ -38,4 +38,14 @@ Public Class DemarrageTests
         Assert.True(U.bOK, String.Join(" | ", Messages))
     End Sub
 
+    <Fact>
+    Public Sub Defauts_CoursEuroAuDessusDe327()
+        DemarreVelox()
+        WriteFlag("E_Prix_Courseuro", "400")
+        Dim S As New FrmStartUp
+        Appel(S, "ChargeDefauts")
+        S.Dispose()
+        Assert.Equal(400.0!, v_mod_DiversPrix.TauxEuro)
+    End Sub
+
 End Class
