@@ -39,7 +39,7 @@ Public Class EtourderiesTests
                 Threading.Thread.Sleep(100)
             Next
             Dim Zip As String = Dir & "\Trf\VeloxFTP.ZIP"
-            Assert.Equal("mailto:support@vendor.example?Subject=Compression ZIP (1)&Body=" & Zip, File.ReadAllText(Adresse))
+            Assert.Equal("mailto:support@vendor.example?Subject=Compression%20ZIP%20%281%29&Body=" & Uri.EscapeDataString(Zip), File.ReadAllText(Adresse))
             Assert.True(File.Exists(Zip.Replace("\", "/")))
         Finally
             Environment.SetEnvironmentVariable("PATH", Chemin)
