@@ -117,6 +117,22 @@ Public Class ChoixEtSaisiesTests
         A.Close()
     End Sub
 
+    ' A grouping code with no entry in the list (5; the install has 1 to 3) is saved as it was.
+    <Fact>
+    Public Sub Article_RegroupementAbsentDeLaListe_Garde()
+        DemarreVeloxArticles()
+        Cle_Presente = False
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Articles SET oCodeRegroupement = 5 WHERE tReference = 'FEN1'", False)
+        v_OpenDtArticles()
+        Dim A As FrmMajArticles = Global.Velox4.My.MyProject.Forms.FrmMajArticles
+        A.Show()
+        Application.DoEvents()
+        Assert.Equal("FEN1", A.TxtReference.Text)
+        Assert.Empty(Repondre(Sub() Outil(A, "id_sauver")))
+        Assert.Equal(5, CInt(TableAdapterArticles.GetData().FindBytReference("FEN1").oCodeRegroupement))
+        A.Close()
+    End Sub
+
     ' Each button of the job window's toolbars, drawn as the user sees it, shows its caption: the
     ' forms' tool images are blank placeholders.
     <Fact>
