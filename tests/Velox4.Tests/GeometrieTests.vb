@@ -5,9 +5,10 @@ Public Class GeometrieTests
     Public Sub Distance_FromPointToSlopedLine()
         ' Line through (0,0) at 45 degrees, point (2,0): foot (1,-1), distance sqrt(2).
         Assert.Equal(CSng(Math.Sqrt(2)), D_mod_Geometrie.Distance(2, 0, 0, 0, CSng(Math.PI / 4)), 3)
-        ' A horizontal line takes its own branch; a vertical one, given as a Single, the general formula.
+        ' A horizontal line takes its own branch; a vertical one, given as a Single, too.
         Assert.Equal(5.0F, D_mod_Geometrie.Distance(3, 7, 0, 2, 0))
         Assert.Equal(3.0F, D_mod_Geometrie.Distance(3, 7, 0, 2, CSng(Math.PI / 2)), 3)
+        Assert.Equal(3.0F, D_mod_Geometrie.Distance(103, 7, 100, 2, CSng(Math.PI / 2)), 3)
     End Sub
 
     <Fact>
