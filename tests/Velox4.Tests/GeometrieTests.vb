@@ -25,6 +25,10 @@ Public Class GeometrieTests
         ' A line lying on a horizontal segment is reported as collinear.
         D_mod_Geometrie.Intersection(0, 5, 0, 0, 5, 10, 5, xi, yi, inter)
         Assert.Equal(1S, inter)
+        ' A vertical line given as a Single crosses the diagonal (0,0)-(100,100) at (50,50).
+        D_mod_Geometrie.Intersection(50, 0, CSng(Math.PI / 2), 0, 0, 100, 100, xi, yi, inter)
+        Assert.Equal(0S, inter)
+        Assert.Equal(50S, yi)
     End Sub
 
 End Class
