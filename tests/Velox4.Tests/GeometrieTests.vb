@@ -31,4 +31,17 @@ Public Class GeometrieTests
         Assert.Equal(50S, yi)
     End Sub
 
+    <Fact>
+    Public Sub IntersectionArc_KeepsThePointsOnTheArc()
+        Dim x1, y1, x2, y2, inter As Short
+        ' The vertical line x=60 cuts the circle r=100 at y=-80 and y=80; only y=80 is on the arc -1.2..-0.3.
+        D_mod_Geometrie.IntersectionArc(60, 0, CSng(Math.PI / 2), 0, 0, 100, -1.2F, -0.3F, x1, y1, x2, y2, inter)
+        Assert.Equal(1S, inter)
+        Assert.Equal({60S, 80S}, {x1, y1})
+        ' The horizontal line y=-30 meets the arc 0.2..2.0 near its right end only, at (95,-30).
+        D_mod_Geometrie.IntersectionArc(0, -30, 0, 0, 0, 100, 0.2F, 2.0F, x1, y1, x2, y2, inter)
+        Assert.Equal(1S, inter)
+        Assert.Equal({95S, -30S}, {x1, y1})
+    End Sub
+
 End Class
