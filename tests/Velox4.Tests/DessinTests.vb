@@ -39,6 +39,10 @@ Public Class DessinTests
         Assert.Equal(1500S, Mesure(0, 2))
         Assert.Equal(750S, Mesure(0, 1))
         Assert.Equal(1200S, Mesure(1, 1))
+        ' Un texte non numérique laisse la case comme elle est
+        Dim Avant As String = F.TxtLargeur.Text
+        CheckMinValue(F.TxtLargeur, String.Empty)
+        Assert.Equal(Avant, F.TxtLargeur.Text)
 
         Etape("SauverDessin", False)
         Dim Id As Integer = DessinNumeroEnregistrement
