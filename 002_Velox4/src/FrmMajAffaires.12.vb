@@ -267,7 +267,7 @@ Partial Public Class FrmMajAffaires
         ' Static, so one flag is shared by every call. Each exit after it is cleared must set it
         ' back to True, or later calls return at once.
         Static bMustRun As Boolean = True
-        Dim Numero1 As Short, iOrdreSaisie As Short
+        Dim Numero1 As Short, iOrdreSaisie As Integer
 
         zGammeDecor()
         If Not bMustRun Then Exit Sub
@@ -287,10 +287,10 @@ Partial Public Class FrmMajAffaires
                 ' An inserted line takes the order one below the current line, so it sorts before
                 ' it. An appended one gets the highest Numero1 plus 1 and the highest order plus
                 ' 100. For example, 500 gives 600.
-                iOrdreSaisie = CShort(lig_TrouverOrdreSaisie(Numero1) - 1)
+                iOrdreSaisie = lig_TrouverOrdreSaisie(Numero1) - 1
             Else
                 Numero1 = CShort(lig_TrouverNumero1LePlusGrand() + 1)
-                iOrdreSaisie = CShort(lig_TrouverOrdreSaisieLePlusGrand() + 100)
+                iOrdreSaisie = lig_TrouverOrdreSaisieLePlusGrand() + 100
             End If
 
             Ligne = DataTableWorkLignes.Newtbl_WorkLignesRow()
@@ -384,7 +384,7 @@ Partial Public Class FrmMajAffaires
                     ' Numero2 zero, as when inserting from a main line, creates no option.
                     If Numero2 Then
                         Ligne = DataTableWorkLignes.Newtbl_WorkLignesRow()
-                        NouvelleLigne(Numero1, NumeroVar, Numero2, CShort(OrdreSaisie))
+                        NouvelleLigne(Numero1, NumeroVar, Numero2, OrdreSaisie)
                         Ligne.iTypeLigne = 0
                         Ligne.iGammePere = iGamme
                         Ligne.iMatierePere = iMatiere
