@@ -4,8 +4,8 @@ Imports System.Windows.Forms
 ' Lines of a job in the main window (FrmMajAffaires), behind the licence check: a line in a job
 ' with a preferred decor, an option added under a line that is not the last, the deletion of
 ' a main line with and without a variant, a new job's line priced as the job shows, a new
-' off-tariff line's drawing kept, cut and copy then paste, the global decor replacement and a
-' width-only line shown after a width x height line.
+' off-tariff line's drawing kept, cut and copy then paste, the global decor replacement, a
+' width-only line shown after a width x height line and a new line after an entry order of 32700.
 Public Class LignesAffaireTests
     Implements IDisposable
 
@@ -239,6 +239,18 @@ Public Class LignesAffaireTests
         F.ActiverLigne(1)
         F.ActiverLigne(2)
         Assert.Equal(1200, CInt(F.upropLignes.prop_ReadValue("nDimension1", 0)))
+    End Sub
+
+    ' A new line after one whose entry order is 32700 is added: its order 32800 is past the Short
+    ' range.
+    <Fact>
+    Public Sub NouvelleLigne_ApresOrdre32700()
+        DemarreVeloxArticles()
+        NouvelleAffaire(0)
+        Ligne("id_nouvelleligne", "FEN1")
+        DataTableWorkLignes.Single.lOrdreSaisie = 32700
+        Ligne("id_nouvelleligne", "FEN1")
+        Assert.Equal(2, DataTableWorkLignes.Count)
     End Sub
 
     ' The next test starts on a new window and without the key.
