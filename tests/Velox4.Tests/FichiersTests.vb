@@ -105,6 +105,10 @@ Public Class FichiersTests
         Assert.Equal(120.0F, Prix)
         Assert.Equal(0, CInt(LitGrille(Art, Prix, 1200, 1100, 1)))
         Assert.Equal(230.0F, Prix)
+        ' A grid text whose last row lacks its closing vbCr: that row's last cell cannot be read,
+        ' so no price is found.
+        Assert.Equal(1, CInt(LireCellule(1200, 1100, 1100, 1000, 100, 100, 2, 2, "110;120" & vbCr & "210;220", Prix)))
+        Assert.Equal(0.0F, Prix)
     End Sub
 
     <Fact>
