@@ -113,6 +113,21 @@ Public Class InstallationNeuveTests
         Assert.Equal({"Regroupement 1", "Portes", "Regroupement 3"}, TableAdapterRegroupements.GetData.OrderBy(Function(R) R.oCode).Select(Function(R) R.tRegroupement).ToArray)
     End Sub
 
+    ' Opened with MtType left unset, a label holding a semicolon typed in and saved.
+    <Fact>
+    Public Sub Regroupements_LibelleAvecPointVirgule()
+        DemarreVelox()
+        Dim F As New FrmMajDivers With {.MbRegroupements = True, .MtCaption = "Regroupements"}
+        F.Show()
+        Application.DoEvents()
+        F.FgDivers.StartEditing(2, 2)
+        F.FgDivers.Editor.Text = "Portes;Fenetres"
+        F.FgDivers.FinishEditing()
+        F.BtnOk.PerformClick()
+        F.Close()
+        Assert.Equal("Portes;Fenetres", TableAdapterRegroupements.GetData.OrderBy(Function(R) R.oCode).ElementAt(1).tRegroupement)
+    End Sub
+
     <Fact>
     Public Sub FormatGrille_ModifiePuisGrilleImportee()
         DemarreVelox()
