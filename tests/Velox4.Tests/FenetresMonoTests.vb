@@ -86,6 +86,29 @@ Public Class FenetresMonoTests
         Next
     End Sub
 
+    ' The menu's price increase (10 %) of a grid with decimals, on a system that writes decimals
+    ' with a comma.
+    <Fact>
+    Public Sub AugmentationPrix_GrilleDecimaleVirgule()
+        DemarreVeloxArticles()
+        Grilles()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Articles SET mGrille='10.5;20" & vbCr & "30;40" & vbCr & "'", False)
+        v_OpenDtArticles()
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Try
+            Dim P As New FrmAugmentationPrix
+            P.Show()
+            P.TxtAugmPrix.Value = 10
+            P.ChkControle.Checked = False
+            Repondre(Sub() P.BtnOk.PerformClick(), DialogResult.Yes)
+            P.Close()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+        End Try
+        Assert.Equal("11.55;22" & vbCr & "33;44" & vbCr, TableAdapterArticles.GetData().FindBytReference("FEN1").mGrille)
+    End Sub
+
     ' The grid window as the grid import shows it: a file picked in its file dialog, then imported.
     <Fact>
     Public Sub Grille_FichierChoisiPuisImporte()
