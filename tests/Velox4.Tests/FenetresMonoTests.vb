@@ -136,6 +136,27 @@ Public Class FenetresMonoTests
         Global.Velox4.My.MyProject.Forms.FrmMajArticles.Dispose()
     End Sub
 
+    ' A format whose dimensions (read at the file's start) give one row more than the grid shown, with
+    ' its block starting at line 89: the block no longer fits the 90 lines read.
+    <Fact>
+    Public Sub Grille_BlocTropBasRefuse()
+        Dim Dir As String = DemarreVeloxArticles()
+        Dim Fichier As String = Dir & "/DATA/grille.txt"
+        File.WriteAllLines(Fichier, {"1000", "1100", "1000", "1200", "100", "100"})
+        Grilles()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_FormatGrilles SET iLigGrille=89, bImportDim=1, bImportPrix=0 WHERE tNom='1'", False)
+        DataTableFormatGrilles = TableAdapterFormatGrilles.GetData()
+        Global.Velox4.My.MyProject.Forms.FrmMajArticles.Show()
+        Dim G As FrmMajGrille = Global.Velox4.My.MyProject.Forms.FrmMajGrille
+        G.Show()
+        Application.DoEvents()
+        Dim Erreur As Short
+        Importe(Fichier, "1", Erreur)
+        Assert.Equal(3S, Erreur)
+        G.Dispose()
+        Global.Velox4.My.MyProject.Forms.FrmMajArticles.Dispose()
+    End Sub
+
     ' Associations' Visualiser: the file handed to the desktop's program (a stand-in for xdg-open
     ' that notes its argument) is the one written.
     <Fact>
