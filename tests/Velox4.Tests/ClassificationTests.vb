@@ -57,6 +57,23 @@ Public Class ClassificationTests
         Assert.Equal({"0 *", "1 Confort", "2 Prestige"}, DataTableGammes.OrderBy(Function(G) G.iGamme).Select(Function(G) G.iGamme & " " & G.tGamme).ToArray)
     End Sub
 
+    ' Two families of one range, the second renamed in the grid to the first's name: refused.
+    <Fact>
+    Public Sub Classification_FamilleRenommeeEnDoublon()
+        DemarreVelox()
+        Dim F As New FrmMajArticlesUtilisation3
+        F.Show()
+        For Each C As String() In {({"id_newmat", "PVC"}), ({"id_newgam", "Confort"}), ({"id_newfam", "Oscillo"}), ({"id_newfam", "Fixe"})}
+            Repondre(Sub() Outil(F, C(0)), Function(D) Nommer(D, C(1)))
+        Next
+        Choisir(F.FgFamilles, "Fixe")
+        F.FgFamilles.StartEditing(F.FgFamilles.Row, 1)
+        F.FgFamilles.Editor.Text = "Oscillo"
+        F.FgFamilles.FinishEditing()
+        F.Close()
+        Assert.Equal({"Fixe", "Oscillo"}, TableAdapterFamilles.GetData.Select(Function(R) R.tFamille).Where(Function(N) N <> "*").OrderBy(Function(N) N).ToArray)
+    End Sub
+
     ' The ranges, families and decors shown.
     Private Shared Function Vue(ByVal F As FrmMajArticlesUtilisation3) As List(Of String)
         Return Noms(F.FgGammes).Concat(Noms(F.FgFamilles)).Concat(Noms(F.FgDecors)).ToList
