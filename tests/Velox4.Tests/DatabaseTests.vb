@@ -43,4 +43,10 @@ Public Class DatabaseTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub NumVal_Texte255Caracteres()
+        ' 255 characters: the digits are read, the spaces dropped.
+        Assert.Equal(12.0, NumVal("12" & New String(" "c, 253)))
+    End Sub
+
 End Class
