@@ -200,4 +200,12 @@ Public Class DocumentsTraductionsTests
         Termine()
     End Sub
 
+    <Fact>
+    Public Sub TraduitTexte_SansTraduction_SuffixeUneFois()
+        DemarreVelox()
+        ' Captions_VLX.MDB holds no caption for these keys: the reference text comes back as it is.
+        Assert.Equal("Rapport de test...", d_TraduitTexte("Rapport de test..."))
+        Assert.Equal("Nom du rapport :", d_TraduitTexte("Nom du rapport :"))
+    End Sub
+
 End Class
