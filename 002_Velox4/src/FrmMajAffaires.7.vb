@@ -169,9 +169,8 @@ Partial Public Class FrmMajAffaires
                     ' Variant rows (iNumeroVar <> 0) and rows flagged bImprimerApres never enter
                     ' the totals.
                     If qryRecWorkLignes.Item(iBcl).iNumeroVar = 0 And Not qryRecWorkLignes.Item(iBcl).bImprimerApres Then
-                        ' CInt rounds, so an imposed price under 0.5 counts as no imposed price
-                        ' and the line falls back to sPrix and sPrixNet.
-                        If CInt(qryRecWorkLignes.Item(iBcl).sPrixImpose) = 0 Then
+                        ' Without an imposed price the line falls back to sPrix and sPrixNet.
+                        If qryRecWorkLignes.Item(iBcl).sPrixImpose = 0 Then
                             Prix = qryRecWorkLignes.Item(iBcl).sPrix * qryRecWorkLignes.Item(iBcl).sQuantite
                             PrixNet = qryRecWorkLignes.Item(iBcl).sPrixNet * qryRecWorkLignes.Item(iBcl).sQuantite
                             If qryRecWorkLignes.Item(iBcl).iNumero2 = 0 Then
