@@ -130,6 +130,16 @@ Public Class ImpressionTests
         Assert.Equal(F.upropAffaire.prop_ReadText(FrmMajAffaires.Gt_Grid_DateDevis, 0), Stockee.ToString("G"))
     End Sub
 
+    ' A job number with no job row, as the document's variables are read for printing: the job
+    ' error is shown and no line is read.
+    <Fact>
+    Public Sub Document_AffaireAbsente_Signalee()
+        DemarreVeloxArticles()
+        GlNumeroAffaire = 999
+        Dim Messages As List(Of String) = Repondre(Sub() SelectionneVariable("0", New List(Of DocumentVelox.DevisLigne)))
+        Assert.Equal({"Velox 4 - Error 32000"}, Messages)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Termine()
     End Sub
