@@ -140,6 +140,28 @@ Public Class ImpressionTests
         Assert.Equal({"Velox 4 - Error 32000"}, Messages)
     End Sub
 
+    ' A width x height line entered in millimetres and converted for the document: the converted
+    ' text gives both dimensions in inches.
+    <Fact>
+    Public Sub Document_LargeurHauteurConvertiesEnPouces()
+        DemarreVeloxArticles()
+        dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Clients VALUES ('DUPONT', 'Jean Dupont', '', '', '', '', '', '', '', '', '', 0, 0, '', '', '', '', '', '', '', '', '', '')", False)
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Affaires SET tClient = 'DUPONT'", False)
+        WriteFlag("E_Documents_FormatLH", "<1,4,0> x <2,4,0>")
+        Dim Saisie As dsiMesures = Ge_Saisie_Imperiale
+        Ge_Saisie_Imperiale = dsiMesures.MetriqueEtCnv
+        Try
+            F = FenetrePrincipale()
+            GlNumeroAffaire = 5
+            Dim Ligne As New DocumentVelox.DevisLigne With {.Dimension1 = "1200", .Dimension2 = "1000", .TypeDim = 1}
+            Assert.Empty(Repondre(Sub() SelectionneVariable("0", New List(Of DocumentVelox.DevisLigne) From {Ligne})))
+            Assert.Equal(ImperialFromDecimal(1200, Gs_Saisie_PrecisionDeMesure, Gb_Saisie_UniteDeMesureAvecPied) & " x " &
+                         ImperialFromDecimal(1000, Gs_Saisie_PrecisionDeMesure, Gb_Saisie_UniteDeMesureAvecPied), Ligne.SecDimensions)
+        Finally
+            Ge_Saisie_Imperiale = Saisie
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Termine()
     End Sub
