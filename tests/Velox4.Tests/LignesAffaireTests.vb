@@ -5,7 +5,8 @@ Imports System.Windows.Forms
 ' with a preferred decor, an option added under a line that is not the last, the deletion of
 ' a main line with and without a variant, a new job's line priced as the job shows, a new
 ' off-tariff line's drawing kept, cut and copy then paste, the global decor replacement, a
-' width-only line shown after a width x height line and a new line after an entry order of 32700.
+' width-only line shown after a width x height line, a new line after an entry order of 32700
+' and an imposed price of 0.4 counted in the job totals.
 Public Class LignesAffaireTests
     Implements IDisposable
 
@@ -251,6 +252,20 @@ Public Class LignesAffaireTests
         DataTableWorkLignes.Single.lOrdreSaisie = 32700
         Ligne("id_nouvelleligne", "FEN1")
         Assert.Equal(2, DataTableWorkLignes.Count)
+    End Sub
+
+    ' A line priced 160 with an imposed price of 0.4 counts 0.4 in the job totals, not 160.
+    <Fact>
+    Public Sub PrixImposeSousUnDemi_CompteDansLesTotaux()
+        DemarreVeloxArticles()
+        NouvelleAffaire(0)
+        Assert.Empty(Outil("id_nouvelleligne"))
+        Article("FEN1")
+        F.zAfficherNouveauPrixImpose(0.4F)
+        Assert.Empty(Outil("id_sauver"))
+        Assert.Equal(0.4F, DataTableWorkLignes.Single.sPrixImpose)
+        Assert.Equal(0.4, d_txtNumVal(CStr(F.upropAffaire.prop_ReadValue("tPrixBrut", 0))), 2)
+        Assert.Equal(0.4, d_txtNumVal(CStr(F.upropAffaire.prop_ReadValue("tPrixNet", 0))), 2)
     End Sub
 
     ' The next test starts on a new window and without the key.
