@@ -86,6 +86,29 @@ Public Class FenetresMonoTests
         Next
     End Sub
 
+    ' The menu's price increase (10 %) of a grid with decimals, on a system that writes decimals
+    ' with a comma.
+    <Fact>
+    Public Sub AugmentationPrix_GrilleDecimaleVirgule()
+        DemarreVeloxArticles()
+        Grilles()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Articles SET mGrille='10.5;20" & vbCr & "30;40" & vbCr & "'", False)
+        v_OpenDtArticles()
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Try
+            Dim P As New FrmAugmentationPrix
+            P.Show()
+            P.TxtAugmPrix.Value = 10
+            P.ChkControle.Checked = False
+            Repondre(Sub() P.BtnOk.PerformClick(), DialogResult.Yes)
+            P.Close()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+        End Try
+        Assert.Equal("11.55;22" & vbCr & "33;44" & vbCr, TableAdapterArticles.GetData().FindBytReference("FEN1").mGrille)
+    End Sub
+
     ' The grid window as the grid import shows it: a file picked in its file dialog, then imported.
     <Fact>
     Public Sub Grille_FichierChoisiPuisImporte()
@@ -109,6 +132,27 @@ Public Class FenetresMonoTests
         Assert.Equal(Fichier, G.Usb.Panels("id_fichier").Text)
         Repondre(Sub() Outil(G, "id_importer"))
         Assert.Equal(33.0F, CSng(G.FgGrille(2, 2)))
+        G.Dispose()
+        Global.Velox4.My.MyProject.Forms.FrmMajArticles.Dispose()
+    End Sub
+
+    ' A format whose dimensions (read at the file's start) give one row more than the grid shown, with
+    ' its block starting at line 89: the block no longer fits the 90 lines read.
+    <Fact>
+    Public Sub Grille_BlocTropBasRefuse()
+        Dim Dir As String = DemarreVeloxArticles()
+        Dim Fichier As String = Dir & "/DATA/grille.txt"
+        File.WriteAllLines(Fichier, {"1000", "1100", "1000", "1200", "100", "100"})
+        Grilles()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_FormatGrilles SET iLigGrille=89, bImportDim=1, bImportPrix=0 WHERE tNom='1'", False)
+        DataTableFormatGrilles = TableAdapterFormatGrilles.GetData()
+        Global.Velox4.My.MyProject.Forms.FrmMajArticles.Show()
+        Dim G As FrmMajGrille = Global.Velox4.My.MyProject.Forms.FrmMajGrille
+        G.Show()
+        Application.DoEvents()
+        Dim Erreur As Short
+        Importe(Fichier, "1", Erreur)
+        Assert.Equal(3S, Erreur)
         G.Dispose()
         Global.Velox4.My.MyProject.Forms.FrmMajArticles.Dispose()
     End Sub
