@@ -109,10 +109,10 @@ Partial Public Class FrmMajDessin
                                 v_mod_Dessin.GenreOuvrant(i) = 0
                                 ' Each bit marks an edge of the zone that lies inside the merged
                                 ' area: 8 left, 2 right, 1 top, 4 bottom.
-                                If v_mod_Dessin.Gauche(i) <> v_mod_Dessin.XActif Then v_mod_Dessin.GenreOuvrant(i) = v_mod_Dessin.GenreOuvrant(i) Or 8
-                                If v_mod_Dessin.Gauche(i) + v_mod_Dessin.Largeur(i) <> v_mod_Dessin.XActif + v_mod_Dessin.LargeurZoneActive Then v_mod_Dessin.GenreOuvrant(i) = v_mod_Dessin.GenreOuvrant(i) Or 2
-                                If v_mod_Dessin.Haut(i) <> v_mod_Dessin.Yactif Then v_mod_Dessin.GenreOuvrant(i) = v_mod_Dessin.GenreOuvrant(i) Or 1
-                                If v_mod_Dessin.Haut(i) + v_mod_Dessin.Hauteur(i) <> v_mod_Dessin.Yactif + v_mod_Dessin.HauteurZoneActive Then v_mod_Dessin.GenreOuvrant(i) = v_mod_Dessin.GenreOuvrant(i) Or 4
+                                If v_mod_Dessin.Gauche(i) <> v_mod_Dessin.XActif Then v_mod_Dessin.GenreOuvrant(i) = v_mod_Dessin.GenreOuvrant(i) Or v_mod_Dessin.TrGauche
+                                If v_mod_Dessin.Gauche(i) + v_mod_Dessin.Largeur(i) <> v_mod_Dessin.XActif + v_mod_Dessin.LargeurZoneActive Then v_mod_Dessin.GenreOuvrant(i) = v_mod_Dessin.GenreOuvrant(i) Or v_mod_Dessin.TrDroit
+                                If v_mod_Dessin.Haut(i) <> v_mod_Dessin.Yactif Then v_mod_Dessin.GenreOuvrant(i) = v_mod_Dessin.GenreOuvrant(i) Or v_mod_Dessin.TrHaut
+                                If v_mod_Dessin.Haut(i) + v_mod_Dessin.Hauteur(i) <> v_mod_Dessin.Yactif + v_mod_Dessin.HauteurZoneActive Then v_mod_Dessin.GenreOuvrant(i) = v_mod_Dessin.GenreOuvrant(i) Or v_mod_Dessin.TrBas
                                 v_mod_Dessin.Actif(i) = False
                             End If
                         Next i

@@ -297,14 +297,14 @@ Partial Module v_mod_Dessin
                         ' half of EpTrOuv instead of frame plus sash, and the bead is added on
                         ' top. Example: GenreOuvrant = 5 affects only the top and bottom. CShort
                         ' rounds halves to even, so EpTrOuv = 5 gives 2 and EpTrOuv = 7 gives 4.
-                        If (GenreOuvrant(iLoop) And 1) Then
+                        If (GenreOuvrant(iLoop) And TrHaut) Then
                             TotOuvSup = CShort(EpTrOuv / 2)
                             TotVitSup = TotOuvSup + EpaisseurParcloses
                         Else
                             TotVitSup = EpSup + EpVitSup
                             TotOuvSup = EpSup + EpOuvSup
                         End If
-                        If (GenreOuvrant(iLoop) And 2) Then
+                        If (GenreOuvrant(iLoop) And TrDroit) Then
                             TotOuvDroite = CShort(EpTrOuv / 2)
                             TotVitDroite = TotOuvDroite + EpaisseurParcloses
                         Else
@@ -312,7 +312,7 @@ Partial Module v_mod_Dessin
                             TotOuvDroite = EpDroite + EpOuvDroite
                         End If
 
-                        If (GenreOuvrant(iLoop) And 4) Then
+                        If (GenreOuvrant(iLoop) And TrBas) Then
                             TotOuvInf = CShort(EpTrOuv / 2)
                             TotVitInf = TotOuvInf + EpaisseurParcloses
                         Else
@@ -320,7 +320,7 @@ Partial Module v_mod_Dessin
                             TotOuvInf = EpInf + EpOuvInf
                         End If
 
-                        If (GenreOuvrant(iLoop) And 8) Then
+                        If (GenreOuvrant(iLoop) And TrGauche) Then
                             TotOuvGauche = CShort(EpTrOuv / 2)
                             TotVitGauche = TotOuvGauche + EpaisseurParcloses
                         Else
