@@ -217,7 +217,7 @@ Partial Module v_mod_Dessin
         'Déclaration de l'image (ou Surface de travail) 
         Img = New Bitmap(Ou.ClientSize.Width, Ou.ClientSize.Height)
         ' PageUnit is Pixel, so this resolution does not change drawing coordinates.
-        Img.SetResolution(360, 360)
+        Img.SetResolution(GResolution, GResolution)
         G = Graphics.FromImage(Img)
         G.PageUnit = GraphicsUnit.Pixel
         G.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias

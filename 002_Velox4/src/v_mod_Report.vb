@@ -240,7 +240,7 @@ Module v_mod_Report
             Dim bmp As New Bitmap(CInt(v_mod_Dessin.ImprLMaxEffectif * v_mod_Dessin.PixelsParCM), CInt(v_mod_Dessin.ImprHMaxEffectif * v_mod_Dessin.PixelsParCM))
             ' The 360 dpi setting fixes the printed size of the copy independently of its pixel
             ' count.
-            bmp.SetResolution(360, 360)
+            bmp.SetResolution(v_mod_Dessin.GResolution, v_mod_Dessin.GResolution)
             Dim g As Graphics = Graphics.FromImage(bmp)
             g.DrawImage(v_mod_Dessin.Img, 0, 0)
             g.Dispose()
@@ -257,7 +257,7 @@ Module v_mod_Report
         v_mod_Dessin.Retrace(True, False, Pic, True, -1, True, FrmMajAffaires.AffTxtLargeur, FrmMajAffaires.AffTxtHauteur, True, True)
         If (v_mod_Dessin.ImprHMaxEffectif <> 0 And v_mod_Dessin.ImprLMaxEffectif <> 0) Then
             Dim bmp As New Bitmap(CInt(v_mod_Dessin.ImprLMaxEffectif * v_mod_Dessin.PixelsParCM), CInt(v_mod_Dessin.ImprHMaxEffectif * v_mod_Dessin.PixelsParCM))
-            bmp.SetResolution(360, 360)
+            bmp.SetResolution(v_mod_Dessin.GResolution, v_mod_Dessin.GResolution)
             Dim g As Graphics = Graphics.FromImage(bmp)
             g.DrawImage(v_mod_Dessin.Img, 0, 0)
             g.Dispose()
