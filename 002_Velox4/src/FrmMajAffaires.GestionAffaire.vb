@@ -380,7 +380,7 @@ Partial Public Class FrmMajAffaires
 
         Gaffaire.dModification = Now
 
-        Gaffaire.mDescription = CStr(CStr(upropAffaire.prop_ReadValue(Me.Mt_Grid_Commentaire, 0)))
+        Gaffaire.mDescription = CStr(upropAffaire.prop_ReadValue(Me.Mt_Grid_Commentaire, 0))
         Gaffaire.iGammePreferee = upropAffaire.prop_ReadValue(Me.Mt_Grid_Gamme, 0)
         Gaffaire.iDecorPrefereLP = upropAffaire.prop_ReadValue(Me.Mt_Grid_DecorLP, 0)
         Gaffaire.iDecorPrefereOPT = upropAffaire.prop_ReadValue(Me.Mt_Grid_DecorOpt, 0)
@@ -448,9 +448,9 @@ Partial Public Class FrmMajAffaires
         If ReadFlag("E_NumLigne_Sur_Tvw") Then
 
             If dsiDATA.RecordExist(WorkLine) Then
-                If WorkLine.iNumero1 > 0 Then numFonction = CStr(CInt(WorkLine.iNumero1))
-                If WorkLine.iNumero2 > 0 Then numLigne = " . " & CStr(CInt(WorkLine.iNumero2))
-                If WorkLine.iNumeroVar > 0 Then numVariante = " ( " & CStr(CInt(WorkLine.iNumeroVar)) & " )"
+                If WorkLine.iNumero1 > 0 Then numFonction = CStr(WorkLine.iNumero1)
+                If WorkLine.iNumero2 > 0 Then numLigne = " . " & CStr(WorkLine.iNumero2)
+                If WorkLine.iNumeroVar > 0 Then numVariante = " ( " & CStr(WorkLine.iNumeroVar) & " )"
                 ' With iNumero1 = 3, iNumeroVar = 2 and iNumero2 = 0, the text is "3 ( 2 )" and
                 ' the label becomes "3 ( 2 ). " followed by the label.
                 txtNumerotation = numFonction & numVariante & numLigne

@@ -195,7 +195,6 @@ Public Class FrmStartUp
         GbDaldebex = Liste.Count > 0
     End Sub
     Private Sub VerifierSiDejaLance()
-        Dim sSetting As String = String.Empty
         Dim bsetting As Boolean
 
         ' Val of the stored "-1" gives -1. The flag is written once and never cleared here.

@@ -1018,8 +1018,7 @@ Module v_mod_Report
                         ' With the file's responsible option, the current affaire's responsible is
                         ' used, or nothing when no affaire record exists. Otherwise the title and
                         ' name are joined with a space.
-                        Dim tResponsable As Boolean = dsiDATA.RecordExist(v_mod_DbVelox.Gaffaire)
-                        If tResponsable Then
+                        If dsiDATA.RecordExist(v_mod_DbVelox.Gaffaire) Then
                             ' Appending String.Empty turns a Nothing value into an empty string.
                             stiTxtRespo.Text = v_mod_DbVelox.Gaffaire.tResponsable & String.Empty
                         Else
