@@ -212,7 +212,7 @@ Partial Public Class FrmMajAffaires
         ' Row-change marks must be cleared before prop_Update_End(False). Otherwise loading a job,
         ' or returning from the client screen, leaves it marked as needing a save.
         upropAffaire.prop_RowChanged_Clear()                                                        ' 10/02/13
-        ' 08/06/13 : Bug #12281 : Après avoir ajouter un client, un message "sauvegarde affaire" est toujours en 
+        ' 08/06/13 : Après avoir ajouter un client, un message "sauvegarde affaire" est toujours en 
         '           placé mais il n'y a aucune modification après l'enregistrement du client
         upropAffaire.prop_Update_End(False)                                                         ' 10/02/13
 

@@ -116,12 +116,12 @@ Module d_mod_VarSub
 
         d_TraduitNomModule()
 
-        ' 29/06/2018, suite au ticket 239 en prod, lecture des séparateurs windows placés en initialisation
+        ' 29/06/2018, lecture des séparateurs windows placés en initialisation
         d_ReadConfigIntl()
 
     End Sub
 
-    ' 29/06/2018, suite au ticket 239 en prod, lecture des séparateurs windows placés en initialisation
+    ' 29/06/2018, lecture des séparateurs windows placés en initialisation
     Public Sub d_ReadConfigIntl()
 
         ' The culture is read once per call, so later regional changes need another call.
