@@ -100,9 +100,9 @@ Partial Public Class FrmMajDessin
 
         If v_mod_Dessin.Echelle > 0 Then
             ' Click's EventArgs carries no coordinates, so the position saved by
-            ' PicElement_MouseUp is used. Pixels become drawing units: with X0 = 10 and Echelle =
-            ' 0.5, a mouse X of 209 gives (209 + 1 - 10) / 0.5 = 400. Nothing happens unless
-            ' Echelle is above zero.
+            ' PicElement_MouseDown, which comes before Click, is used. Pixels become drawing
+            ' units: with X0 = 10 and Echelle = 0.5, a mouse X of 209 gives (209 + 1 - 10) / 0.5 =
+            ' 400. Nothing happens unless Echelle is above zero.
             msX = CShort((v_mod_Dessin.PositionSourisX + 1 - v_mod_Dessin.X0) / v_mod_Dessin.Echelle)
             msY = CShort((v_mod_Dessin.PositionSourisY + 1 - v_mod_Dessin.Y0) / v_mod_Dessin.Echelle)
             ' Mesure(axis, Maximum(axis)) is the last boundary on that axis; clicks outside the
