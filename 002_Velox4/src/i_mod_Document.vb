@@ -106,8 +106,9 @@ Friend Module i_mod_Document
         ' formatting below runs on every call.
         If Not DejaOuvert Then
 
-            If v_mod_DbVelox.TableAdapterAffaires.GetDataBylNumero(GlNumeroAffaire).Rows.Count > 0 Then
-                MAffaires = v_mod_DbVelox.TableAdapterAffaires.GetDataBylNumero(GlNumeroAffaire)(0)
+            Dim TableAffaires As Velox300.tbl_AffairesDataTable = v_mod_DbVelox.TableAdapterAffaires.GetDataBylNumero(GlNumeroAffaire)
+            If TableAffaires.Rows.Count > 0 Then
+                MAffaires = TableAffaires(0)
             Else
                 MAffaires = Nothing
             End If
