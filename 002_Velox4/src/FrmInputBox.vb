@@ -33,7 +33,6 @@ Public Class FrmInputBox
     Private Sub frmInputBox_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Me.Text = MtCaption
         lblMessage.Text = MtMessage
-        txtReponse.Text = ""
         txtReponse.Text = MtReponse
         If MbPassword Then txtReponse.PasswordChar = "*"c
         ' Start as cancelled. Only Ok clears this, so Annuler, Escape and the close box all report
