@@ -171,11 +171,7 @@ Public Class FrmMajText
             Try
                 ' Replaces the whole content. A cancelled dialog leaves the text unchanged.
                 Me.RichTxt.LoadFile(Me.Ofd.FileName, RichTextBoxStreamType.RichText)
-            Catch Ex As IO.IOException
-                If GbVisualBasic Then
-                    MessageBox.Show(Ex.Message, "FrmMajText.SelectFileRTF()", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                End If
-            Catch Ex As System.ArgumentException
+            Catch Ex As Exception When TypeOf Ex Is IO.IOException OrElse TypeOf Ex Is System.ArgumentException
                 If GbVisualBasic Then
                     MessageBox.Show(Ex.Message, "FrmMajText.SelectFileRTF()", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
