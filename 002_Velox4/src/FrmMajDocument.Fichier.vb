@@ -49,7 +49,7 @@ Partial Public Class FrmMajDocument
         sTypeMiseEnPage = UpropDoc.prop_ReadText(Mt_Grid_TypeMiseEnPage, 0)
         bPerso = sTypeMiseEnPage.StartsWith(GtPerso)
         Try
-            If Not sTypeMiseEnPage.StartsWith(GtPerso) Then
+            If Not bPerso Then
                 sTypeMiseEnPage = GtCheminSystemReports & sTypeMiseEnPage & ".mrt"
             Else
                 ' Custom templates carry the GtPerso prefix plus one separator character; both are
