@@ -129,9 +129,6 @@ Module d_mod_divers
     ''' one generator, so successive calls continue the same sequence.
     ''' </summary>
     Public Function d_RandomNumber(ByVal MaxNumber As Integer, ByVal MinNumber As Integer) As Integer
-        ' use the shared generator, seeded once
-        Dim Generator As System.Random = d_Generator
-
         ' if maxnumber is less than minnumber swap values
         If MinNumber > MaxNumber Then
             Dim t As Integer = MinNumber
@@ -140,7 +137,7 @@ Module d_mod_divers
         End If
 
         ' return a new random number
-        Return Generator.Next(MinNumber, MaxNumber)
+        Return d_Generator.Next(MinNumber, MaxNumber)
 
     End Function
 
