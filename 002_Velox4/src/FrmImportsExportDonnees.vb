@@ -564,7 +564,7 @@ Public Class FrmImportsExportDonnees
                 valeur = CInt(Mydt.Rows(iCountIn)(ChampCle))
                 lGrpRow = v_mod_DbVelox.GDataTableGrp.FindByIdGrp(valeur)
                 If RecordExist(lGrpRow) Then
-                    If v_mod_DbVelox.GDataTableGrp.TableName.ToLower.Equals("tbl_Grp") Then
+                    If v_mod_DbVelox.GDataTableGrp.TableName.ToLower.Equals("tbl_grp") Then
                         If MbImportationAuto Then
                             lGrpRow.Delete()
                         Else

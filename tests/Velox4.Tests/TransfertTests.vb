@@ -96,6 +96,18 @@ Public Class TransfertTests
         Assert.Equal(Societe, File.ReadAllText(GtFichierSociete))
     End Sub
 
+    ' Imported again into the install that made it, its group 7 renamed since: the import asks
+    ' before replacing it, and the user's No keeps his name.
+    <Fact>
+    Public Sub Donnees_ImportDemandeAvantDeRemplacerUnGroupe()
+        ExporteDonnees()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Grp SET tNomGrp = 'Portes'", False)
+        GDataTableGrp = GTableAdapterGrp.GetData
+        Dim Messages As List(Of String) = Repondre(Sub() Appel(New FrmMenu, "FrmImpExpDonnees", True), DialogResult.Yes, DialogResult.No, DialogResult.No)
+        Assert.Equal("Remplacer Texte '7'?", Messages(2))
+        Assert.Equal("Portes", GTableAdapterGrp.GetData.Single.tNomGrp)
+    End Sub
+
     ' Job 5 of DUPONT, flagged for transfer, exported to VeloxTrfAff400.mdb with MARTIN the client
     ' picked last. Returns the file.
     Private Function ExporteAffaire() As String
