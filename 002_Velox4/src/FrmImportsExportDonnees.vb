@@ -680,7 +680,7 @@ Public Class FrmImportsExportDonnees
                 Val = Mydt.Rows(iCountIn)(ChampCle) & String.Empty
                 CleArticle = v_mod_DbVelox.DataTableArticles.FindBytReference(Val)
                 If RecordExist(CleArticle) Then
-                    If v_mod_DbVelox.DataTableArticles.TableName.ToLower.Equals("tbl_textesdevis") Then
+                    If v_mod_DbVelox.DataTableArticles.TableName.ToLower.Equals("tbl_articles") Then
                         If MbImportationAuto Then
                             CleArticle.Delete()
                         Else

@@ -108,6 +108,17 @@ Public Class TransfertTests
         Assert.Equal("Portes", GTableAdapterGrp.GetData.Single.tNomGrp)
     End Sub
 
+    ' The same for its article FEN1, described otherwise since.
+    <Fact>
+    Public Sub Donnees_ImportDemandeAvantDeRemplacerUnArticle()
+        ExporteDonnees()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Articles SET mDescription = 'Porte'", False)
+        v_OpenDtArticles()
+        Dim Messages As List(Of String) = Repondre(Sub() Appel(New FrmMenu, "FrmImpExpDonnees", True), DialogResult.Yes, DialogResult.No, DialogResult.No, DialogResult.No)
+        Assert.Equal("Remplacer Texte 'FEN1'?", Messages(3))
+        Assert.Equal("Porte", TableAdapterArticles.GetData.Single.mDescription)
+    End Sub
+
     ' Job 5 of DUPONT, flagged for transfer, exported to VeloxTrfAff400.mdb with MARTIN the client
     ' picked last. Returns the file.
     Private Function ExporteAffaire() As String
