@@ -58,11 +58,13 @@ Public Class FrmImportsExportDonnees
             msg &= d_TraduitTexte("Cliquez sur le bouton 'OK' pour les importer.")
             d_MessageOk(msg, "", Msg_Icons.Information)
             ' InitForImport runs the whole import synchronously, so the delete and the restart
-            ' message below only come after loading has finished.
-            InitForImport()
-            File.Delete(GtFichierTrfDATAZipAuto)
-            msg = d_TraduitTexte("Importation terminee! Relancer VELOX.")
-            d_MessageOk(msg, "", Msg_Icons.Information)
+            ' message below only come after loading has finished, and only when the file could be
+            ' read. Otherwise the zip stays for the next start.
+            If InitForImport() Then
+                File.Delete(GtFichierTrfDATAZipAuto)
+                msg = d_TraduitTexte("Importation terminee! Relancer VELOX.")
+                d_MessageOk(msg, "", Msg_Icons.Information)
+            End If
 
         Else
             Text = "Export"
@@ -78,9 +80,10 @@ Public Class FrmImportsExportDonnees
     End Sub
     ''' <summary>
     ''' Turns the dialog into a bare progress window and runs the import before returning. The
-    ''' control box is hidden so the window cannot be closed during the import.
+    ''' control box is hidden so the window cannot be closed during the import. Returns what
+    ''' Importe returns.
     ''' </summary>
-    Private Sub InitForImport()
+    Private Function InitForImport() As Boolean
         Text = d_TraduitTexte("Importation")
         BackColor = SystemColors.Window
         ' Hides both the button panel and the option panel. Only the option panel, with its
@@ -99,8 +102,8 @@ Public Class FrmImportsExportDonnees
         Height = 125
         PBar.Location = New Point(7, 38)
         LblPbarText.Location = New Point(7, 12)
-        Importe()
-    End Sub
+        Return Importe()
+    End Function
     ''' <summary>
     ''' Fills Cbo with the in-memory ranges matching Condition, sorted by name, using iGamme as the
     ''' value. When nothing matches, the existing items are kept rather than cleared.
@@ -233,9 +236,10 @@ Public Class FrmImportsExportDonnees
     ''' <summary>
     ''' Steps: unzip, count the rows in the transfer file to decide which sections to load, clear
     ''' and load each of those sections, then remove the unzipped files. A section is loaded only
-    ''' when its table in the file has rows.
+    ''' when its table in the file has rows. Returns False when the zip could not be unzipped or
+    ''' did not hold the transfer database.
     ''' </summary>
-    Private Sub Importe()
+    Private Function Importe() As Boolean
         Dim bUnzipOk As Boolean = False
         Dim CommandeExport As New OleDbCommand
         d_DebutAttente(False)
@@ -264,7 +268,7 @@ Public Class FrmImportsExportDonnees
                 MessageBox.Show(d_TraduitTexte("FichierExistePas"), String.Empty, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 d_FinAttente()
                 Me.Close()
-                Exit Sub
+                Return False
             End If
             CnExport = OpenConnection(NomFichierTrfData, 3)
             CommandeExport.Connection = CnExport
@@ -417,7 +421,8 @@ Public Class FrmImportsExportDonnees
         BtnFermer.Enabled = True
         d_FinAttente()
         Me.Close()
-    End Sub
+        Return bUnzipOk
+    End Function
     ''' <summary>
     ''' Only beeps when no section is checked.
     ''' </summary>

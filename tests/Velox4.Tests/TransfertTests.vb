@@ -119,6 +119,19 @@ Public Class TransfertTests
         Assert.Equal("Porte", TableAdapterArticles.GetData.Single.mDescription)
     End Sub
 
+    ' A VeloxTrf.zip only partly copied into Trf\Diff_REC when Velox starts: it cannot be unzipped,
+    ' so it is kept for the next start and no import is reported done.
+    <Fact>
+    Public Sub Donnees_ImportAutomatiqueGardeUnZipIncomplet()
+        Dim Zip As String = ExporteDonnees()
+        DemarreVelox()
+        File.WriteAllBytes(GtFichierTrfDATAZipAuto, File.ReadAllBytes(Zip).Take(100).ToArray)
+        Cle_Presente = True
+        Dim Messages As List(Of String) = Repondre(Sub() FenetrePrincipale())
+        Assert.Equal("Probleme ZIP", Messages.Last)
+        Assert.True(File.Exists(GtFichierTrfDATAZipAuto))
+    End Sub
+
     ' Job 5 of DUPONT, flagged for transfer, exported to VeloxTrfAff400.mdb with MARTIN the client
     ' picked last. Returns the file.
     Private Function ExporteAffaire() As String
