@@ -96,6 +96,42 @@ Public Class TransfertTests
         Assert.Equal(Societe, File.ReadAllText(GtFichierSociete))
     End Sub
 
+    ' Imported again into the install that made it, its group 7 renamed since: the import asks
+    ' before replacing it, and the user's No keeps his name.
+    <Fact>
+    Public Sub Donnees_ImportDemandeAvantDeRemplacerUnGroupe()
+        ExporteDonnees()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Grp SET tNomGrp = 'Portes'", False)
+        GDataTableGrp = GTableAdapterGrp.GetData
+        Dim Messages As List(Of String) = Repondre(Sub() Appel(New FrmMenu, "FrmImpExpDonnees", True), DialogResult.Yes, DialogResult.No, DialogResult.No)
+        Assert.Equal("Remplacer Texte '7'?", Messages(2))
+        Assert.Equal("Portes", GTableAdapterGrp.GetData.Single.tNomGrp)
+    End Sub
+
+    ' The same for its article FEN1, described otherwise since.
+    <Fact>
+    Public Sub Donnees_ImportDemandeAvantDeRemplacerUnArticle()
+        ExporteDonnees()
+        dsiDATA.Execute(GcnVelox, "UPDATE tbl_Articles SET mDescription = 'Porte'", False)
+        v_OpenDtArticles()
+        Dim Messages As List(Of String) = Repondre(Sub() Appel(New FrmMenu, "FrmImpExpDonnees", True), DialogResult.Yes, DialogResult.No, DialogResult.No, DialogResult.No)
+        Assert.Equal("Remplacer Texte 'FEN1'?", Messages(3))
+        Assert.Equal("Porte", TableAdapterArticles.GetData.Single.mDescription)
+    End Sub
+
+    ' A VeloxTrf.zip only partly copied into Trf\Diff_REC when Velox starts: it cannot be unzipped,
+    ' so it is kept for the next start and no import is reported done.
+    <Fact>
+    Public Sub Donnees_ImportAutomatiqueGardeUnZipIncomplet()
+        Dim Zip As String = ExporteDonnees()
+        DemarreVelox()
+        File.WriteAllBytes(GtFichierTrfDATAZipAuto, File.ReadAllBytes(Zip).Take(100).ToArray)
+        Cle_Presente = True
+        Dim Messages As List(Of String) = Repondre(Sub() FenetrePrincipale())
+        Assert.Equal("Probleme ZIP", Messages.Last)
+        Assert.True(File.Exists(GtFichierTrfDATAZipAuto))
+    End Sub
+
     ' Job 5 of DUPONT, flagged for transfer, exported to VeloxTrfAff400.mdb with MARTIN the client
     ' picked last. Returns the file.
     Private Function ExporteAffaire() As String
