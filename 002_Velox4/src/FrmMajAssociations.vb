@@ -275,11 +275,12 @@ Public Class FrmMajAssociations
                     If Association = True Then
 
                         ' Every row of the destination's group, in every range, takes the origin's
-                        ' number, so the two groups become one.
+                        ' number and is saved at once, so the two groups become one.
                         listArticlesAssociations = (From Art In DataTableArticlesAssociations Where Art.lAssociation = NumDest Select Art).ToList
                         If dsiDATA.RecordExist(listArticlesAssociations) Then
                             For J As Integer = 0 To listArticlesAssociations.Count - 1
                                 listArticlesAssociations(J).lAssociation = NumAssociation
+                                TableAdapterArticleAssociations.Update(listArticlesAssociations(J))
                             Next J
                         End If
 

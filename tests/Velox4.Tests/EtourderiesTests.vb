@@ -102,6 +102,36 @@ Public Class EtourderiesTests
         F.Close()
     End Sub
 
+    ' Four ranges, groups 1 (ranges 1 and 3) and 2 (ranges 2 and 4): the range 1 and 2 items linked
+    ' with Ok merge the two groups, and the database holds the merge.
+    <Fact>
+    Public Sub Association_GroupesFusionnesEnregistres()
+        DemarreVelox()
+        For G As Integer = 1 To 4
+            dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Gammes VALUES ('Gamme " & G & "', " & G & ", 0, 0, 0, 1)", False)
+            dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Articles (tReference, mDescription, iGamme) VALUES ('FEN" & G & "', 'Fenetre', " & G & ")", False)
+            dsiDATA.Execute(GcnVelox, "INSERT INTO tbl_Articles_Associations VALUES (" & G & ", 'FEN" & G & "', " & (2 - G Mod 2) & ")", False)
+        Next
+        v_OpenDtGammes()
+        v_OpenDtArticles()
+        DataTableArticlesAssociations = TableAdapterArticleAssociations.GetData()
+        Dim F As New FrmMajAssociations
+        F.Show()
+        Application.DoEvents()
+        F.CboOrigine.SelectedIndex = 0
+        F.CboDestination.SelectedIndex = 1
+        F.BtnTraiter.PerformClick()
+        Dessine(F)
+        F.LstDestination.SelectedItems.Add(F.LstDestination.Items(0))
+        Dessine(F)
+        F.BtnLiaison.PerformClick()
+        Dessine(F)
+        Assert.Empty(Repondre(Sub() F.BtnOk.PerformClick()))
+        Dessine(F)
+        F.Close()
+        Assert.Equal({1, 1, 1, 1}, TableAdapterArticleAssociations.GetData().Select(Function(A) A.lAssociation).ToArray)
+    End Sub
+
     ' Waits, as a user does between clicks, until the window has drawn or cleared the link as the
     ' last click asked (its Pnl_Paint does one of them per paint).
     Private Shared Sub Dessine(ByVal F As FrmMajAssociations)
