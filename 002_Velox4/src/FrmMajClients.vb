@@ -585,13 +585,12 @@ Public Class FrmMajClients
                 iDerniereLigne = ListAbregeClients.Count - 1
 
                 IndiceClient += 1
-                ' Clamp to the last entry. With a one-entry list the index stays 0, and because of
-                ' the IndiceClient > 0 test nothing is reloaded. With an empty list the index ends
-                ' at -1.
+                ' Clamp to the last entry. With a one-entry list the index stays 0 and that client
+                ' is reloaded. With an empty list the index ends at -1 and nothing is reloaded.
                 If IndiceClient > iDerniereLigne Then
                     IndiceClient = iDerniereLigne
                 End If
-                If ListAbregeClients.Count > 0 And IndiceClient > 0 Then
+                If ListAbregeClients.Count > 0 Then
                     tAbregeEnVelox = ListAbregeClients.Item(IndiceClient)
                     DataTableClients = TableAdapterClients.GetDataBytAbrege(tAbregeEnVelox)
                     Client = DataTableClients.Item(0)

@@ -1,6 +1,9 @@
+Imports System.Windows.Forms
+
 ' The Velox300 typed dataset and its table adapters, used through v_mod_DbVelox as the forms use
-' them, on the Velox400.mdb the started program has open.
+' them, on the Velox400.mdb the started program has open; and FrmMajClients deleting clients.
 Public Class Velox300Tests
+    Implements IDisposable
 
     <Fact>
     Public Sub ClientArticleAndJob_SaveAndReadBack()
@@ -66,6 +69,36 @@ Public Class Velox300Tests
         v_SupprimerAffaire(7)
         Assert.Equal(0, TableAdapterLignes.GetDataBylAffaire(7).Count)
         Assert.Equal(0, TableAdapterAffaires.GetDataBylNumero(7).Count)
+    End Sub
+
+    ' The clients window, opened over the main window, on clients typed in with Nouveau and saved.
+    Private Shared Function FenetreClients(ParamArray Abreges() As String) As FrmMajClients
+        DemarreVelox()
+        FenetrePrincipale()
+        Dim F As New FrmMajClients
+        F.Show()
+        Application.DoEvents()
+        For Each Abrege As String In Abreges
+            Outil(F, "id_nouveau")
+            F.UpropClient.prop_DisplayValue("tAbrege", 0, Abrege, 0, Nothing)
+            Appel(F, "UpropClient_prop_AfterEdit", "tAbrege", 0S, Abrege)
+            Assert.Empty(Repondre(Sub() Outil(F, "id_sauver")))
+        Next
+        Return F
+    End Function
+
+    ' Two clients, Début, Supprimer answered Yes: the window goes on to the other client.
+    <Fact>
+    Public Sub Client_SupprimePremierDeDeux()
+        Dim F As FrmMajClients = FenetreClients("AAA", "BBB")
+        Outil(F, "id_debut")
+        Repondre(Sub() Outil(F, "id_supprimer"), DialogResult.Yes)
+        Assert.Equal("BBB", CStr(F.UpropClient.prop_ReadValue("tAbrege", 0)).Trim)
+        F.Close()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Termine()
     End Sub
 
 End Class
