@@ -543,12 +543,12 @@ Public Class FrmMajClients
                     DataTableClients = TableAdapterClients.GetDataBytAbrege(tAbregeEnVelox)
                     Client = DataTableClients.Item(0)
                     AfficherClient()
+                    bNewClient = False
                 End If
                 Utb.Tools.Item("id_Debut").SharedProps.Enabled = False
                 Utb.Tools.Item("id_precedent").SharedProps.Enabled = False
                 Utb.Tools.Item("id_Suivant").SharedProps.Enabled = True
                 Utb.Tools.Item("id_fin").SharedProps.Enabled = True
-                bNewClient = False
 
             End If
         End If
@@ -565,13 +565,13 @@ Public Class FrmMajClients
                     Client = DataTableClients.Item(0)
 
                     AfficherClient()
+                    bNewClient = False
                 End If
                 Utb.Tools.Item("id_Debut").SharedProps.Enabled = True
                 Utb.Tools.Item("id_precedent").SharedProps.Enabled = True
                 Utb.Tools.Item("id_Suivant").SharedProps.Enabled = False
                 Utb.Tools.Item("id_fin").SharedProps.Enabled = False
 
-                bNewClient = False
             End If
         End If
     End Sub
@@ -595,7 +595,7 @@ Public Class FrmMajClients
                     DataTableClients = TableAdapterClients.GetDataBytAbrege(tAbregeEnVelox)
                     Client = DataTableClients.Item(0)
                     AfficherClient()
-
+                    bNewClient = False
                 End If
                 If IndiceClient = iDerniereLigne Then
                     Utb.Tools.Item("id_Suivant").SharedProps.Enabled = False
@@ -613,7 +613,6 @@ Public Class FrmMajClients
                     Utb.Tools.Item("id_fin").SharedProps.Enabled = True
                 End If
 
-                bNewClient = False
             End If
         End If
     End Sub
@@ -634,7 +633,7 @@ Public Class FrmMajClients
 
                     Client = DataTableClients.Item(0)
                     AfficherClient()
-
+                    bNewClient = False
                 End If
 
                 If IndiceClient = 0 Then
@@ -652,7 +651,6 @@ Public Class FrmMajClients
                     Utb.Tools.Item("id_fin").SharedProps.Enabled = True
                 End If
 
-                bNewClient = False
             End If
         End If
     End Sub

@@ -97,6 +97,18 @@ Public Class Velox300Tests
         F.Close()
     End Sub
 
+    ' The only client deleted, then a new code typed on the blank record and saved: it is added.
+    <Fact>
+    Public Sub Client_SupprimeLeSeulPuisNouveau()
+        Dim F As FrmMajClients = FenetreClients("AAA")
+        Repondre(Sub() Outil(F, "id_supprimer"), DialogResult.Yes)
+        F.UpropClient.prop_DisplayValue("tAbrege", 0, "BBB", 0, Nothing)
+        Appel(F, "UpropClient_prop_AfterEdit", "tAbrege", 0S, "BBB")
+        Assert.Empty(Repondre(Sub() Outil(F, "id_sauver")))
+        Assert.Equal("BBB", TableAdapterClients.GetData().Single.tAbrege.Trim)
+        F.Close()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Termine()
     End Sub
