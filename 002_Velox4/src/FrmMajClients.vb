@@ -543,12 +543,12 @@ Public Class FrmMajClients
                     DataTableClients = TableAdapterClients.GetDataBytAbrege(tAbregeEnVelox)
                     Client = DataTableClients.Item(0)
                     AfficherClient()
+                    bNewClient = False
                 End If
                 Utb.Tools.Item("id_Debut").SharedProps.Enabled = False
                 Utb.Tools.Item("id_precedent").SharedProps.Enabled = False
                 Utb.Tools.Item("id_Suivant").SharedProps.Enabled = True
                 Utb.Tools.Item("id_fin").SharedProps.Enabled = True
-                bNewClient = False
 
             End If
         End If
@@ -565,13 +565,13 @@ Public Class FrmMajClients
                     Client = DataTableClients.Item(0)
 
                     AfficherClient()
+                    bNewClient = False
                 End If
                 Utb.Tools.Item("id_Debut").SharedProps.Enabled = True
                 Utb.Tools.Item("id_precedent").SharedProps.Enabled = True
                 Utb.Tools.Item("id_Suivant").SharedProps.Enabled = False
                 Utb.Tools.Item("id_fin").SharedProps.Enabled = False
 
-                bNewClient = False
             End If
         End If
     End Sub
@@ -585,18 +585,17 @@ Public Class FrmMajClients
                 iDerniereLigne = ListAbregeClients.Count - 1
 
                 IndiceClient += 1
-                ' Clamp to the last entry. With a one-entry list the index stays 0, and because of
-                ' the IndiceClient > 0 test nothing is reloaded. With an empty list the index ends
-                ' at -1.
+                ' Clamp to the last entry. With a one-entry list the index stays 0 and that client
+                ' is reloaded. With an empty list the index ends at -1 and nothing is reloaded.
                 If IndiceClient > iDerniereLigne Then
                     IndiceClient = iDerniereLigne
                 End If
-                If ListAbregeClients.Count > 0 And IndiceClient > 0 Then
+                If ListAbregeClients.Count > 0 Then
                     tAbregeEnVelox = ListAbregeClients.Item(IndiceClient)
                     DataTableClients = TableAdapterClients.GetDataBytAbrege(tAbregeEnVelox)
                     Client = DataTableClients.Item(0)
                     AfficherClient()
-
+                    bNewClient = False
                 End If
                 If IndiceClient = iDerniereLigne Then
                     Utb.Tools.Item("id_Suivant").SharedProps.Enabled = False
@@ -614,7 +613,6 @@ Public Class FrmMajClients
                     Utb.Tools.Item("id_fin").SharedProps.Enabled = True
                 End If
 
-                bNewClient = False
             End If
         End If
     End Sub
@@ -635,7 +633,7 @@ Public Class FrmMajClients
 
                     Client = DataTableClients.Item(0)
                     AfficherClient()
-
+                    bNewClient = False
                 End If
 
                 If IndiceClient = 0 Then
@@ -653,7 +651,6 @@ Public Class FrmMajClients
                     Utb.Tools.Item("id_fin").SharedProps.Enabled = True
                 End If
 
-                bNewClient = False
             End If
         End If
     End Sub
