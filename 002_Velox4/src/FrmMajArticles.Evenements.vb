@@ -47,8 +47,9 @@ Partial Public Class FrmMajArticles
 #Region "Gestion_Formulaire"
 
     ''' <summary>
-    ''' Returns True only when the user picks Cancel. Yes saves before continuing and No discards
-    ''' the changes. With no pending change there is no prompt and it returns False.
+    ''' Returns True when the user picks Cancel, or picks Yes and the save is refused. Yes saves
+    ''' before continuing and No discards the changes. With no pending change there is no prompt
+    ''' and it returns False.
     ''' </summary>
     Private Function AnnulerDeplacement() As Boolean
         Dim Bannule As Boolean
@@ -57,7 +58,7 @@ Partial Public Class FrmMajArticles
         If bModification = True Then
             Select Case MessageBox.Show(d_TraduitTexte("ModificationsNonSauvees!Sauver?"), "", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case Windows.Forms.DialogResult.Yes
-                    InitSauverArticle()
+                    Bannule = Not InitSauverArticle()
                 Case Windows.Forms.DialogResult.No
                 Case Windows.Forms.DialogResult.Cancel
                     Bannule = True
@@ -72,11 +73,12 @@ Partial Public Class FrmMajArticles
 #Region "Gestion_Boutons_Toolbar"
 
     ''' <summary>
-    ''' Saves only when the reference passes validation. A new row that is not yet in a table is
-    ''' first put into ListArticles so navigation can reach it.
+    ''' Saves only when the reference passes validation, and returns whether it saved. A new row
+    ''' that is not yet in a table is first put into ListArticles so navigation can reach it.
     ''' </summary>
-    Public Sub InitSauverArticle()
-        If zVerificationReference() Then
+    Public Function InitSauverArticle() As Boolean
+        InitSauverArticle = zVerificationReference()
+        If InitSauverArticle Then
             If Garticle.RowState = DataRowState.Detached Then
                 ListArticles.Add(Garticle)
             End If
@@ -85,7 +87,7 @@ Partial Public Class FrmMajArticles
             AfficherArticle()
             MbNewArt = False
         End If
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Splits mArticlesLIES, a list of double-quoted names separated by commas, into

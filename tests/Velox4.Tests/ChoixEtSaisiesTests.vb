@@ -133,6 +133,23 @@ Public Class ChoixEtSaisiesTests
         A.Close()
     End Sub
 
+    ' A new article typed with a reference already on file, then Suivant and Yes to "Sauver ?": the
+    ' save is refused, so the window stays on the typed article.
+    <Fact>
+    Public Sub Article_SauvegardeRefuseeAvantSuivant_ResteSurLaSaisie()
+        DemarreVeloxArticles()
+        Cle_Presente = False
+        Dim A As FrmMajArticles = Global.Velox4.My.MyProject.Forms.FrmMajArticles
+        A.Show()
+        Application.DoEvents()
+        Outil(A, "id_nouveau")
+        A.TxtReference.Text = "FEN1"
+        A.TxtDescription.Text = "Porte jardin"
+        Assert.Equal(2, Repondre(Sub() Outil(A, "id_suivant"), DialogResult.Yes).Count)
+        Assert.Equal("Porte jardin", A.TxtDescription.Text)
+        Repondre(Sub() A.Close(), DialogResult.No)
+    End Sub
+
     ' Each button of the job window's toolbars, drawn as the user sees it, shows its caption: the
     ' forms' tool images are blank placeholders.
     <Fact>
