@@ -5,15 +5,16 @@ Partial Public Class FrmMajArticles
 #End Region
 
     ''' <summary>
-    ''' bAjout is cleared while the save prompt runs. If the user cancels closing, the saved value
-    ''' is put back so the form stays in add mode.
+    ''' bAjout is kept while the save prompt runs, so a new article is checked and saved as new,
+    ''' and is cleared once closing goes ahead. If the user cancels closing, the saved value is put
+    ''' back so the form stays in add mode.
     ''' </summary>
     Private Sub FrmMajArticles_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Dim MbpAjout As Boolean
         MbpAjout = bAjout
-        bAjout = False
         If AnnulerDeplacement() = False Then
+            bAjout = False
             MbFormClosing = True
             d_FrmModalUnLoad(Me)
         Else

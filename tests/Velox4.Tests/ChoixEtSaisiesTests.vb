@@ -150,6 +150,21 @@ Public Class ChoixEtSaisiesTests
         Repondre(Sub() A.Close(), DialogResult.No)
     End Sub
 
+    ' A new article typed, then the window closed with Yes to "Sauver ?": the article is saved.
+    <Fact>
+    Public Sub Article_NouveauSauveALaFermeture()
+        DemarreVeloxArticles()
+        Cle_Presente = False
+        Dim A As FrmMajArticles = Global.Velox4.My.MyProject.Forms.FrmMajArticles
+        A.Show()
+        Application.DoEvents()
+        Outil(A, "id_nouveau")
+        A.TxtReference.Text = "NEW1"
+        A.TxtDescription.Text = "Porte jardin"
+        Assert.Single(Repondre(Sub() A.Close(), DialogResult.Yes))
+        Assert.Equal("Porte jardin", TableAdapterArticles.GetData().FindBytReference("NEW1").mDescription)
+    End Sub
+
     ' Each button of the job window's toolbars, drawn as the user sees it, shows its caption: the
     ' forms' tool images are blank placeholders.
     <Fact>
