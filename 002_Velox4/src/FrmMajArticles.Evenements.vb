@@ -5,15 +5,16 @@ Partial Public Class FrmMajArticles
 #End Region
 
     ''' <summary>
-    ''' bAjout is cleared while the save prompt runs. If the user cancels closing, the saved value
-    ''' is put back so the form stays in add mode.
+    ''' bAjout is kept while the save prompt runs, so a new article is checked and saved as new,
+    ''' and is cleared once closing goes ahead. If the user cancels closing, the saved value is put
+    ''' back so the form stays in add mode.
     ''' </summary>
     Private Sub FrmMajArticles_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Dim MbpAjout As Boolean
         MbpAjout = bAjout
-        bAjout = False
         If AnnulerDeplacement() = False Then
+            bAjout = False
             MbFormClosing = True
             d_FrmModalUnLoad(Me)
         Else
@@ -47,8 +48,9 @@ Partial Public Class FrmMajArticles
 #Region "Gestion_Formulaire"
 
     ''' <summary>
-    ''' Returns True only when the user picks Cancel. Yes saves before continuing and No discards
-    ''' the changes. With no pending change there is no prompt and it returns False.
+    ''' Returns True when the user picks Cancel, or picks Yes and the save is refused. Yes saves
+    ''' before continuing and No discards the changes. With no pending change there is no prompt
+    ''' and it returns False.
     ''' </summary>
     Private Function AnnulerDeplacement() As Boolean
         Dim Bannule As Boolean
@@ -57,7 +59,7 @@ Partial Public Class FrmMajArticles
         If bModification = True Then
             Select Case MessageBox.Show(d_TraduitTexte("ModificationsNonSauvees!Sauver?"), "", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
                 Case Windows.Forms.DialogResult.Yes
-                    InitSauverArticle()
+                    Bannule = Not InitSauverArticle()
                 Case Windows.Forms.DialogResult.No
                 Case Windows.Forms.DialogResult.Cancel
                     Bannule = True
@@ -72,11 +74,12 @@ Partial Public Class FrmMajArticles
 #Region "Gestion_Boutons_Toolbar"
 
     ''' <summary>
-    ''' Saves only when the reference passes validation. A new row that is not yet in a table is
-    ''' first put into ListArticles so navigation can reach it.
+    ''' Saves only when the reference passes validation, and returns whether it saved. A new row
+    ''' that is not yet in a table is first put into ListArticles so navigation can reach it.
     ''' </summary>
-    Public Sub InitSauverArticle()
-        If zVerificationReference() Then
+    Public Function InitSauverArticle() As Boolean
+        InitSauverArticle = zVerificationReference()
+        If InitSauverArticle Then
             If Garticle.RowState = DataRowState.Detached Then
                 ListArticles.Add(Garticle)
             End If
@@ -85,7 +88,7 @@ Partial Public Class FrmMajArticles
             AfficherArticle()
             MbNewArt = False
         End If
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Splits mArticlesLIES, a list of double-quoted names separated by commas, into
