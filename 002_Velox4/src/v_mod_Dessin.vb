@@ -312,9 +312,12 @@ Partial Module v_mod_Dessin
             XLigne3 = X0 + Echelle * Mesure(0, Maximum(0))
             XLigne4 = XLigne3 + CroisementCotes
             If Imprime Then
-                XLigne2 = Xpos + LargeurAr / 2
+                ' The floor runs on past the overall height dimension line, which passes through
+                ' the centre of the height box placed above.
+                Xpos = If(bDessinAffaire, TxtHauteur, FrmMajDessin.TxtHauteur).Left
+                LargeurAr = If(bDessinAffaire, TxtHauteur, FrmMajDessin.TxtHauteur).Width
                 XLargeurSol = X0 - CroisementCotes
-                XHauteurSol = XLigne2 + CroisementCotes
+                XHauteurSol = Xpos + LargeurAr / 2 + CroisementCotes
                 ' The floor sits HauteurSol units below the frame bottom. For example, Y0 = 30,
                 ' Echelle = 0.1, height 1200 and HauteurSol 100 give 30 + 0.1 * 1300 = 160.
                 YLargeurSol = Y0 + Echelle * (Mesure(1, Maximum(1)) + HauteurSol)
@@ -424,7 +427,7 @@ Partial Module v_mod_Dessin
             YLigne1 = YLigne2 - CroisementCotes
             YLigne3 = Y0 + Echelle * Mesure(1, Maximum(1))
             YLigne4 = YLigne3 + CroisementCotes
-            If Not Imprime Then XLigne2 = TxtCote.Left + TxtCote.Width / 2
+            XLigne2 = TxtCote.Left + TxtCote.Width / 2
             XLigne1 = XLigne2 + CroisementCotes 'circuit pour hauteur
             XLigne4 = X0
             XLigne3 = X0 + Echelle * Mesure(0, Maximum(0))

@@ -82,4 +82,30 @@ Public Class DessinTests
         Assert.Equal("LIGNES", GtEcranDOrigine)
     End Sub
 
+    ' The dimensions redrawn for print (Imprime) with the floor handled: the floor line, HauteurSol
+    ' below the frame, runs from the frame's left up to the overall height dimension.
+    <Fact>
+    Public Sub CotesImprimees_SolSousToutLeCadre()
+        DemarreVelox()
+        Dim F As FrmMajDessin = Global.Velox4.My.MyProject.Forms.FrmMajDessin
+        GtEcranDOrigine = "VELOX"
+        F.MiAppelDessin = 0
+        Etape("FrmMajDessin_Load", F, EventArgs.Empty)
+        NbCasesTot = 2 : NbCasesLarg = 2 : NbCasesHaut = 1
+        Etape("Nouveau")
+        Etape("GeoTerminer")
+        GererSol = 1 : HauteurSol = 100
+        Try
+            Dim Img As New Drawing.Bitmap(F.PicElement.Width, F.PicElement.Height)
+            Using G As Drawing.Graphics = Drawing.Graphics.FromImage(Img), Stylo As New Drawing.Pen(Drawing.Color.Black)
+                RetraceCotes(G, Stylo, True, F.PicElement)
+            End Using
+            Dim YSol As Integer = Y0 + Echelle * (Mesure(1, Maximum(1)) + HauteurSol)
+            Assert.NotEqual(0, Img.GetPixel(X0 + Echelle * Mesure(0, Maximum(0)) / 2, YSol).A)
+        Finally
+            HauteurSol = 0
+            F.Dispose()
+        End Try
+    End Sub
+
 End Class
