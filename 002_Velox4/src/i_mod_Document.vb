@@ -571,9 +571,9 @@ Friend Module i_mod_Document
         If Not MbTest Then
             ' And binds tighter than Or, so the listed numbers are blanked on lines of type 1
             ' whatever their value, while 14 and 15 are blanked on any line only when zero.
-            ' Neither operator short-circuits, so Integer.Parse runs for every number and Var
-            ' must hold integer text or a FormatException is thrown.
-            If ((Numero = 106 Or Numero = 107 Or Numero = 110 Or Numero = 111 Or Numero = 113 Or Numero = 114 Or Numero = 115 Or Numero = 116) And TypeLigne = 1) Or ((Numero = 14) Or (Numero = 15)) And Math.Abs(Integer.Parse(Var)) < 0.0001 Then
+            ' Neither operator short-circuits, so Var is read for every number, as the total
+            ' below reads it: decimals are kept and an empty amount counts as 0.
+            If ((Numero = 106 Or Numero = 107 Or Numero = 110 Or Numero = 111 Or Numero = 113 Or Numero = 114 Or Numero = 115 Or Numero = 116) And TypeLigne = 1) Or ((Numero = 14) Or (Numero = 15)) And Math.Abs(d_txtNumVal(Var)) < 0.0001 Then
                 Var = [String].Empty
             End If
 

@@ -140,6 +140,21 @@ Public Class ImpressionTests
         Assert.Equal({"Velox 4 - Error 32000"}, Messages)
     End Sub
 
+    ' The page total as the document's amounts are added up (CalculPrixTotal): an amount with
+    ' cents, as CStr gives it, is added, and an empty one adds nothing.
+    <Fact>
+    Public Sub Document_TotalMontantDecimalEtVide()
+        DemarreVeloxArticles()
+        F = FenetrePrincipale()
+        GlNumeroAffaire = 5
+        Repondre(Sub() SelectionneVariable("0", New List(Of DocumentVelox.DevisLigne)))
+        Dim Avant As Double = d_txtNumVal(MvDivers(15))
+        For Each Montant As String In {CStr(123.45D), ""}
+            Appel(GetType(i_mod_Document), "CalculPrixTotal", 14, Montant)
+        Next
+        Assert.Equal(Avant + 123.45, d_txtNumVal(MvDivers(15)), 2)
+    End Sub
+
     ' A width x height line entered in millimetres and converted for the document: the converted
     ' text gives both dimensions in inches.
     <Fact>
