@@ -314,8 +314,10 @@ Partial Module v_mod_Dessin
             If Imprime Then
                 ' The floor runs on past the overall height dimension line, which passes through
                 ' the centre of the height box placed above.
-                Xpos = If(bDessinAffaire, TxtHauteur, FrmMajDessin.TxtHauteur).Left
-                LargeurAr = If(bDessinAffaire, TxtHauteur, FrmMajDessin.TxtHauteur).Width
+                With If(bDessinAffaire, TxtHauteur, FrmMajDessin.TxtHauteur)
+                    Xpos = .Left
+                    LargeurAr = .Width
+                End With
                 XLargeurSol = X0 - CroisementCotes
                 XHauteurSol = Xpos + LargeurAr / 2 + CroisementCotes
                 ' The floor sits HauteurSol units below the frame bottom. For example, Y0 = 30,

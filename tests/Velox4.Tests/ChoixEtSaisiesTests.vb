@@ -92,13 +92,19 @@ Public Class ChoixEtSaisiesTests
         Assert.Equal(43S, Ligne.iCouleur)
     End Sub
 
-    <Fact>
-    Public Sub Article_Largeurs600A1600_SauveesEtRelues()
+    ' The articles file opened on DemarreVeloxArticles' install, the key state reset.
+    Private Shared Function FenetreArticles() As FrmMajArticles
         DemarreVeloxArticles()
         Cle_Presente = False
         Dim A As FrmMajArticles = Global.Velox4.My.MyProject.Forms.FrmMajArticles
         A.Show()
         Application.DoEvents()
+        Return A
+    End Function
+
+    <Fact>
+    Public Sub Article_Largeurs600A1600_SauveesEtRelues()
+        Dim A As FrmMajArticles = FenetreArticles()
         A.Onglets.SelectedTab = A.Onglets.Tabs(1)
         ' Each width typed, then left: the box shows it in the number format ("1,600.0" here).
         A.txtLargeurMinimum.Text = "600"
@@ -137,11 +143,7 @@ Public Class ChoixEtSaisiesTests
     ' save is refused, so the window stays on the typed article.
     <Fact>
     Public Sub Article_SauvegardeRefuseeAvantSuivant_ResteSurLaSaisie()
-        DemarreVeloxArticles()
-        Cle_Presente = False
-        Dim A As FrmMajArticles = Global.Velox4.My.MyProject.Forms.FrmMajArticles
-        A.Show()
-        Application.DoEvents()
+        Dim A As FrmMajArticles = FenetreArticles()
         Outil(A, "id_nouveau")
         A.TxtReference.Text = "FEN1"
         A.TxtDescription.Text = "Porte jardin"
@@ -153,11 +155,7 @@ Public Class ChoixEtSaisiesTests
     ' A new article typed, then the window closed with Yes to "Sauver ?": the article is saved.
     <Fact>
     Public Sub Article_NouveauSauveALaFermeture()
-        DemarreVeloxArticles()
-        Cle_Presente = False
-        Dim A As FrmMajArticles = Global.Velox4.My.MyProject.Forms.FrmMajArticles
-        A.Show()
-        Application.DoEvents()
+        Dim A As FrmMajArticles = FenetreArticles()
         Outil(A, "id_nouveau")
         A.TxtReference.Text = "NEW1"
         A.TxtDescription.Text = "Porte jardin"

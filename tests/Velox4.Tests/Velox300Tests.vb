@@ -80,12 +80,17 @@ Public Class Velox300Tests
         Application.DoEvents()
         For Each Abrege As String In Abreges
             Outil(F, "id_nouveau")
-            F.UpropClient.prop_DisplayValue("tAbrege", 0, Abrege, 0, Nothing)
-            Appel(F, "UpropClient_prop_AfterEdit", "tAbrege", 0S, Abrege)
+            TapeAbrege(F, Abrege)
             Assert.Empty(Repondre(Sub() Outil(F, "id_sauver")))
         Next
         Return F
     End Function
+
+    ' A client code typed in the clients window's grid and left.
+    Private Shared Sub TapeAbrege(ByVal F As FrmMajClients, ByVal Abrege As String)
+        F.UpropClient.prop_DisplayValue("tAbrege", 0, Abrege, 0, Nothing)
+        Appel(F, "UpropClient_prop_AfterEdit", "tAbrege", 0S, Abrege)
+    End Sub
 
     ' Two clients, Début, Supprimer answered Yes: the window goes on to the other client.
     <Fact>
@@ -102,8 +107,7 @@ Public Class Velox300Tests
     Public Sub Client_SupprimeLeSeulPuisNouveau()
         Dim F As FrmMajClients = FenetreClients("AAA")
         Repondre(Sub() Outil(F, "id_supprimer"), DialogResult.Yes)
-        F.UpropClient.prop_DisplayValue("tAbrege", 0, "BBB", 0, Nothing)
-        Appel(F, "UpropClient_prop_AfterEdit", "tAbrege", 0S, "BBB")
+        TapeAbrege(F, "BBB")
         Assert.Empty(Repondre(Sub() Outil(F, "id_sauver")))
         Assert.Equal("BBB", TableAdapterClients.GetData().Single.tAbrege.Trim)
         F.Close()
